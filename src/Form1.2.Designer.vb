@@ -1,0 +1,49 @@
+Partial Class Form1
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents ToolStripContainer1 As System.Windows.Forms.ToolStripContainer
+    Friend WithEvents ContextMenuDictColors As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents RedToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MenuStrip1 As System.Windows.Forms.MenuStrip
+    Friend WithEvents FileToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnubutNewProject As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuOpenProject As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuExit As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SampleToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuStartNewSample As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuCloseSample As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuAbortCurrentSample As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MasterDictionaryToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MiniDictionaryToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents DataToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SelectMasterDictionaryToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ViewEditMasterDictToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuViewEditCurrrentMiniDic As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents CreateCommaDelimitedFileToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents OpenDataFileInWordPadToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripContainer2 As System.Windows.Forms.ToolStripContainer
+    Friend WithEvents ContextMenuMiniDict As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents contextMiniPlus10 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents contextMiniPlus100 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents contextMiniZero As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem2 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ShowImageToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents DataGridMiniDict As System.Windows.Forms.DataGridView
+    Friend WithEvents SplitContainer1 As System.Windows.Forms.SplitContainer
+    Friend WithEvents ToolStripMiniDict As System.Windows.Forms.ToolStrip
+    Friend WithEvents cboProjects As System.Windows.Forms.ToolStripComboBox
+    Friend WithEvents ToolStripSeparator6 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents cboSamples As System.Windows.Forms.ToolStripComboBox
+    Friend WithEvents ts1butNewSample As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ts1butCloseSaveCurrentSample As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripSeparator7 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents cboMiniDicts As System.Windows.Forms.ToolStripComboBox
+    Friend WithEvents toolbutViewEditMiniDic As System.Windows.Forms.ToolStripButton
+    Friend WithEvents RefreshMiniDicToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SetupToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents BlueToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents GreenToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents OrangeToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents YelloToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+End Class

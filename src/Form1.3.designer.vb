@@ -1,0 +1,53 @@
+Partial Class Form1
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents AzureToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents BeigeToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ChartreuseToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ChocolateToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents CoralToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents CyanToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents DarkBlueToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ForestGreenToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents GoldToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents GrayToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents LavenderToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents PlumToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents RoyalBlueToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents TomatoToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents BlackToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents WhiteToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ContextMenuMastDictMenu As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents mnuSendToMini As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuMasterShowPicture As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator1 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents InsertRowAboveToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents InsertRowBelowToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents DeleteCurrentRowToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuMastDictApplyChanges As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuMasterDictViewEdit As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuSaveProjectAs As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SaveFileDialog1 As System.Windows.Forms.SaveFileDialog
+    Friend WithEvents mnuLoadDataIntoExcel As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents QuickExcelDataLoadToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuAutoExpand As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SortMasterDictionaryToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents HelpToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents AboutToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Timer1 As System.Windows.Forms.Timer
+    Friend WithEvents toolbutViewEditDataFile As System.Windows.Forms.ToolStripButton
+    Friend WithEvents lblCurrentBug As System.Windows.Forms.Label
+    Friend WithEvents lblCurrentBugNumber As System.Windows.Forms.Label
+    Friend WithEvents lblCurrentBugCount As System.Windows.Forms.Label
+    Friend WithEvents ColorsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents BackgroundToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents TextToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MiniDicBkgRed As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MiniDicBkgBlue As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MiniDicBkgGreen As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MiniDicBkgOrange As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MiniDicBkgYellow As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MiniDicBkgAzure As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MiniDicBkgBeige As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MiniDicBkgChartreuse As System.Windows.Forms.ToolStripMenuItem
+End Class

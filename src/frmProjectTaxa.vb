@@ -1,0 +1,17 @@
+Imports System.IO
+
+Public Class frmProjectTaxa
+
+    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
+        ' Items are written one per line in the list's sorted order, replacing any earlier file.
+        Dim PTStreamW As New StreamWriter("C:\BugWin\Project Taxa.txt")
+        Dim ListCount As Integer
+        For ListCount = 0 To Me.listboxProjectTaxa.Items.Count - 1
+            PTStreamW.WriteLine(Me.listboxProjectTaxa.Items(ListCount))
+        Next ListCount
+        System.Diagnostics.Process.Start("notepad.exe", "C:\BugWin\Project Taxa.txt")
+
+        PTStreamW.Close()
+
+    End Sub
+End Class
