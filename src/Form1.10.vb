@@ -41,7 +41,7 @@ ErrorHandler:
 
         On Error GoTo ErrorHandler
 
-        fileDialog.InitialDirectory = "c:\BugWin"
+        fileDialog.InitialDirectory = BugWinDir
         fileDialog.Filter = "BugWin Data Files (*.BWD)|*.BWD"
         fileDialog.RestoreDirectory = True
 
@@ -64,7 +64,7 @@ ErrorHandler:
 
         If ClientType = "BELDEZO" Then
             ' The file is read by name from C:\BugWin, whatever folder it was picked from.
-            Dim IODPinput As New StreamReader("C:\BugWin\" + Project)
+            Dim IODPinput As New StreamReader(BugWinDir & "\" + Project)
             Do
                 ' The line is padded with spaces so the fixed-length Substring checks below cannot
                 ' run past the end of a short or empty line.
@@ -136,7 +136,7 @@ ErrorHandler:
         ' The dot is kept, so "Core12.BWD" becomes "Core12." plus "CSV", giving "Core12.CSV".
         CSVName = Project.Substring(0, StringLength) + "CSV"
 
-        sw = New StreamWriter("C:\BugWin\" + CSVName)
+        sw = New StreamWriter(BugWinDir & "\" + CSVName)
 
         sw.WriteLine("BugWin 2016 Data file: " + Project)
         sw.WriteLine("")
@@ -169,9 +169,9 @@ ErrorHandler:
         If CSVviewInExcel = True Then
             ' Starting the file path opens the .CSV with whatever program Windows associates with
             ' it.
-            System.Diagnostics.Process.Start("C:\BugWin\" + CSVName)
+            System.Diagnostics.Process.Start(BugWinDir & "\" + CSVName)
         Else
-            System.Diagnostics.Process.Start("notepad.exe", "C:\BugWin\" + CSVName)
+            System.Diagnostics.Process.Start("notepad.exe", BugWinDir & "\" + CSVName)
         End If
 
         Exit Sub
@@ -180,11 +180,11 @@ ErrorHandler:
     End Sub
 
     Private Sub mnuViewEditCurrrentMiniDic_Click(sender As Object, e As EventArgs) Handles mnuViewEditCurrrentMiniDic.Click
-        System.Diagnostics.Process.Start("notepad.exe", "C:\BugWin\" + CurrentMini)
+        System.Diagnostics.Process.Start("notepad.exe", BugWinDir & "\" + CurrentMini)
     End Sub
 
     Private Sub OpenDataFileInWordPadToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles OpenDataFileInWordPadToolStripMenuItem.Click
-        System.Diagnostics.Process.Start("notepad.exe", "C:\BugWin\" + Project)
+        System.Diagnostics.Process.Start("notepad.exe", BugWinDir & "\" + Project)
     End Sub
 
     Private Sub SelectMasterDictionaryToolStripMenuItem_Click_1(sender As Object, e As EventArgs) Handles SelectMasterDictionaryToolStripMenuItem.Click
@@ -195,7 +195,7 @@ ErrorHandler:
             Exit Sub
         End If
 
-        fd.InitialDirectory = "C:\BugWin"
+        fd.InitialDirectory = BugWinDir
         fd.Filter = "Master Dictionary (*.DCT)| *.DCT|(*.MST)|*.MAS| (*.TXT)|*.txt"
         fd.RestoreDirectory = True
 
@@ -325,7 +325,7 @@ ErrorHandler:
         Dim PictureFound As Boolean
 
         On Error GoTo ErrorHandler
-        If Directory.Exists("C:\BugWin\User Pictures") = False Then
+        If Directory.Exists(BugWinDir & "\User Pictures") = False Then
             MsgBox("The User Pictures folder is not present. It does not ship with the installation, but you can get one by contacting ElnoNia.")
             Exit Sub
         End If
@@ -346,12 +346,12 @@ ErrorHandler:
         ' With nothing selected, the form is not touched or opened.
         If CurrentlySelectedBug = Nothing Then Exit Sub
 
-        If File.Exists("C:\BugWin\User Pictures\" + CurrentlySelectedBug + ".jpg") Then
-            frmBugBio.QueenImage2.Image = System.Drawing.Image.FromFile("C:\BugWin\User Pictures\" + CurrentlySelectedBug + ".jpg")
+        If File.Exists(BugWinDir & "\User Pictures\" + CurrentlySelectedBug + ".jpg") Then
+            frmBugBio.QueenImage2.Image = System.Drawing.Image.FromFile(BugWinDir & "\User Pictures\" + CurrentlySelectedBug + ".jpg")
         End If
 
-        If File.Exists("C:\BugWin\User Pictures\" + CurrentlySelectedBug + ".bio") Then
-            frmBugBio.richtxtBio2.LoadFile("C:\BugWin\User Pictures\" + CurrentlySelectedBug + ".bio")
+        If File.Exists(BugWinDir & "\User Pictures\" + CurrentlySelectedBug + ".bio") Then
+            frmBugBio.richtxtBio2.LoadFile(BugWinDir & "\User Pictures\" + CurrentlySelectedBug + ".bio")
         End If
 
         PictureFound = False
@@ -360,7 +360,7 @@ ErrorHandler:
         For ImageIndex = 1 To 11
             Select Case ImageIndex
                 Case 1
-                    FileName = "C:\BugWin\User Pictures\" + CurrentlySelectedBug + " 001.jpg"
+                    FileName = BugWinDir & "\User Pictures\" + CurrentlySelectedBug + " 001.jpg"
                     If File.Exists(FileName) = False Then
                         GoTo SkipAround
                     End If
@@ -370,70 +370,70 @@ ErrorHandler:
                     ' only when 001 exists.
                     PictureFound = True
                 Case 2
-                    FileName = "C:\BugWin\User Pictures\" + CurrentlySelectedBug + " 002.jpg"
+                    FileName = BugWinDir & "\User Pictures\" + CurrentlySelectedBug + " 002.jpg"
                     If File.Exists(FileName) = False Then
                         GoTo SkipAround
                     End If
                     frmBugBio.pictThumb2.Image = System.Drawing.Image.FromFile(FileName)
                     frmBugBio.pictThumb2.Image.Tag = FileName
                 Case 3
-                    FileName = "C:\BugWin\User Pictures\" + CurrentlySelectedBug + " 003.jpg"
+                    FileName = BugWinDir & "\User Pictures\" + CurrentlySelectedBug + " 003.jpg"
                     If File.Exists(FileName) = False Then
                         GoTo SkipAround
                     End If
                     frmBugBio.pictThumb3.Image = System.Drawing.Image.FromFile(FileName)
                     frmBugBio.pictThumb3.Image.Tag = FileName
                 Case 4
-                    FileName = "C:\BugWin\User Pictures\" + CurrentlySelectedBug + " 004.jpg"
+                    FileName = BugWinDir & "\User Pictures\" + CurrentlySelectedBug + " 004.jpg"
                     If File.Exists(FileName) = False Then
                         GoTo SkipAround
                     End If
                     frmBugBio.pictThumb4.Image = System.Drawing.Image.FromFile(FileName)
                     frmBugBio.pictThumb4.Image.Tag = FileName
                 Case 5
-                    FileName = "C:\BugWin\User Pictures\" + CurrentlySelectedBug + " 005.jpg"
+                    FileName = BugWinDir & "\User Pictures\" + CurrentlySelectedBug + " 005.jpg"
                     If File.Exists(FileName) = False Then
                         GoTo SkipAround
                     End If
                     frmBugBio.pictThumb5.Image = System.Drawing.Image.FromFile(FileName)
                     frmBugBio.pictThumb5.Image.Tag = FileName
                 Case 6
-                    FileName = "C:\BugWin\User Pictures\" + CurrentlySelectedBug + " 006.jpg"
+                    FileName = BugWinDir & "\User Pictures\" + CurrentlySelectedBug + " 006.jpg"
                     If File.Exists(FileName) = False Then
                         GoTo SkipAround
                     End If
                     frmBugBio.pictThumb6.Image = System.Drawing.Image.FromFile(FileName)
                     frmBugBio.pictThumb6.Image.Tag = FileName
                 Case 7
-                    FileName = "C:\BugWin\User Pictures\" + CurrentlySelectedBug + " 007.jpg"
+                    FileName = BugWinDir & "\User Pictures\" + CurrentlySelectedBug + " 007.jpg"
                     If File.Exists(FileName) = False Then
                         GoTo SkipAround
                     End If
                     frmBugBio.pictThumb7.Image = System.Drawing.Image.FromFile(FileName)
                     frmBugBio.pictThumb7.Image.Tag = FileName
                 Case 8
-                    FileName = "C:\BugWin\User Pictures\" + CurrentlySelectedBug + " 008.jpg"
+                    FileName = BugWinDir & "\User Pictures\" + CurrentlySelectedBug + " 008.jpg"
                     If File.Exists(FileName) = False Then
                         GoTo SkipAround
                     End If
                     frmBugBio.pictThumb8.Image = System.Drawing.Image.FromFile(FileName)
                     frmBugBio.pictThumb8.Image.Tag = FileName
                 Case 9
-                    FileName = "C:\BugWin\User Pictures\" + CurrentlySelectedBug + " 009.jpg"
+                    FileName = BugWinDir & "\User Pictures\" + CurrentlySelectedBug + " 009.jpg"
                     If File.Exists(FileName) = False Then
                         GoTo SkipAround
                     End If
                     frmBugBio.pictThumb9.Image = System.Drawing.Image.FromFile(FileName)
                     frmBugBio.pictThumb9.Image.Tag = FileName
                 Case 10
-                    FileName = "C:\BugWin\User Pictures\" + CurrentlySelectedBug + " 010.jpg"
+                    FileName = BugWinDir & "\User Pictures\" + CurrentlySelectedBug + " 010.jpg"
                     If File.Exists(FileName) = False Then
                         GoTo SkipAround
                     End If
                     frmBugBio.pictThumb10.Image = System.Drawing.Image.FromFile(FileName)
                     frmBugBio.pictThumb10.Image.Tag = FileName
                 Case 11
-                    FileName = "C:\BugWin\User Pictures\" + CurrentlySelectedBug + " 011.jpg"
+                    FileName = BugWinDir & "\User Pictures\" + CurrentlySelectedBug + " 011.jpg"
                     If File.Exists(FileName) = False Then
                         GoTo SkipAround
                     End If
@@ -444,8 +444,8 @@ ErrorHandler:
 SkipAround:
         If PictureFound = True Then
             'load Original image
-            frmBugBio.picThmbOriginal.Image = System.Drawing.Image.FromFile("C:\BugWin\User Pictures\" + CurrentlySelectedBug + ".jpg")
-            frmBugBio.picThmbOriginal.Image.Tag = "C:\BugWin\User Pictures\" + CurrentlySelectedBug + ".jpg"
+            frmBugBio.picThmbOriginal.Image = System.Drawing.Image.FromFile(BugWinDir & "\User Pictures\" + CurrentlySelectedBug + ".jpg")
+            frmBugBio.picThmbOriginal.Image.Tag = BugWinDir & "\User Pictures\" + CurrentlySelectedBug + ".jpg"
         End If
 
         frmBugBio.Width = 900
@@ -480,11 +480,11 @@ ErrorHandler:
 
         line = CurrentlySelectedBug
 
-        If File.Exists("C:\BugWin\" & CurrentMini) = False Then
+        If File.Exists(BugWinDir & "\" & CurrentMini) = False Then
             Exit Sub
         Else
-            sr = New StreamReader("C:\BugWin\" & CurrentMini)
-            sw = New StreamWriter("C:\BugWin\" & "Temp.txt")
+            sr = New StreamReader(BugWinDir & "\" & CurrentMini)
+            sw = New StreamWriter(BugWinDir & "\" & "Temp.txt")
 
             While (sr.Peek <> -1)
                 line = sr.ReadLine()
@@ -512,7 +512,7 @@ ErrorHandler:
             sw.Close()
 
             ' The copy overwrites the mini dictionary. Temp.txt is left in C:\BugWin.
-            File.Copy("C:\BugWin\" & "Temp.txt", "C:\BugWin\" + CurrentMini, True)
+            File.Copy(BugWinDir & "\" & "Temp.txt", BugWinDir & "\" + CurrentMini, True)
 
             LoadMiniDict()
         End If

@@ -91,14 +91,14 @@ ErrHandle:
         On Error GoTo ErrorHandler
         ' The file name is cleared first, then set to the project name as the default.
         SaveFileDialog1.FileName = Nothing
-        SaveFileDialog1.InitialDirectory = "C:\BugWin\"
+        SaveFileDialog1.InitialDirectory = BugWinDir & "\"
         SaveFileDialog1.FileName = Project
         SaveFileDialog1.Filter = "BugWin Data File (*.bwd)|*.bwd"
 
         If SaveFileDialog1.ShowDialog() = Windows.Forms.DialogResult.OK Then
             ' The copy is taken from the C:\BugWin folder. An existing file at the chosen
             ' destination is overwritten.
-            My.Computer.FileSystem.CopyFile("c:\BugWin\" & Project, SaveFileDialog1.FileName, True)
+            My.Computer.FileSystem.CopyFile(BugWinDir & "\" & Project, SaveFileDialog1.FileName, True)
         End If
         Exit Sub
 ErrorHandler:
@@ -155,7 +155,7 @@ ErrorHandler:
         ' ErrHandle.
         X = InStr(Project, ".")
         ProjectPrefix = Project.Substring(0, X - 1) 'trim off the "bwd" extension
-        BackupPath = "C:\BugWin\" & ProjectPrefix & "\"
+        BackupPath = BugWinDir & "\" & ProjectPrefix & "\"
         Dim directoryInfo As System.IO.DirectoryInfo = System.IO.Directory.CreateDirectory(BackupPath)
         SW = New StreamWriter(BackupPath & "\" & SampleID & ".sam")
         ' BELDEZO samples get labelled header lines. All other client types get a single line with

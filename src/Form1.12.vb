@@ -282,7 +282,7 @@ DontWantAnError:
     Private Sub CreateNewMiniDicToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles CreateNewMiniDicToolStripMenuItem.Click
         On Error GoTo DontWantAnError
         SaveFileDialog1.FileName = Nothing
-        SaveFileDialog1.InitialDirectory = "C:\BugWin\"
+        SaveFileDialog1.InitialDirectory = BugWinDir & "\"
         SaveFileDialog1.FileName = ""
         SaveFileDialog1.Filter = "BugWin Data File (*.dic)|*.dic"
         If SaveFileDialog1.ShowDialog() = System.Windows.Forms.DialogResult.OK Then
@@ -307,7 +307,7 @@ DontWantAnError:
         Dim openFileDialog1 As New OpenFileDialog()
 
         On Error GoTo MiniDictError
-        openFileDialog1.InitialDirectory = "c:\BugWin"
+        openFileDialog1.InitialDirectory = BugWinDir
         openFileDialog1.Filter = "BugWin Mini Dic (*.DIC)|*.DIC"
         openFileDialog1.RestoreDirectory = True
         If openFileDialog1.ShowDialog() = System.Windows.Forms.DialogResult.OK Then
@@ -326,7 +326,7 @@ MiniDictError:
     End Sub
     Private Sub ExcelGraphicalChartingToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs) Handles ExcelGraphicalChartingToolStripMenuItem.Click
         On Error GoTo DontWantAnError
-        System.Diagnostics.Process.Start("C:\BugWin\BW_XL_2k.exe")
+        System.Diagnostics.Process.Start(BugWinDir & "\BW_XL_2k.exe")
         Exit Sub
 DontWantAnError:
         MsgBox("Error Running BugWin to Excel Charting. " & Err.Number & " - " & Err.Description)
@@ -476,7 +476,7 @@ DontWantAnError:
         ' The check runs only while the integrity menu option is ticked.
         If mnuCheckMasterIntegrity.Checked = False Then Exit Sub
         ' This opens the report file new on each run, so it holds only the latest check.
-        sw = New StreamWriter("C:\BugWin\Master Dict Problems.txt")
+        sw = New StreamWriter(BugWinDir & "\Master Dict Problems.txt")
         sw.WriteLine("[BugWin 2020 - taxon duplicates in Master Dictionary]")
         Me.Cursor = System.Windows.Forms.Cursors.WaitCursor
         For i = 0 To NumInMast - 1
@@ -500,7 +500,7 @@ DontWantAnError:
         ' Counter totals every reported problem. The user is told only when at least one was
         ' found.
         If Counter >= 1 Then
-            MsgBox("There are duplicate species names and/or abbreviations, or missing 10-digit codes in your Master Dictionary.  These should be fixed in order for your counting to work properly.  The Master Dictionary duplicates are recorded in the file: C:\BugWin\Master Dict Problems")
+            MsgBox("There are duplicate species names and/or abbreviations, or missing 10-digit codes in your Master Dictionary.  These should be fixed in order for your counting to work properly.  The Master Dictionary duplicates are recorded in the file: " & BugWinDir & "\Master Dict Problems")
         End If
         sw.Close()
         Exit Sub
@@ -509,7 +509,7 @@ DontWantAnError:
     End Sub
     Private Sub butEditDataFile_Click(sender As System.Object, e As System.EventArgs) Handles butEditDataFile.Click
         ' The whole project file is read into memory and shown as plain text in the editor.
-        Dim FileReader As StreamReader = File.OpenText("C:\BugWin\" & Project)
+        Dim FileReader As StreamReader = File.OpenText(BugWinDir & "\" & Project)
         Dim FileLine As String
         FileLine = FileReader.ReadToEnd
         FileReader.Close()

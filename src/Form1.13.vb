@@ -301,7 +301,7 @@ Snock:
     Private Sub CombineTaxaToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs) Handles CombineTaxaToolStripMenuItem.Click
         ' The Search-and-Replace utility is stand-alone
         On Error GoTo Snock
-        Process.Start("C:\BugWin\Taxon Combine.exe")
+        Process.Start(BugWinDir & "\Taxon Combine.exe")
         Exit Sub
 Snock:
         MsgBox("Error running Taxon Combine Utility. " & Err.Number & " - " & Err.Description)
@@ -374,7 +374,7 @@ Snock:
         frmProjectTaxa.listboxProjectTaxa.Items.Clear()
         NumSpec = 0
         ' The project data file is read from C:\BugWin\. Any error while reading jumps to Snock.
-        Dim s As StreamReader = New StreamReader("C:\BugWin\" & Project)
+        Dim s As StreamReader = New StreamReader(BugWinDir & "\" & Project)
         Dim TheLine As String
         Dim ThisSN As String
         Dim ThisCount As String
@@ -430,7 +430,7 @@ Snock:
         Dim ThisSpeciesName As String
         ThisSpeciesName = DataGridMastDict.Rows(CurrentMasterDictRow).Cells(0).Value
         ' Append mode adds the name as a new last line, creating the file if it does not exist.
-        Dim s As StreamWriter = New StreamWriter("C:\BugWin\" & CurrentMini, True)
+        Dim s As StreamWriter = New StreamWriter(BugWinDir & "\" & CurrentMini, True)
         s.WriteLine(ThisSpeciesName)
         s.Close()
         ' Reloading makes the mini-dictionary show the line just written.

@@ -95,7 +95,7 @@ Partial Public Class Form1
         SampExtPos = InStr(Project, ".", CompareMethod.Text)
 
         ProjectPrefix = Project.Substring(0, SampExtPos - 1)
-        BackupPath = "C:\BugWin\" & ProjectPrefix & "\"
+        BackupPath = BugWinDir & "\" & ProjectPrefix & "\"
 
         frmRecoverBakSamps.Label1.Text = "Backup Folder: " & BackupPath & Project
 
@@ -104,7 +104,7 @@ Partial Public Class Form1
 
         ' The project file is copied into the backup folder as .BKR before the list is shown.
         ' FileCopy throws if the folder does not exist.
-        FileCopy("C:\BugWin\" & Project, BackupPath & CurrentlyOpenSampFile)
+        FileCopy(BugWinDir & "\" & Project, BackupPath & CurrentlyOpenSampFile)
 
 
         For Each FoundBackupFile In Directory.GetFiles(BackupPath, "*.sam")
@@ -157,7 +157,7 @@ ErrorHandler:
         SampDataCounter = 0
         SampCommentNumLines = 0
 
-        Dim DEscDatabase As StreamReader = New StreamReader("C:\BugWin\BELDEZO_DESC_Export.csv")
+        Dim DEscDatabase As StreamReader = New StreamReader(BugWinDir & "\BELDEZO_DESC_Export.csv")
 
         Do While DEscDatabase.Peek() <> -1
             DESCRecString = DEscDatabase.ReadLine()
@@ -185,12 +185,12 @@ ErrorHandler:
         DEscDatabase.Close()
 
         ' The unmodified project is kept as .bk2 before anything is rewritten.
-        FileCopy("C:\BugWin\" & Project, "C:\BugWin\" & Project & ".bk2")
-        Dim CurrentSamp As StreamReader = New StreamReader("C:\BugWin\" & Project)
+        FileCopy(BugWinDir & "\" & Project, BugWinDir & "\" & Project & ".bk2")
+        Dim CurrentSamp As StreamReader = New StreamReader(BugWinDir & "\" & Project)
 
         ' Output goes to a temp file, and the project is overwritten only after the temp file is
         ' closed.
-        Dim TempSamp As StreamWriter = New StreamWriter("C:\BugWin\Temp_BWD.txt")
+        Dim TempSamp As StreamWriter = New StreamWriter(BugWinDir & "\Temp_BWD.txt")
 
         CommentCounter = 0
         Do
@@ -295,7 +295,7 @@ ErrorHandler:
         TempSamp.Close()
         MsgBox("Your data file has been synched with the BELDEZO database.  Sample depths have been updated.")
 
-        FileCopy("C:\BugWin\Temp_BWD.txt", "C:\BugWin\" & Project)
+        FileCopy(BugWinDir & "\Temp_BWD.txt", BugWinDir & "\" & Project)
 
         Exit Sub
 

@@ -89,7 +89,7 @@ Partial Public Class Form1
         xlApp.Cells(3, 1).Value = "Paleontologist: " & Paleontologist
         xlApp.Cells(4, 1).Value = "Date: " & PrintDate
         xlApp.Cells(5, 1).Value = ""
-        Dim FR As New IO.StreamReader("C:\BugWin\" & Project)
+        Dim FR As New IO.StreamReader(BugWinDir & "\" & Project)
         Dim Row As Integer = 6
         Do While FR.Peek() <> -1
             Dummy = FR.ReadLine             '1:5=client name, 1:8=Operator, 1:8=prospect, 1:3=Area, 1:5=block, 1:11=well number, 1:3=OCS, 1=@

@@ -44,10 +44,10 @@ Partial Public Class Form1
         NumAbundSamps = 0
         ' open StreamWriter to save lines to
         ' open the project .bwd file 
-        Str = New StreamReader("C:\BugWin\" & Project)
+        Str = New StreamReader(BugWinDir & "\" & Project)
         ' The result goes to a separate <prefix>_combined.bwd file, and the project file is only
         ' read.
-        strOut = New StreamWriter("C:\BugWin\" & ProjectPrefix & "_combined.bwd")
+        strOut = New StreamWriter(BugWinDir & "\" & ProjectPrefix & "_combined.bwd")
 
         irow = 0
         iSearchSample = 0

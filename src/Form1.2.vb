@@ -5,7 +5,7 @@ Imports System.Reflection
 Partial Public Class Form1
     Inherits Form
 
-    Private Sub Form1_FormClosing(sender As Object, e As FormClosingEventArgs)
+    Private Sub Form1_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
         ' Closing is refused while a sample ID is set. Defaults are saved only when the form
         ' really closes.
         If Trim(SampleID) <> "" Then
@@ -17,7 +17,7 @@ Partial Public Class Form1
         SaveDefaults()
     End Sub
 
-    Private Sub Form1_Load(sender As Object, e As EventArgs)
+    Private Sub Form1_Load(sender As Object, e As EventArgs) Handles Me.Load
         On Error GoTo errhand
         Me.Cursor = Cursors.WaitCursor
         Timer1.Interval = 1000
@@ -49,62 +49,62 @@ Partial Public Class Form1
 
 
         'If the /BugWin Directory Does Not Exist, then Create It
-        If Directory.Exists("C:\BugWin") = False Then
-            Directory.CreateDirectory("C:\BugWin")
+        If Directory.Exists(BugWinDir) = False Then
+            Directory.CreateDirectory(BugWinDir)
         End If
         'If the default.fil file does not exist, then copy it from startup path
-        If File.Exists("C:\BugWin\default.fil") = False Then
+        If File.Exists(BugWinDir & "\default.fil") = False Then
             Dim sourceFile As String = Path.Combine(Application.StartupPath, "BugWin_Support_Files\default.fil")
             Dummy = Path.GetFileName(sourceFile)
-            Dim destFile As String = "C:\BugWin\" & Dummy
+            Dim destFile As String = BugWinDir & "\" & Dummy
 
             File.Copy(sourceFile, destFile)
 
             sourceFile = System.IO.Path.Combine(Application.StartupPath, "BugWin_Support_Files\AddTVD.tmp")
             Dummy = Path.GetFileName(sourceFile)
-            destFile = "C:\BugWin\" & Dummy
+            destFile = BugWinDir & "\" & Dummy
 
             File.Copy(sourceFile, destFile)
 
             sourceFile = Path.Combine(Application.StartupPath, "BugWin_Support_Files\Crazy Cat MC 999 TX1 ST2.bwd")
             Dummy = Path.GetFileName(sourceFile)
-            destFile = "C:\BugWin\" & Dummy
+            destFile = BugWinDir & "\" & Dummy
 
             File.Copy(sourceFile, destFile)
 
             sourceFile = Path.Combine(Application.StartupPath, "BugWin_Support_Files\CurrentHisto.hst")
             Dummy = Path.GetFileName(sourceFile)
-            destFile = "C:\BugWin\" & Dummy
+            destFile = BugWinDir & "\" & Dummy
 
             File.Copy(sourceFile, destFile)
 
             sourceFile = Path.Combine(Application.StartupPath, "BugWin_Support_Files\LastSample.txt")
             Dummy = Path.GetFileName(sourceFile)
-            destFile = "C:\BugWin\" & Dummy
+            destFile = BugWinDir & "\" & Dummy
 
             File.Copy(sourceFile, destFile)
 
             sourceFile = Path.Combine(Application.StartupPath, "BugWin_Support_Files\MiniDicTemp.txt")
             Dummy = Path.GetFileName(sourceFile)
-            destFile = "C:\BugWin\" & Dummy
+            destFile = BugWinDir & "\" & Dummy
 
             File.Copy(sourceFile, destFile)
 
             sourceFile = Path.Combine(Application.StartupPath, "BugWin_Support_Files\Miocene.dic")
             Dummy = Path.GetFileName(sourceFile)
-            destFile = "C:\BugWin\" & Dummy
+            destFile = BugWinDir & "\" & Dummy
 
             File.Copy(sourceFile, destFile)
 
             sourceFile = Path.Combine(Application.StartupPath, "BugWin_Support_Files\nanno master.DCT")
             Dummy = Path.GetFileName(sourceFile)
-            destFile = "C:\BugWin\" & Dummy
+            destFile = BugWinDir & "\" & Dummy
 
             File.Copy(sourceFile, destFile)
 
             sourceFile = Path.Combine(Application.StartupPath, "BugWin_Support_Files\QuickExcelValues.txt")
             Dummy = Path.GetFileName(sourceFile)
-            destFile = "C:\BugWin\" & Dummy
+            destFile = BugWinDir & "\" & Dummy
 
             File.Copy(sourceFile, destFile)
 
@@ -162,13 +162,13 @@ errhand:
         ReDim SampleList(1500)
         SamplesInProject = 0
 
-        If Not File.Exists("C:\BugWin\" & Project) Then
+        If Not File.Exists(BugWinDir & "\" & Project) Then
             MsgBox("Current Project does not exist. Please choose another Project.")
             Exit Sub
         End If
 
 
-        Dim objReader As New System.IO.StreamReader("C:\BugWin\" & Project)
+        Dim objReader As New System.IO.StreamReader(BugWinDir & "\" & Project)
         Try
             cboSamples.Items.Clear()
             mnu_cboOpenExistingSample.Items.Clear()
@@ -239,7 +239,7 @@ errhand:
         Dim filename As String
 
         Try
-            Files = IO.Directory.GetFiles("c:\BugWin\", "*.bwd")
+            Files = GetFilesAnyCase(BugWinDir & "\", "*.bwd")
             cboProjects.Items.Clear()
             For Each filename In Files
                 cboProjects.Items.Add(Path.GetFileName(filename))
@@ -248,7 +248,7 @@ errhand:
             MsgBox(Exc.ToString)
         End Try
 
-        If Not File.Exists("C:\BugWin\" & Project) Then
+        If Not File.Exists(BugWinDir & "\" & Project) Then
             MsgBox("Current Project does not exist. Please choose a new Current Project.")
         Else
             cboProjects.Text = Project
@@ -260,7 +260,7 @@ errhand:
         Dim filename As String
 
         Try
-            Files = IO.Directory.GetFiles("c:\BugWin\", "*.dic")
+            Files = GetFilesAnyCase(BugWinDir & "\", "*.dic")
             cboMiniDicts.Items.Clear()
             For Each filename In Files
                 cboMiniDicts.Items.Add(Path.GetFileName(filename))
@@ -277,14 +277,14 @@ errhand:
         On Error GoTo errhand
         'Returns the number of lines in the Master Dictionary file
         NumInMast = 0
-        If Not File.Exists("C:\BugWin\" & MasterDict) Then
+        If Not File.Exists(BugWinDir & "\" & MasterDict) Then
             MsgBox("Your default Master Dictionary does not exist.  Select a Master Dictionary from the menu.")
             Me.Cursor = Cursors.Default
             Exit Sub
         End If
 
         ' Every line is counted, including blank ones.
-        Dim objReader As New System.IO.StreamReader("C:\BugWin\" & MasterDict)
+        Dim objReader As New System.IO.StreamReader(BugWinDir & "\" & MasterDict)
         Do While objReader.Peek() <> -1
             Dummy = objReader.ReadLine()
             NumInMast = NumInMast + 1
@@ -324,12 +324,12 @@ errhand:
         ' Rows must exist before they are indexed while reading. RowCount is trimmed to the real
         ' count after the loop.
         DataGridMastDict.RowCount = 10000
-        If Not File.Exists("C:\BugWin\" & MasterDict) Then
+        If Not File.Exists(BugWinDir & "\" & MasterDict) Then
             Me.Cursor = Cursors.Default
             MasterDictHasChanged = False
             Exit Sub
         End If
-        objReader = New System.IO.StreamReader("C:\BugWin\" & MasterDict)
+        objReader = New System.IO.StreamReader(BugWinDir & "\" & MasterDict)
 
         ReDim Fossil(10000)
         ' AbbrevArray holds at most 8001 entries and Fossil 10001. A longer file raises an error,
@@ -427,7 +427,7 @@ errhand:
         Dim counter As Integer
         ' Opening the writer empties the file at once. The grid is the only copy of the data until
         ' every row has been written.
-        Dim FileWriter = New StreamWriter("C:\BugWin\" & MasterDict)
+        Dim FileWriter = New StreamWriter(BugWinDir & "\" & MasterDict)
         Me.Cursor = Cursors.WaitCursor
 
         For counter = 0 To DataGridMastDict.RowCount - 1

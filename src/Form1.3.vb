@@ -80,13 +80,13 @@ PROC_ERR:
     Public Sub LoadMiniDict()
         Dim MiniDictIndex As Integer
         Try
-            If Not File.Exists("C:\BugWin\" & CurrentMini) Then
+            If Not File.Exists(BugWinDir & "\" & CurrentMini) Then
                 MsgBox("Current Mini Dict does ot exist. Select and existing one or create a new one.")
                 Exit Sub
             End If
 
-            Dim sr As New StreamReader("C:\BugWin\" & CurrentMini)
-            Dim sw As New StreamWriter("C:\BugWin\MiniDicTemp.txt")
+            Dim sr As New StreamReader(BugWinDir & "\" & CurrentMini)
+            Dim sw As New StreamWriter(BugWinDir & "\MiniDicTemp.txt")
             Dim MasterDictIndex As Integer = 0
             Dim DicLine As String
             Dim j As Integer
@@ -222,7 +222,7 @@ ResetColRowDimensions:
             NumGridCols = DataGridMiniDict.ColumnCount
             sr.Close()
             ResetColRowDimensions()
-            If NeedsUpdate Then File.Copy("C:\BugWin\MiniDicTemp.txt", "C:\BugWin\" & CurrentMini, True)
+            If NeedsUpdate Then File.Copy(BugWinDir & "\MiniDicTemp.txt", BugWinDir & "\" & CurrentMini, True)
         Catch ex As Exception
             MsgBox("Loading Mini dictionary. " & vbCrLf & ex.Message)
         End Try

@@ -56,9 +56,9 @@ Partial Public Class Form1
         End If
 
         If (SavePreExistingSample = True) Then
-            OutFile = "C:\BugWin\editsamp.tmp"
+            OutFile = BugWinDir & "\editsamp.tmp"
         Else
-            OutFile = "C:\BugWin\" & Project
+            OutFile = BugWinDir & "\" & Project
         End If
 
         Dim TotCount As String
@@ -223,10 +223,10 @@ Partial Public Class Form1
             Call AddBottomToEditSampTmp()
 
             'Backup project file
-            File.Copy("C:\BugWin\" & Project, "C:\BugWin\" & Project & ".bak", True)
+            File.Copy(BugWinDir & "\" & Project, BugWinDir & "\" & Project & ".bak", True)
 
             'Make a copy of the edited sample over the existing project file
-            File.Copy("C:\BugWin\editsamp.tmp", "C:\BugWin\" & Project, True)
+            File.Copy(BugWinDir & "\editsamp.tmp", BugWinDir & "\" & Project, True)
         End If
 
         Call InitializeSampleInfo()

@@ -187,8 +187,8 @@ Errhand:
     ''' come before the sample. It copies everything after the sample's closing "." line.
     ''' </summary>
     Sub AddBottomToEditSampTmp()
-        Dim WriteMe As IO.StreamWriter = New StreamWriter("C:\BugWin\editsamp.tmp", True)
-        Dim ReadMe As IO.StreamReader = New StreamReader("C:\BugWin\" & Project)
+        Dim WriteMe As IO.StreamWriter = New StreamWriter(BugWinDir & "\editsamp.tmp", True)
+        Dim ReadMe As IO.StreamReader = New StreamReader(BugWinDir & "\" & Project)
         While ReadMe.Peek <> -1
             Dummy = ReadMe.ReadLine
             ' The first character of the line is ignored and the rest must equal SampleID exactly.
@@ -213,8 +213,8 @@ Errhand:
     ''' header line itself is not copied, and if no header matches, the whole file is copied.
     ''' </summary>
     Sub CreateEditSampTmp()
-        Dim ReadMe As System.IO.StreamReader = New StreamReader("C:\BugWin\" & Project)
-        Dim WriteMe As IO.StreamWriter = New StreamWriter("C:\BugWin\EditSamp.tmp")
+        Dim ReadMe As System.IO.StreamReader = New StreamReader(BugWinDir & "\" & Project)
+        Dim WriteMe As IO.StreamWriter = New StreamWriter(BugWinDir & "\EditSamp.tmp")
         Dim TesterString As String
         On Error GoTo Errorhandler
         Do While ReadMe.Peek() <> -1

@@ -29,7 +29,7 @@ Partial Public Class Form1
         ' OpenMode.Output creates or empties the file. The error handler is set only after this
         ' line, so a failure to open (for example a missing C:\BugWin folder) goes to the caller
         ' instead of the message box below.
-        FileOpen(Filnum, "C:\BugWin\Default.Fil", OpenMode.Output)
+        FileOpen(Filnum, BugWinDir & "\default.fil", OpenMode.Output)
 
         ' From here any error jumps to OutputError. Output mode has already emptied the file, so
         ' an error leaves it holding only the lines written so far.

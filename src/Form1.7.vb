@@ -20,9 +20,9 @@ Partial Public Class Form1
         ' This flag is cleared only when the whole file has been read without error.
         In_LoadDefaults = True
 
-        If System.IO.File.Exists("C:\BugWin\default.Fil") = True Then 'if default is missing from C:\BugWin, the manage via the startup message....
+        If System.IO.File.Exists(BugWinDir & "\default.fil") = True Then 'if default is missing from C:\BugWin, the manage via the startup message....
 
-            sr = New System.IO.StreamReader("C:\BugWin\default.Fil")
+            sr = New System.IO.StreamReader(BugWinDir & "\default.fil")
 
             ' Only these two lists are cleared here. cboSampleType2, cboSampleSize2 and
             ' cboSamplePres get Items.Add each time their sections are read.
@@ -115,7 +115,7 @@ Partial Public Class Form1
                             'read project file and get Shipboard info
 
 
-                            Dim srProjectFil = New System.IO.StreamReader("C:\BugWin\" & Project)
+                            Dim srProjectFil = New System.IO.StreamReader(BugWinDir & "\" & Project)
                             Do
                                 ' Padding with 45 spaces keeps the Substring calls below from
                                 ' failing on short lines. Trim removes the padding from the values

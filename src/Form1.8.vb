@@ -43,8 +43,8 @@ Partial Public Class Form1
         System.Array.Clear(SignifReocc, 0, SignifReocc.Length)
 
         'first get the last sample, do this here in case they specify "preexisting sample" below
-        If File.Exists("C:\BugWin\LastSample.txt") Then
-            Dim FReader As New StreamReader("C:\BugWin\LastSample.txt")
+        If File.Exists(BugWinDir & "\LastSample.txt") Then
+            Dim FReader As New StreamReader(BugWinDir & "\LastSample.txt")
             LastSample = FReader.ReadLine()
             FReader.Close()
         End If
@@ -195,8 +195,8 @@ ErrorHandler:
         Dim StuffInPopList As Integer
         ' Each list skips blank lines and selects its last entry, so each file needs at least one
         ' non-blank line.
-        If File.Exists("C:\BugWin\Country.fil") Then
-            Dim FReader As New StreamReader("C:\BugWin\country.fil")
+        If File.Exists(BugWinDir & "\Country.fil") Then
+            Dim FReader As New StreamReader(BugWinDir & "\country.fil")
             While FReader.Peek <> -1
                 Dummy = FReader.ReadLine()
                 If Trim(Dummy) <> "" Then frmNewProject.cmbOffCountry.Items.Add(Dummy)
@@ -207,8 +207,8 @@ ErrorHandler:
         End If
 
         frmNewProject.cmbArea.Items.Clear() 'area
-        If File.Exists("C:\BugWin\Area.fil") Then 'area
-            Dim FReader As New StreamReader("C:\BugWin\Area.fil")
+        If File.Exists(BugWinDir & "\Area.fil") Then 'area
+            Dim FReader As New StreamReader(BugWinDir & "\Area.fil")
             While FReader.Peek <> -1
                 Dummy = FReader.ReadLine()
 
@@ -220,8 +220,8 @@ ErrorHandler:
         End If
 
         frmNewProject.cmbOffOperator.Items.Clear() 'the operator
-        If File.Exists("C:\BugWin\Operators.fil") Then
-            Dim FReader As New StreamReader("C:\BugWin\Operators.fil")
+        If File.Exists(BugWinDir & "\Operators.fil") Then
+            Dim FReader As New StreamReader(BugWinDir & "\Operators.fil")
 
             While FReader.Peek <> -1
                 Dummy = FReader.ReadLine()
@@ -234,8 +234,8 @@ ErrorHandler:
         End If
 
         frmNewProject.cmbOnCountry.Items.Clear() 'populate onsite on country
-        If File.Exists("C:\BugWin\country.fil") Then
-            Dim FReader As New StreamReader("C:\BugWin\country.fil")
+        If File.Exists(BugWinDir & "\country.fil") Then
+            Dim FReader As New StreamReader(BugWinDir & "\country.fil")
 
 
             While FReader.Peek <> -1
@@ -248,8 +248,8 @@ ErrorHandler:
         End If
 
         frmNewProject.cmbOnOperator.Items.Clear() 'OnOperator
-        If File.Exists("C:\BugWin\Operators.fil") Then
-            Dim FReader As New StreamReader("C:\BugWin\Operators.fil")
+        If File.Exists(BugWinDir & "\Operators.fil") Then
+            Dim FReader As New StreamReader(BugWinDir & "\Operators.fil")
 
 
             While FReader.Peek <> -1
@@ -290,7 +290,7 @@ ErrorHandler:
         ProjectPrefix = Project.Substring(0, ProjBreak - 1)
         ' Each project gets its own backup folder named by its prefix. CreateDirectory does
         ' nothing if the folder already exists.
-        BackupPath = "C:\BugWin\" & ProjectPrefix & "\"
+        BackupPath = BugWinDir & "\" & ProjectPrefix & "\"
         System.IO.Directory.CreateDirectory(BackupPath)
         ' This empties the old project's sample list.
         cboSamples.Items.Clear()

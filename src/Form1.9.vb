@@ -32,7 +32,7 @@ Partial Public Class Form1
             Exit Sub
         Else
             lblCurrentSample.Focus()
-            InputFile = New System.IO.StreamReader("C:\BugWin\" & Project)
+            InputFile = New System.IO.StreamReader(BugWinDir & "\" & Project)
 
             Do While InputFile.Peek <> -1
                 InputLine = InputFile.ReadLine()
@@ -312,7 +312,7 @@ ErrorHandler:
         SpecList(0) = "Depth1,Depth2"
         SpecList(1) = "Paleont"
         NumSpec = 1
-        Dim InputFile = New System.IO.StreamReader("C:\BugWin\" & Project)
+        Dim InputFile = New System.IO.StreamReader(BugWinDir & "\" & Project)
         Do While InputFile.Peek <> -1
             InputLine = InputFile.ReadLine()
             If Trim(InputLine) <> "" Then
@@ -355,7 +355,7 @@ ErrorHandler:
         NumSamp = 0
         ' Indices run 0-1500, which limits both the sample count and NumSpec to 1500.
         ReDim SampleDatArray(1500, 1500)
-        Dim InputFile = New System.IO.StreamReader("C:\BugWin\" & Project)
+        Dim InputFile = New System.IO.StreamReader(BugWinDir & "\" & Project)
 
         ReDim SampleList(1500)
 
@@ -420,18 +420,18 @@ ErrorHandler:
     Private Sub ViewEditMasterDictToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles ViewEditMasterDictToolStripMenuItem.Click
         ' Notepad runs on its own and this handler returns at once. Edits are seen only when the
         ' code next reads the file.
-        Process.Start("notepad.exe", "C:\BugWin\" & MasterDict)
+        Process.Start("notepad.exe", BugWinDir & "\" & MasterDict)
     End Sub
 
     Private Sub toolbutViewEditDataFile_Click(sender As Object, e As EventArgs) Handles toolbutViewEditDataFile.Click
         ' OpenExistingSample, GetSpecs and GetMatrix reopen this file on every call, so saved
         ' edits appear on their next run.
-        Dim tempString As String = "C:\BugWin\" & Project
+        Dim tempString As String = BugWinDir & "\" & Project
         Process.Start("notepad.exe", tempString)
     End Sub
 
     Private Sub toolbutViewEditMiniDic_Click(sender As Object, e As EventArgs) Handles toolbutViewEditMiniDic.Click
-        Process.Start("notepad.exe", "C:\BugWin\" & CurrentMini)
+        Process.Start("notepad.exe", BugWinDir & "\" & CurrentMini)
     End Sub
 
     Private Sub cboMiniDicts_MouseDown(sender As Object, e As MouseEventArgs) Handles cboMiniDicts.MouseDown

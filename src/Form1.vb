@@ -65,18 +65,17 @@ Partial Public Class Form1
     ''' </summary>
     Private CurPosition As Long
     ''' <summary>
-    ''' Item1 to Item10 start as Nothing. Reading a property or adding them to a menu before they
-    ''' are assigned throws NullReferenceException.
+    ''' Item1 to Item10 are the abundance category items of the mini dictionary's context menu.
     ''' </summary>
-    Private Item1 As System.Windows.Forms.ToolStripMenuItem
-    Private Item2 As System.Windows.Forms.ToolStripMenuItem
-    Private Item3 As System.Windows.Forms.ToolStripMenuItem
-    Private Item4 As System.Windows.Forms.ToolStripMenuItem
-    Private Item5 As System.Windows.Forms.ToolStripMenuItem
-    Private Item6 As System.Windows.Forms.ToolStripMenuItem
-    Private Item7 As System.Windows.Forms.ToolStripMenuItem
-    Private Item8 As System.Windows.Forms.ToolStripMenuItem
-    Private Item9 As System.Windows.Forms.ToolStripMenuItem
-    Private Item10 As System.Windows.Forms.ToolStripMenuItem
+    Private Item1 As New System.Windows.Forms.ToolStripMenuItem
+    Private Item2 As New System.Windows.Forms.ToolStripMenuItem
+    Private Item3 As New System.Windows.Forms.ToolStripMenuItem
+    Private Item4 As New System.Windows.Forms.ToolStripMenuItem
+    Private Item5 As New System.Windows.Forms.ToolStripMenuItem
+    Private Item6 As New System.Windows.Forms.ToolStripMenuItem
+    Private Item7 As New System.Windows.Forms.ToolStripMenuItem
+    Private Item8 As New System.Windows.Forms.ToolStripMenuItem
+    Private Item9 As New System.Windows.Forms.ToolStripMenuItem
+    Private Item10 As New System.Windows.Forms.ToolStripMenuItem
 
 End Class

@@ -41,12 +41,12 @@ Public Class FrmImportTVD
         ' copied.
         backupfilename = Project.Substring(0, pos1 - 1) + ".bak"
         LblBackFile.Text = "Data backup file: " + backupfilename
-        FileCopy("C:\BugWin\" + Project, "C:\BugWin\" + backupfilename)    'Make Backup
+        FileCopy(BugWinDir & "\" + Project, BugWinDir & "\" + backupfilename)    'Make Backup
 
         ' Output goes to a temp file. The project file is replaced only after every line has been
         ' read and both streams are closed.
-        Dim objWrite2 As New System.IO.StreamWriter("C:\BugWin\AddTVD.tmp")
-        Dim objStream2 As New StreamReader("C:\BugWin\" + Project)  'Read BWD File
+        Dim objWrite2 As New System.IO.StreamWriter(BugWinDir & "\AddTVD.tmp")
+        Dim objStream2 As New StreamReader(BugWinDir & "\" + Project)  'Read BWD File
 TopLoop:
         Do While objStream2.Peek <> -1
             LineInBWD = objStream2.ReadLine()
@@ -84,7 +84,7 @@ TopLoop:
         objStream2.Close()
         objWrite2.Close()
 
-        FileCopy("C:\BugWin\AddTVD.tmp", "C:\BugWin\" + Project)    'Copy temp file back to project file
+        FileCopy(BugWinDir & "\AddTVD.tmp", BugWinDir & "\" + Project)    'Copy temp file back to project file
         Call Beep()
         Exit Sub
 

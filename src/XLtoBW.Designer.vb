@@ -642,7 +642,7 @@ Partial Class XLtoBW
         Me.lblUsing.RightToLeft = System.Windows.Forms.RightToLeft.No
         Me.lblUsing.Size = New System.Drawing.Size(342, 29)
         Me.lblUsing.TabIndex = 45
-        Me.lblUsing.Text = "Using:  C:\BugWin\XLtoBW definitions.txt"
+        Me.lblUsing.Text = "Using:  " & BugWinDir & "\XLtoBW definitions.txt"
         '
         'XLtoBW
         '

@@ -57,7 +57,7 @@ Partial Public Class XLtoBW
         On Error GoTo ErrOpenXL
 
         Dim OpenFileDialog1 As OpenFileDialog = New OpenFileDialog()
-        OpenFileDialog1.InitialDirectory = "c:\BugWin"
+        OpenFileDialog1.InitialDirectory = BugWinDir
         OpenFileDialog1.Filter = "Excel Files (*.xls)|*.xls|Excel Files (*.xlsx)|*.xlsx"
         ' Index 2 makes .xlsx the default filter.
         OpenFileDialog1.FilterIndex = 2
@@ -427,7 +427,7 @@ Errhand:
         On Error GoTo Errhand
 
         ' After a conversion Project is a bare file name, so the path is rebuilt under C:\BugWin.
-        Call Process.Start("notepad.exe", "C:\BugWin\" & Project)
+        Call Process.Start("notepad.exe", BugWinDir & "\" & Project)
 
         Exit Sub
 
@@ -793,7 +793,7 @@ ErrHand:
         On Error GoTo ErrHand
         
 
-        FileToOpen = "C:\BugWin\XLtoBW definitions.txt"
+        FileToOpen = BugWinDir & "\XLtoBW definitions.txt"
         If File.Exists(FileToOpen) = False Then Exit Sub
 
         Dim objStreamReader As StreamReader

@@ -29,8 +29,8 @@ Public Class frmAbundHistDefinition 'Plot List
         ListBox1.Items.Clear()
         J = 0
         Array.Clear(TempArr, 0, TempArr.Length)
-        If Not System.IO.File.Exists("C:\BugWin\" & Project) Then Exit Sub
-        Dim reader As New System.IO.StreamReader("C:\BugWin\" & Project)
+        If Not System.IO.File.Exists(BugWinDir & "\" & Project) Then Exit Sub
+        Dim reader As New System.IO.StreamReader(BugWinDir & "\" & Project)
         Do While reader.Peek <> -1
             InString = reader.ReadLine
             If Trim(InString) = "" Then Continue Do
@@ -84,7 +84,7 @@ GetSpecsErr:
     Sub SaveList() ' Saves the bugs to plot List
         Dim StrmWr As IO.StreamWriter
         Dim I As Integer
-        StrmWr = New IO.StreamWriter("C:\BugWin\CurrentHisto.hst")
+        StrmWr = New IO.StreamWriter(BugWinDir & "\CurrentHisto.hst")
         On Error GoTo HistoSaveErr
         ' The file is two header lines, then one line per species, e.g. "Bar Color: ,Black", "Bar
         ' Thickness: ,5", then "name,100,Black".

@@ -90,10 +90,10 @@ Public Class frmAbundHisto
         On Error GoTo L4
         NumSpec = 0
 
-        If File.Exists("C:\BugWin\CurrentHisto.hst") = False Then Exit Sub
+        If File.Exists(BugWinDir & "\CurrentHisto.hst") = False Then Exit Sub
         'Load in bar color and bar width
         Dim myReader As StreamReader
-        myReader = New StreamReader("C:\BugWin\CurrentHisto.hst")
+        myReader = New StreamReader(BugWinDir & "\CurrentHisto.hst")
         ' The first two lines are "label,value" pairs, for bar color and then bar thickness. A
         ' line with no comma or a non-numeric thickness goes to L4.
         BoxHeader = Split(myReader.ReadLine, ",")
@@ -241,7 +241,7 @@ L4:
         Array.Clear(XPt, 0, XPt.Length)
         Array.Clear(Samples, 0, Samples.Length)
         NumSamp = 0
-        Dim myReader As New StreamReader("C:\BugWin\" + Project)
+        Dim myReader As New StreamReader(BugWinDir & "\" + Project)
         Do While myReader.Peek <> -1
             NextLine = myReader.ReadLine
             If Trim(NextLine) <> "" Then

@@ -75,7 +75,7 @@ DiaErr1:
         X.Cells(1, CurrentCol).Value = "Sample"
 
         Dim fileReader As System.IO.StreamReader
-        fileReader = New System.IO.StreamReader("C:\BugWin\" & Project)
+        fileReader = New System.IO.StreamReader(BugWinDir & "\" & Project)
         Dim stringReader As String
         While fileReader.Peek <> -1
             stringReader = fileReader.ReadLine()

@@ -17,7 +17,7 @@ Partial Public Class frmBELDEZO_DESC_export
 
         X.Cells(1, CurrentCol).Value = "Top [cm]"
 
-        myFile = New StreamReader("C:\BugWin\" & Project)
+        myFile = New StreamReader(BugWinDir & "\" & Project)
 
         Do While myFile.Peek <> -1
             obj = myFile.ReadLine()
@@ -69,7 +69,7 @@ Err_Handler:
 
         X.Cells(1, CurrentCol).Value = "Bottom [cm]"
 
-        myFile = New StreamReader("C:\BugWin\" & Project)
+        myFile = New StreamReader(BugWinDir & "\" & Project)
 
         Do While myFile.Peek <> -1
             obj = myFile.ReadLine()

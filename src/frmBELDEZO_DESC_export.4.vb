@@ -16,7 +16,7 @@ On Error GoTo Error_Renamed
         objSSRange.columnWidth = 15
         objSSRange.HorizontalAlignment = 3
         X.Cells(1, CurrentCol).Value = "Top Depth [m]"
-        Dim reader As New IO.StreamReader("C:\BugWin\" & Project)
+        Dim reader As New IO.StreamReader(BugWinDir & "\" & Project)
         Dim nextline As String
         While reader.Peek <> -1
             nextline = reader.ReadLine
@@ -56,7 +56,7 @@ On Error GoTo Error_Renamed
         objSSRange.columnWidth = 15
         objSSRange.HorizontalAlignment = 3
         X.Cells(1, CurrentCol).Value = "Bottom Depth [m]"
-        Dim reader As New IO.StreamReader("C:\BugWin\" & Project)
+        Dim reader As New IO.StreamReader(BugWinDir & "\" & Project)
         Dim nextline As String
         While reader.Peek <> -1
             nextline = reader.ReadLine

@@ -13,7 +13,7 @@ Partial Public Class frmBELDEZO_DESC_export
         objSSRange.columnWidth = 25
         objSSRange.HorizontalAlignment = 3
         X.Cells(1, CurrentCol).Value = "Genus species (upper)"
-        SpecFile = New IO.StreamReader("C:\BugWin\" & Module1.Project)
+        SpecFile = New IO.StreamReader(BugWinDir & "\" & Module1.Project)
         Do While SpecFile.Peek <> -1         ' Search Table of contents
             MyLine = SpecFile.ReadLine()
             If Microsoft.VisualBasic.Left(MyLine, 1) = "@" Then    ' if @, then table of contents record is found below
@@ -58,7 +58,7 @@ ErrorHandler:
         objSSRange.columnWidth = 25
         objSSRange.HorizontalAlignment = 3
         X.Cells(1, CurrentCol).Value = "Genus species (lower)"
-        SpecFile = New IO.StreamReader("C:\BugWin\" & Module1.Project)
+        SpecFile = New IO.StreamReader(BugWinDir & "\" & Module1.Project)
         Do While SpecFile.Peek <> -1         ' Search Table of contents
             MyLine = SpecFile.ReadLine()
             If Microsoft.VisualBasic.Left(MyLine, 1) = "@" Then    ' if @, then table of contents record is found below

@@ -32,7 +32,7 @@ Partial Public Class frmBELDEZO_DESC_export
 		
 		X.Cells(1, CurrentCol).Value = "Zone name (short)"
         Dim MyReader As System.IO.StreamReader
-		MyReader = New System.IO.StreamReader("C:\BugWin\" & Project)
+		MyReader = New System.IO.StreamReader(BugWinDir & "\" & Project)
 		
 		Do While MyReader.Peek <> -1
 			A = MyReader.ReadLine
@@ -87,7 +87,7 @@ MyErrorHandler:
 		
 		X.Cells(1, CurrentCol).Value = "Zone name"
         Dim MyReader As System.IO.StreamReader
-		MyReader = New System.IO.StreamReader("C:\BugWin\" & Project)
+		MyReader = New System.IO.StreamReader(BugWinDir & "\" & Project)
 		
 		Do While MyReader.Peek <> -1
 			A = MyReader.ReadLine

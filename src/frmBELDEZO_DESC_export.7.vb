@@ -13,7 +13,7 @@ Partial Public Class frmBELDEZO_DESC_export
 
         X.Cells(1, CurrentCol).Value = "Datum name"
 
-        Dim FileReader As New System.IO.StreamReader("C:\BugWin\" + Project)
+        Dim FileReader As New System.IO.StreamReader(BugWinDir & "\" + Project)
         Dim OneLine As String
         Do While FileReader.Peek <> -1
             OneLine = FileReader.ReadLine
@@ -63,7 +63,7 @@ Err_:
 
         X.Cells(1, CurrentCol).Value = "Preservation"
 
-        Dim FileReader As New System.IO.StreamReader("C:\BugWin\" + Project)
+        Dim FileReader As New System.IO.StreamReader(BugWinDir & "\" + Project)
         Dim OneLine As String
         Dim j As Integer
         Do While FileReader.Peek <> -1

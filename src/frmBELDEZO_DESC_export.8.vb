@@ -25,7 +25,7 @@ Partial Public Class frmBELDEZO_DESC_export
         Dim tmp As String
         Dim positn As Integer
 
-        FileName = "C:\BugWin\" & Module1.Project
+        FileName = BugWinDir & "\" & Module1.Project
         Dim ReadFile As New System.IO.StreamReader(FileName)
         Do While ReadFile.Peek <> -1
             tmp = ReadFile.ReadLine
@@ -79,7 +79,7 @@ ErrorHandler: 'General error handler.
 
         objSSRange = objSS.Range(objSS.Cells(1, 1), objSS.Cells(1, 1))
         '- Open genus_species data file
-        InData = New System.IO.StreamReader("C:\BugWin\" & Module1.Project)
+        InData = New System.IO.StreamReader(BugWinDir & "\" & Module1.Project)
 
         'Dump data file to spreadsheet
         ExRow = 1
@@ -137,7 +137,7 @@ ErrorHandler: 'General error handler.
         Dim FileName As String
         Dim Tmp As String
 
-        FileName = "C:\BugWin\" & Module1.Project
+        FileName = BugWinDir & "\" & Module1.Project
         Dim ReadFile As New System.IO.StreamReader(FileName)
         Do While ReadFile.Peek <> -1
             Tmp = ReadFile.ReadLine

@@ -25,10 +25,10 @@ L0:
     Sub GetMiniDicTaxa()
 
         ' A missing file leaves NumSpec and SpecList as they were.
-        If IO.File.Exists("C:\BugWin\" & CurrentMini) = False Then
+        If IO.File.Exists(BugWinDir & "\" & CurrentMini) = False Then
             Exit Sub
         Else
-            Dim srMiniDicObjFile As StreamReader = New StreamReader("C:\BugWin\" & CurrentMini)
+            Dim srMiniDicObjFile As StreamReader = New StreamReader(BugWinDir & "\" & CurrentMini)
             Dim MdTaxaLine As String
 
             'Load Mini dictioanary

@@ -81,8 +81,8 @@ Public Class frmBiostratComments
 
         ' try to open the Zone -> Datum database for BELDEZO
         ' for each zone: find and read in the appropriate strings 1) genus/species upper, 2) genus/species lower, 3) the complete long zone name
-        If File.Exists("C:\BugWin\Nanno Zones.csv") Then
-            Dim sr As StreamReader = File.OpenText("C:\BugWin\Nanno Zones.csv")
+        If File.Exists(BugWinDir & "\Nanno Zones.csv") Then
+            Dim sr As StreamReader = File.OpenText(BugWinDir & "\Nanno Zones.csv")
             Dim s As String = sr.ReadToEnd
             sr.Close()
             Dim Lines() As String

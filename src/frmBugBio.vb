@@ -125,7 +125,7 @@ AbortCode:
         On Error GoTo AbortCode
         ' Notes live beside the pictures as "<bug name>.bio"; cboAltPicList_SelectedIndexChanged
         ' reads notes from the same name pattern.
-        Dim filepath As String = "C:\BugWin\User Pictures\" + CurrentlySelectedBug + ".bio"
+        Dim filepath As String = BugWinDir & "\User Pictures\" + CurrentlySelectedBug + ".bio"
         richtxtBio2.SaveFile(filepath, RichTextBoxStreamType.RichText)
         ' Grey marks the notes as saved; richtxtBio_TextChanged turns the button red again on the
         ' next edit.
@@ -148,7 +148,7 @@ AbortCode:
     Private Sub cmdBrowsePics_Click(sender As Object, e As EventArgs) Handles cmdBrowsePics.Click
         Dim fd As New OpenFileDialog
         On Error GoTo AbortCode
-        fd.InitialDirectory = "c:\BugWin\User Pictures\"
+        fd.InitialDirectory = BugWinDir & "\User Pictures\"
         fd.Filter = "Bug Images (*.JPG)|*.JPG"
         fd.RestoreDirectory = True
         If fd.ShowDialog() <> DialogResult.OK Then
@@ -192,7 +192,7 @@ AbortCode:
             Dim d As String
             ' Only file names are listed; the selection handler puts the folder back in front. If
             ' the folder is missing, the error is shown and the list stays empty.
-            For Each d In System.IO.Directory.GetFiles("c:\BugWin\User Pictures\", "*.jpg")
+            For Each d In System.IO.Directory.GetFiles(BugWinDir & "\User Pictures\", "*.jpg")
                 cboAltPicList.Items.Add(System.IO.Path.GetFileName(d))
             Next d
         Catch ex As Exception
@@ -215,14 +215,14 @@ AbortCode:
         ' The notes are cleared first so the previous bug's notes do not stay when this one has no
         ' .bio file.
         richtxtBio3.Text = ""
-        If System.IO.File.Exists("C:\BugWin\User Pictures\" & SelectedBug) = True Then
-            QueenImage3.Image = Image.FromFile("C:\BugWin\User Pictures\" & SelectedBug)
+        If System.IO.File.Exists(BugWinDir & "\User Pictures\" & SelectedBug) = True Then
+            QueenImage3.Image = Image.FromFile(BugWinDir & "\User Pictures\" & SelectedBug)
         End If
         ' If SelectedBug has no dot, result is 0 and Left is given -1, which raises an error.
         result = InStr(SelectedBug, ".")
         VFileName = Microsoft.VisualBasic.Left(SelectedBug, result - 1)
-        If File.Exists("C:\BugWin\User Pictures\" & VFileName & ".bio") = True Then
-            richtxtBio3.LoadFile("C:\BugWin\User Pictures\" & VFileName & ".bio")
+        If File.Exists(BugWinDir & "\User Pictures\" & VFileName & ".bio") = True Then
+            richtxtBio3.LoadFile(BugWinDir & "\User Pictures\" & VFileName & ".bio")
         End If
     End Sub
 

@@ -104,7 +104,7 @@ Partial Class frmDEX_2_BWD
         Me.cmdSaveGrid.Size = New System.Drawing.Size(97, 24)
         Me.cmdSaveGrid.TabIndex = 30
         Me.cmdSaveGrid.Text = "Save Grid"
-        Me.ToolTip1.SetToolTip(Me.cmdSaveGrid, "Save these shortened names to a file in the C:\BugWin folder")
+        Me.ToolTip1.SetToolTip(Me.cmdSaveGrid, "Save these shortened names to a file in the " & BugWinDir & " folder")
         Me.cmdSaveGrid.UseVisualStyleBackColor = True
         '
         'cmdCheckBugLengths

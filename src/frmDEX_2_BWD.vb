@@ -33,13 +33,13 @@ Public Class frmDEX_2_BWD
 
     Private Sub LoadLongShortNameArray()
         If radNanno.Checked = True Then
-            LongShortFileName = "C:\BugWin\Nanno Long_Short Names.txt"
+            LongShortFileName = BugWinDir & "\Nanno Long_Short Names.txt"
         End If
         If radForam.Checked = True Then
-            LongShortFileName = "C:\BugWin\Foram Long_Short Names.txt"
+            LongShortFileName = BugWinDir & "\Foram Long_Short Names.txt"
         End If
         If radPaly.Checked = True Then
-            LongShortFileName = "C:\BugWin\Paly Long_Short Names.txt"
+            LongShortFileName = BugWinDir & "\Paly Long_Short Names.txt"
         End If
 
         On Error GoTo L0
@@ -149,13 +149,13 @@ L3:
 
     Private Sub cmdViewLongShort_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdViewLongShort.Click
         If radForam.Checked = True Then
-            LongShortFileName = "C:\BugWin\Foram Long_Short Names.txt"
+            LongShortFileName = BugWinDir & "\Foram Long_Short Names.txt"
         End If
         If radNanno.Checked = True Then
-            LongShortFileName = "C:\BugWin\Nanno Long_Short Names.txt"
+            LongShortFileName = BugWinDir & "\Nanno Long_Short Names.txt"
         End If
         If radPaly.Checked = True Then
-            LongShortFileName = "C:\BugWin\Paly Long_Short Names.txt"
+            LongShortFileName = BugWinDir & "\Paly Long_Short Names.txt"
         End If
 
         Process.Start("notepad.exe", LongShortFileName)
@@ -212,13 +212,13 @@ L3:
 
     Private Sub cmdSaveGrid_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdSaveGrid.Click
         If radNanno.Checked = True Then
-            LongShortFileName = "C:\BugWin\Nanno Long_Short Names.txt"
+            LongShortFileName = BugWinDir & "\Nanno Long_Short Names.txt"
         End If
         If radForam.Checked = True Then
-            LongShortFileName = "C:\BugWin\Foram Long_Short Names.txt"
+            LongShortFileName = BugWinDir & "\Foram Long_Short Names.txt"
         End If
         If radPaly.Checked = True Then
-            LongShortFileName = "C:\BugWin\Paly Long_Short Names.txt"
+            LongShortFileName = BugWinDir & "\Paly Long_Short Names.txt"
         End If
         Dim I As Integer
         Dim LineWrite As String
@@ -265,7 +265,7 @@ L1:
             Dim OutDexReader As System.IO.StreamReader
             Dim OutDexWriter As System.IO.StreamWriter
             OutDexReader = New StreamReader(DEX_Filename)
-            OutDexWriter = New StreamWriter("C:\BugWin\OutDEXtemp.txt")
+            OutDexWriter = New StreamWriter(BugWinDir & "\OutDEXtemp.txt")
 
             Dim WriteStatus As String = "Write"
 
@@ -312,7 +312,7 @@ L0:
             Array.Clear(Footnotes, 0, Footnotes.Length)
 
             ldFileDlg = New OpenFileDialog
-            ldFileDlg.InitialDirectory = "c:\BugWin"
+            ldFileDlg.InitialDirectory = BugWinDir
             ldFileDlg.Filter = "S-bugs Data Files (*.DEX)|*.DEX"
             ldFileDlg.RestoreDirectory = True
             ldDlgResult = ldFileDlg.ShowDialog()
@@ -426,7 +426,7 @@ L0:
         SpRecReader = New StreamReader(DEX_Filename)
         ' The output is named from the DEX name and the symbol, for example "C:\BugWin\WELL12
         ' N.BWD".
-        BW_OutputFile = "C:\BugWin\" & Prefix & " " & DisciplineSymbol & ".BWD"
+        BW_OutputFile = BugWinDir & "\" & Prefix & " " & DisciplineSymbol & ".BWD"
         BWDfileWriter = New StreamWriter(BW_OutputFile)
 
         On Error GoTo L0

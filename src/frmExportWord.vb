@@ -49,7 +49,7 @@ Public Class frmExportWord
 
         objPara.Range.NoProofing = True
 
-        Dim sr As New StreamReader("C:\BugWin\" & Project)
+        Dim sr As New StreamReader(BugWinDir & "\" & Project)
 
         While sr.Peek <> -1
             MyString = sr.ReadLine
@@ -97,7 +97,7 @@ Public Class frmExportWord
 
         sr.Close()
         objDoc.SaveAs(ProjectPrefix & ".doc", True)
-        Label1.Text = ProjectPrefix & ".doc is saved in C:\BugWin"
+        Label1.Text = ProjectPrefix & ".doc is saved in " & BugWinDir
         Exit Sub
 DocHandle:
         MsgBox("Error creating Word Doc." & Err.Number & " - " & Err.Description)

@@ -8,13 +8,13 @@ Public Class frmMiniDicEditBug
         ' Save current MiniDict and MasterDict for backup in case of error
 
 
-        File.Copy("C:\BugWin\" & CurrentMini, "C:\BugWin\CurrentMini.bak", True)
+        File.Copy(BugWinDir & "\" & CurrentMini, BugWinDir & "\CurrentMini.bak", True)
         ' Copy first: opening the writer empties the file, so the .bak holds the only copy of the
         ' old mini dictionary.
-        Dim MiniStreamW As New StreamWriter("C:\BugWin\" & CurrentMini)
+        Dim MiniStreamW As New StreamWriter(BugWinDir & "\" & CurrentMini)
 
         ' Same order for the master: back it up before its writer truncates it.
-        File.Copy("C:\BugWin\" & MasterDict, "C:\BugWin\CurrentMaster.bak", True)
+        File.Copy(BugWinDir & "\" & MasterDict, BugWinDir & "\CurrentMaster.bak", True)
         Dim MastDictStreamW As New StreamWriter(MasterDict)
 
 

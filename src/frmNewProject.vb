@@ -66,7 +66,7 @@ Public Class frmNewProject
             ' Only the BELDEZO branch refuses a name that already exists. The writer below opens in
             ' append mode, so an existing file of this name would get this header added after its
             ' current contents.
-            If (File.Exists("C:\BugWin\" + Project)) Then
+            If (File.Exists(BugWinDir & "\" + Project)) Then
                 MsgBox("Project by this name already exists. Overwriting could result in loss of data. Choose a different Project name.")
                 Exit Sub
             End If
@@ -75,7 +75,7 @@ Public Class frmNewProject
         ' Any failure from here on, such as the folder being missing or the file being locked,
         ' jumps to ProcError. The form then stays open and the project is not added to the main
         ' window's list.
-        newProjectFile = New StreamWriter("C:\BugWin\" & Project, True)
+        newProjectFile = New StreamWriter(BugWinDir & "\" & Project, True)
 
         ' The file version of the running executable is stamped on the first line of the header.
         appVersion = FileVersionInfo.GetVersionInfo(Application.ExecutablePath).FileVersion
@@ -293,7 +293,7 @@ ProcError:   'Procedure Error Branch
         ' twice.
         Dim newFIle As StreamWriter
         If Trim(cmbOffCountry.Text) <> "" Then
-            newFIle = New StreamWriter("C:\BugWin\Country.fil", True)
+            newFIle = New StreamWriter(BugWinDir & "\Country.fil", True)
             newFIle.WriteLine(cmbOffCountry.Text)
             newFIle.Close()
         End If
@@ -302,7 +302,7 @@ ProcError:   'Procedure Error Branch
     Private Sub cmdAddArea_Click(sender As Object, e As EventArgs) Handles cmdAddArea.Click
         Dim newFIle As StreamWriter
         If Trim(cmbArea.Text) <> "" Then
-            newFIle = New StreamWriter("C:\BugWin\Area.fil", True)
+            newFIle = New StreamWriter(BugWinDir & "\Area.fil", True)
             newFIle.WriteLine(cmbArea.Text)
             newFIle.Close()
         End If
@@ -311,7 +311,7 @@ ProcError:   'Procedure Error Branch
     Private Sub cmdAddOperator_Click(sender As Object, e As EventArgs) Handles cmdAddOperator.Click
         Dim newFIle As StreamWriter
         If Trim(cmbOffOperator.Text) <> "" Then
-            newFIle = New StreamWriter("C:\BugWin\Operators.fil", True)
+            newFIle = New StreamWriter(BugWinDir & "\Operators.fil", True)
             newFIle.WriteLine(cmbOffOperator.Text)
             newFIle.Close()
         End If
@@ -323,7 +323,7 @@ ProcError:   'Procedure Error Branch
     Private Sub cmdAddOnCountry_Click(sender As Object, e As EventArgs) Handles cmdAddOnCountry.Click
         Dim newFIle As StreamWriter
         If Trim(cmbOnCountry.Text) <> "" Then
-            newFIle = New StreamWriter("C:\BugWin\Country.fil", True)
+            newFIle = New StreamWriter(BugWinDir & "\Country.fil", True)
             newFIle.WriteLine(cmbOnCountry.Text)
             newFIle.Close()
         End If
@@ -335,7 +335,7 @@ ProcError:   'Procedure Error Branch
     Private Sub cmdOnOperator_Click(sender As Object, e As EventArgs) Handles cmdOnOperator.Click
         Dim newFIle As StreamWriter
         If Trim(cmbOnOperator.Text) <> "" Then
-            newFIle = New StreamWriter("C:\BugWin\Operators.fil", True)
+            newFIle = New StreamWriter(BugWinDir & "\Operators.fil", True)
             newFIle.WriteLine(cmbOnOperator.Text)
             newFIle.Close()
         End If

@@ -22,7 +22,7 @@ Public Class frmNewSample
         ' instead of making the new ID the current sample.
         If chkSplit.Checked = True Then
             ' write to Bugwin.txt file, to be easy to strip out later
-            Dim outfile As New StreamWriter("C:\BugWin\" & Project, True)
+            Dim outfile As New StreamWriter(BugWinDir & "\" & Project, True)
             outfile.WriteLine("@" & txtNewSample.Text & "_coarse")
             outfile.WriteLine("Total Abundance:                            [    0]")
             outfile.WriteLine("...")
@@ -34,7 +34,7 @@ Public Class frmNewSample
 
 
         ' Opening this writer overwrites LastSample.txt, so each exit path below closes it.
-        LastSamplefile = New StreamWriter("C:\BugWin\LastSample.txt")
+        LastSamplefile = New StreamWriter(BugWinDir & "\LastSample.txt")
 
         ' stop timer from saving to Bugwin.txt file until sample data is input
         Form1.Timer1.Enabled = True
@@ -168,7 +168,7 @@ ErrDesc:
         Dim SampleCount As Integer
         Dim LastSamplefile As StreamWriter
 
-        LastSamplefile = New StreamWriter("C:\BugWin\LastSample.txt")
+        LastSamplefile = New StreamWriter(BugWinDir & "\LastSample.txt")
 
         ' stop timer from saving to Bugwin.txt file until sample data is input
         Form1.Timer1.Enabled = True

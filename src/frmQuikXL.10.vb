@@ -35,7 +35,7 @@ Partial Class frmQuikXL
 
         Dim aLine, aTitle As String
 
-        Dim objSR As StreamReader = New StreamReader("C:\BugWin\" & Project)
+        Dim objSR As StreamReader = New StreamReader(BugWinDir & "\" & Project)
 
         Do While objSR.Peek <> -1
             aLine = objSR.ReadLine
@@ -99,7 +99,7 @@ ErrorHandler:
 
         Dim aLine, aTitle As String
 
-        Dim objSR As StreamReader = New StreamReader("C:\BugWin\" & Project)
+        Dim objSR As StreamReader = New StreamReader(BugWinDir & "\" & Project)
 
         Do While objSR.Peek <> -1
             aLine = objSR.ReadLine
@@ -154,7 +154,7 @@ ErrorHandler:
 
         Dim aLine, aTitle As String
 
-        Dim objSR As StreamReader = New StreamReader("C:\BugWin\" & Project)
+        Dim objSR As StreamReader = New StreamReader(BugWinDir & "\" & Project)
 
         Do While objSR.Peek <> -1
             aLine = objSR.ReadLine

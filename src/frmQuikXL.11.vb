@@ -32,7 +32,7 @@ Partial Friend Class frmQuikXL
         Dim FileStmnt, ThisData As String
         Dim Pos As Short
 
-        Dim FileName = "C:\BugWin\" & Project
+        Dim FileName = BugWinDir & "\" & Project
 
         Dim MyFile As StreamReader = New StreamReader(FileName)
 
@@ -88,7 +88,7 @@ ErrorMsg:
         Dim ThisData As Single
         Dim Pos As Short
 
-        Dim FileName = "C:\BugWin\" & Project
+        Dim FileName = BugWinDir & "\" & Project
 
         Dim MyFile As StreamReader = New StreamReader(FileName)
 
@@ -142,7 +142,7 @@ ErrorMsg:
         Dim FileStmnt, ThisData As String
         Dim Pos As Short
 
-        Dim FileName = "C:\BugWin\" & Project
+        Dim FileName = BugWinDir & "\" & Project
 
         Dim MyFile As StreamReader = New StreamReader(FileName)
 

@@ -25,7 +25,7 @@ Partial Class frmQuikXL
         ExRow = ExRow + 1
 
         Dim Txt As String, tPos As Short, Temp As String
-        Dim objSR As New System.IO.StreamReader("C:\BugWin\" & Project)
+        Dim objSR As New System.IO.StreamReader(BugWinDir & "\" & Project)
         Do While objSR.Peek <> -1
             Txt = objSR.ReadLine
             If Microsoft.VisualBasic.Left(Txt, 1) = "@" Then
@@ -76,7 +76,7 @@ ErrorHandler:
         X.Cells(2, CurrentCol).Value = txtCustomField1.Text
 
         Dim Txt As String, tPos As Integer, Title As String
-        Dim objSR As New System.IO.StreamReader("C:\BugWin\" & Project)
+        Dim objSR As New System.IO.StreamReader(BugWinDir & "\" & Project)
         Do While objSR.Peek <> -1
             Txt = objSR.ReadLine
             If Microsoft.VisualBasic.Left(Txt, 1) = "@" Then
@@ -124,7 +124,7 @@ ErrorHandler:
         X.Cells(2, CurrentCol).Value = txtCustomField2.Text
 
         Dim Txt As String, tPos As Integer, Title As String
-        Dim objSR As New System.IO.StreamReader("C:\BugWin\" & Project)
+        Dim objSR As New System.IO.StreamReader(BugWinDir & "\" & Project)
         Do While objSR.Peek <> -1
             Txt = objSR.ReadLine
             If Microsoft.VisualBasic.Left(Txt, 1) = "@" Then

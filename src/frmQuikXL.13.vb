@@ -41,7 +41,7 @@ Partial Friend Class frmQuikXL
         Dim varPosition As String
         Dim varColonPos As Integer
 
-        Dim objReader As New System.IO.StreamReader("C:\BugWin\" & Project)
+        Dim objReader As New System.IO.StreamReader(BugWinDir & "\" & Project)
 
         Do While objReader.Peek <> -1
 
@@ -118,7 +118,7 @@ ErrorExit:
         Dim varPosition As String
         Dim varColonPos As Integer
 
-        Dim objReader As New System.IO.StreamReader("C:\BugWin\" & Project)
+        Dim objReader As New System.IO.StreamReader(BugWinDir & "\" & Project)
 
         Do While objReader.Peek <> -1
 
@@ -180,7 +180,7 @@ ErrorExit:
         Dim varPosition As String
         Dim varColonPos As Integer
 
-        Dim objReader As New System.IO.StreamReader("C:\BugWin\" & Project)
+        Dim objReader As New System.IO.StreamReader(BugWinDir & "\" & Project)
 
         Do While objReader.Peek <> -1
 

@@ -38,7 +38,7 @@ Partial Friend Class frmQuikXL
 		
 		'everything up to here is ok
 		ExRow = ExRow + 1
-		ProjFile = New System.IO.StreamReader("C:\BugWin\" & Project)
+		ProjFile = New System.IO.StreamReader(BugWinDir & "\" & Project)
 		
 		Do While ProjFile.Peek() <> -1
 			InLine = ProjFile.ReadLine()
@@ -104,7 +104,7 @@ ErrorHandler:
 		
 		'everything up to here is ok
 		ExRow = ExRow + 1
-		ProjFile = New System.IO.StreamReader("C:\BugWin\" & Project)
+		ProjFile = New System.IO.StreamReader(BugWinDir & "\" & Project)
 		
 		Do While ProjFile.Peek() <> -1
 			InLine = ProjFile.ReadLine()
@@ -161,7 +161,7 @@ ErrorHandler:
 		
 		'everything up to here is ok
 		ExRow = ExRow + 1
-		ProjFile = New System.IO.StreamReader("C:\BugWin\" & Project)
+		ProjFile = New System.IO.StreamReader(BugWinDir & "\" & Project)
 		
 		Do While ProjFile.Peek() <> -1
 			InLine = ProjFile.ReadLine()

@@ -14,7 +14,7 @@ Partial Friend Class frmQuikXL
         objSSRange = objSS.Range(objSS.Cells(1, 1), objSS.Cells(1, 1))
         objSSRange.columnWidth = 10
 
-        sr = New StreamReader("C:\BugWin\" & Project)
+        sr = New StreamReader(BugWinDir & "\" & Project)
         ' When the type ID box is checked, the header moves down to row 3.
         If chkTypeID.CheckState = CheckState.Checked Then
             ExRow = 3
@@ -63,7 +63,7 @@ Err_Renamed:
         objSSRange = objSS.Range(objSS.Cells(1, 2), objSS.Cells(1, 2))
         objSSRange.columnWidth = 10
 
-        sr = New StreamReader("C:\BugWin\" & Project)
+        sr = New StreamReader(BugWinDir & "\" & Project)
         If chkTypeID.CheckState = CheckState.Checked Then
             ExRow = 3
         Else

@@ -22,15 +22,15 @@ Partial Class frmQuikXL
 
         X.Cells(ExRow, CurrentCol).Value = "Cor/Sec/Int"
         ExRow += 1
-        Dim tr = New System.IO.StreamReader("C:\BugWin\" & Project)
+        Dim tr = New System.IO.StreamReader(BugWinDir & "\" & Project)
         While tr.Peek <> -1
             L = tr.ReadLine
             ' A line starting with @ opens a sample record that runs to the next line starting
             ' with a period. Each record writes one label row, even if none of the keywords
             ' appear.
-            If Left(L, 1) = "@" Then
+            If Strings.Left(L, 1) = "@" Then
                 TempLine = ""
-                Do Until Left(L, 1) = "."
+                Do Until Strings.Left(L, 1) = "."
                     L = tr.ReadLine()
                     ' Keywords match in any case anywhere in the line, and the value is what
                     ' follows the first colon; without a colon the whole trimmed line is used. The
@@ -78,17 +78,17 @@ XLCheckBoxBug:
         ' stays empty, and opening it fails into the handler.
         If rad1stUphole.Checked Then
             CreateReverseSortBWD()
-            TempFile = "C:\BugWin\" & "ReverseSort.tmp"
+            TempFile = BugWinDir & "\" & "ReverseSort.tmp"
         End If
 
         If rad1stDownHole.Checked Then
-            TempFile = "C:\BugWin\" & Project
+            TempFile = BugWinDir & "\" & Project
         End If
         If radABC.Checked Then
-            TempFile = "C:\BugWin\" & Project
+            TempFile = BugWinDir & "\" & Project
         End If
         If radGroupByTypeID.Checked Then
-            TempFile = "C:\BugWin\" & Project
+            TempFile = BugWinDir & "\" & Project
         End If
 
         Dim tr As System.IO.StreamReader
@@ -99,7 +99,7 @@ XLCheckBoxBug:
             If Trim(L) <> "" Then
                 ' Only lines starting with = or - are species lines. The name is the 32 characters
                 ' from column 2.
-                If (Left(L, 1) = "=" Or Left(L, 1) = "-") Then
+                If (Strings.Left(L, 1) = "=" Or Strings.Left(L, 1) = "-") Then
                     TempSpeciesName = Mid(L, 2, 32)
                     ' The type ID comes from columns 52 to 61 and is padded with ten spaces, so
                     ' the Substring below stays in range for a restriction of up to ten digits.
@@ -204,7 +204,7 @@ XLGetSpecBug:
     ''' </summary>
     Public Sub WriteCheckValues()
         On Error GoTo XLWriteCheckboxBug
-        Dim tw = New StreamWriter("C:\BugWin\QuickExcelValues.txt", False)
+        Dim tw = New StreamWriter(BugWinDir & "\QuickExcelValues.txt", False)
         tw.WriteLine(ChkTVD_Samples.Checked)
         tw.WriteLine(chkTaxAbunds.Checked)
         tw.WriteLine(chkCore_Cutting.Checked)
@@ -284,8 +284,8 @@ XLWriteCheckboxBug:
         On Error GoTo XLReadCheckboxBug
         Dim Temp As String
         ' Without a saved file the form keeps its current settings.
-        If Not System.IO.File.Exists("C:\BugWin\QuickExcelValues.txt") Then Exit Sub
-        Dim tr = New System.IO.StreamReader("C:\BugWin\QuickExcelValues.txt")
+        If Not System.IO.File.Exists(BugWinDir & "\QuickExcelValues.txt") Then Exit Sub
+        Dim tr = New System.IO.StreamReader(BugWinDir & "\QuickExcelValues.txt")
         ' The loop only guards against an empty file. It makes one pass and exits after the last
         ' field.
         Do While tr.Peek <> -1

@@ -183,8 +183,8 @@ Partial Class frmQuikXL
         A = ""
 
 
-        Dim OutFile2 As New System.IO.StreamWriter("C:\BugWin\ReverseSort.tmp")
-        Dim FileReader2 = New System.IO.StreamReader("C:\BugWin\" & Project)
+        Dim OutFile2 As New System.IO.StreamWriter(BugWinDir & "\ReverseSort.tmp")
+        Dim FileReader2 = New System.IO.StreamReader(BugWinDir & "\" & Project)
 
 
         W = 0
@@ -214,7 +214,7 @@ Partial Class frmQuikXL
 
         FileReader2.Close()
 
-        Dim FileReader = New System.IO.StreamReader("C:\BugWin\" & Project)
+        Dim FileReader = New System.IO.StreamReader(BugWinDir & "\" & Project)
 
         ' Non-blank header lines are copied up to and including the first line whose characters 2
         ' to 4 are "@@@".

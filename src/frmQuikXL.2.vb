@@ -37,8 +37,8 @@ Partial Friend Class frmQuikXL
         ' step fails.
         X.Application.Visible = True 'Shows Excel on the first sheet
         If chkTaxonPercentages.Checked Then
-            X.Cells(1, 1).Value = "C:\BugWin\" & Project & "  Percentages" 'Project name in the file path followed by 'Percentages' so both files can be loaded
-        Else : X.Cells(1, 1).Value = "C:\BugWin\" & Project 'Name of data source in first cell of spreadsheet
+            X.Cells(1, 1).Value = BugWinDir & "\" & Project & "  Percentages" 'Project name in the file path followed by 'Percentages' so both files can be loaded
+        Else : X.Cells(1, 1).Value = BugWinDir & "\" & Project 'Name of data source in first cell of spreadsheet
         End If
 
         ' The codes are read once per export, so the section writers see them as they stood when

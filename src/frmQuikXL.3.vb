@@ -29,7 +29,7 @@ Partial Friend Class frmQuikXL
 
         Dim R2 As StreamReader
 
-        R2 = New StreamReader("C:\BugWin\" & Project)
+        R2 = New StreamReader(BugWinDir & "\" & Project)
 
         If chkTypeID.CheckState = System.Windows.Forms.CheckState.Checked Then
             ExRow = 4
@@ -99,7 +99,7 @@ Partial Friend Class frmQuikXL
 
         If chkColorGroups.Checked Then 'colored taxagroups
 
-            If Not (File.Exists("C:\BugWin\Type Colors.txt")) Then
+            If Not (File.Exists(BugWinDir & "\Type Colors.txt")) Then
                 MsgBox("You must create the color definition file to highlight taxa.")
             Else
                 ' Only 101 colour lines fit; more than that raises an error and ends the routine
@@ -108,7 +108,7 @@ Partial Friend Class frmQuikXL
                 ReDim ColorTable(100)
 
 
-                    Dim file = System.IO.File.OpenText("C:\BugWin\Type Colors.txt")
+                    Dim file = System.IO.File.OpenText(BugWinDir & "\Type Colors.txt")
                     ColorFile = file.ReadToEnd()
                     file.Close()
 

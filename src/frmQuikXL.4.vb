@@ -26,7 +26,7 @@ Partial Friend Class frmQuikXL
 
         objSSRange = objSS.Range(objSS.Cells(1, 1), objSS.Cells(1, 1))
 
-        fStatNum = New StreamReader("C:\BugWin\" & Project)
+        fStatNum = New StreamReader(BugWinDir & "\" & Project)
 
         If chkTypeID.CheckState = CheckState.Checked Then
             ExRow = 4

@@ -103,7 +103,7 @@ ErrHandler:
         ' Sample values start on the row below the heading.
         ExRow = ExRow + 1
 
-        infile = New StreamReader("C:\BugWin\" & Project)
+        infile = New StreamReader(BugWinDir & "\" & Project)
         While infile.Peek() <> -1    'Read a line from data file
             InString = infile.ReadLine
             If Strings.Left(InString, 1) = "@" Then    'new sample
@@ -128,6 +128,109 @@ ErrHandler:
                     End If
                 End If
                 ' The row advances even when nothing is written, so each sample keeps its own row.
+                ExRow = ExRow + 1
+            End If
+        End While
+        infile.Close()
+        objSSRange = objSS.Range(objSS.Cells(1, CurrentCol), objSS.Cells(1500, CurrentCol))
+        objSSRange.HorizontalAlignment = 3
+        Exit Sub
+ErrHandler:
+        MsgBox(CStr(Err.Number) & " - " & ErrorToString(Err.Number))
+    End Sub
+
+    Private Sub TotAbund()
+        GroupTotal(chkTotAbund.Text)
+    End Sub
+
+    Private Sub TotalPlank()
+        GroupTotal(chkTotalPlank.Text, PlankCod)
+    End Sub
+
+    Private Sub TotalBenth()
+        GroupTotal(chkTotalBenth.Text, CalcBenthCod, ArenBenthCod)
+    End Sub
+
+    Private Sub TotalArenBenth()
+        GroupTotal(chkTotalAren.Text, ArenBenthCod)
+    End Sub
+
+    Private Sub TotalCalcBenth()
+        GroupTotal(chkTotalCalcBenth.Text, CalcBenthCod)
+    End Sub
+
+    Private Sub CustomGroup1()
+        GroupTotal(cboCustomGroup1.Text, Trim(txtCustomGroup1.Text))
+    End Sub
+
+    Private Sub CustomGroup2()
+        GroupTotal(cboCustomGroup2.Text, Trim(txtCustomGroup2.Text))
+    End Sub
+
+    Private Sub CustomGroup3()
+        GroupTotal(cboCustomGroup3.Text, Trim(txtCustomGroup3.Text))
+    End Sub
+
+    Private Sub CustomGroup4()
+        GroupTotal(cboCustomGroup4.Text, Trim(txtCustomGroup4.Text))
+    End Sub
+
+    Private Sub CustomGroup5()
+        GroupTotal(cboCustomGroup5.Text, Trim(txtCustomGroup5.Text))
+    End Sub
+
+    ''' <summary>
+    ''' Like Diversity, takes the next column, heads it and writes one value per sample: the sum of
+    ''' the counts (columns 45-49) of the "=" taxon lines. With codes given, only taxa whose Type ID
+    ''' (from column 53) starts with one of them are summed.
+    ''' </summary>
+    Private Sub GroupTotal(ByVal Heading As String, ByVal ParamArray Codes() As String)
+        On Error GoTo ErrHandler
+
+        Dim InString As String, Total As Long, Code As String
+        Dim infile As StreamReader
+
+        CurrentCol = CurrentCol + 1
+        If chkTypeID.CheckState = System.Windows.Forms.CheckState.Checked Then
+            ExRow = 3
+        Else
+            ExRow = 2
+        End If
+        objSSRange = objSS.Range(objSS.Cells(ExRow, CurrentCol), objSS.Cells(ExRow, CurrentCol))
+        If XL95 = True Then
+            objSSRange.Orientation = 2
+        Else
+            objSSRange.Orientation = 90
+        End If
+        objSSRange.HorizontalAlignment = 3
+        X.Cells(ExRow, CurrentCol).Value = Heading
+        ExRow = ExRow + 1
+
+        infile = New StreamReader(BugWinDir & "\" & Project)
+        While infile.Peek() <> -1
+            InString = infile.ReadLine
+            If Strings.Left(InString, 1) = "@" Then
+                Total = 0
+                Do Until Strings.Left(InString, 1) = "."
+                    InString = infile.ReadLine
+                    If Strings.Left(InString, 1) = "=" Then
+                        If Codes.Length = 0 Then
+                            Total = Total + Val(Mid(InString, 45, 5))
+                        Else
+                            For Each Code In Codes
+                                If Code <> "" And Mid(InString, 53, Len(Code)) = Code Then
+                                    Total = Total + Val(Mid(InString, 45, 5))
+                                    Exit For
+                                End If
+                            Next
+                        End If
+                    End If
+                Loop
+                If (Total = 0) And (chkUseZeroes.CheckState = System.Windows.Forms.CheckState.Checked) Then
+                    X.Cells(ExRow, CurrentCol).Value = 0
+                Else
+                    If Total <> 0 Then X.Cells(ExRow, CurrentCol).Value = Total
+                End If
                 ExRow = ExRow + 1
             End If
         End While

@@ -31,7 +31,7 @@ Partial Class frmQuikXL
         ExRow = ExRow + 1
 
         Dim TheFile As StreamReader
-        TheFile = New StreamReader("C:\BugWin\" & Project)
+        TheFile = New StreamReader(BugWinDir & "\" & Project)
         Dim strData As String
         Dim strBathym As String
         Dim intStr As Integer
@@ -89,7 +89,7 @@ Err_Handler:
         ExRow = ExRow + 1
 
         Dim TheFile As StreamReader
-        TheFile = New StreamReader("C:\BugWin\" & Project)
+        TheFile = New StreamReader(BugWinDir & "\" & Project)
         Dim strData As String
         Dim strFoot As String
 
@@ -135,7 +135,7 @@ Err_Handler:
         ExRow = ExRow + 1
 
         Dim TheFile As StreamReader
-        TheFile = New StreamReader("C:\BugWin\" & Project)
+        TheFile = New StreamReader(BugWinDir & "\" & Project)
         Dim strData As String
         Dim strComment As String
 

@@ -34,7 +34,7 @@ Partial Class frmQuikXL
         Dim filereader As String
 
         'formatted file
-        Dim FILE_NAME1 As String = "C:\BugWin\" & Project
+        Dim FILE_NAME1 As String = BugWinDir & "\" & Project
         Dim objReader As New System.IO.StreamReader(FILE_NAME1)
         Dim SearchCode As String
 
@@ -98,7 +98,7 @@ errhandler:
         Dim filereader As String
 
         'formatted file
-        Dim FILE_NAME1 As String = "C:\BugWin\" & Project
+        Dim FILE_NAME1 As String = BugWinDir & "\" & Project
         Dim objReader As New System.IO.StreamReader(FILE_NAME1)
         Dim SearchCode As String
 

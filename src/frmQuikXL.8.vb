@@ -19,7 +19,7 @@ Partial Friend Class frmQuikXL
         ExRow = ExRow + 1
         Dim word, BugDep As String
         Dim LocFile As StreamReader
-        LocFile = New StreamReader("C:\BugWin\" & Project)
+        LocFile = New StreamReader(BugWinDir & "\" & Project)
         Do While LocFile.Peek <> -1
             word = LocFile.ReadLine
             If Microsoft.VisualBasic.Left(word, 1) = "@" Then
@@ -66,7 +66,7 @@ eh:     MsgBox(Err.Number & " - " & ErrorToString(Err.Number))
 
         Dim word, BugDep As String
         Dim LocFile As StreamReader
-        LocFile = New StreamReader("C:\BugWin\" & Project)
+        LocFile = New StreamReader(BugWinDir & "\" & Project)
         Do While LocFile.Peek <> -1
             word = LocFile.ReadLine
             If Microsoft.VisualBasic.Left(word, 1) = "@" Then

@@ -29,7 +29,7 @@ Partial Friend Class frmQuikXL
         objSSRange.HorizontalAlignment = 3
         X.Cells(Me.ExRow, Me.CurrentCol).Value = Me.chkCore_Cutting.Text
         ExRow = ExRow + 1
-        Dim InFile As New IO.StreamReader("C:\BugWin\" & Project)
+        Dim InFile As New IO.StreamReader(BugWinDir & "\" & Project)
         Dim s As String
 
         While InFile.Peek() <> -1 'mientras no sea el final del archivo
@@ -90,7 +90,7 @@ Err_chkSampleSize_Click:
         objSSRange.HorizontalAlignment = 3
         X.Cells(Me.ExRow, Me.CurrentCol).Value = Me.chkAge.Text
         ExRow = ExRow + 1
-        Dim InFile As New IO.StreamReader("C:\BugWin\" & Project)
+        Dim InFile As New IO.StreamReader(BugWinDir & "\" & Project)
         Dim s, A As String
 
         While InFile.Peek() <> -1 'mientras no sea el final del archivo
@@ -140,7 +140,7 @@ Err_Age:
         objSSRange.HorizontalAlignment = 3
         X.Cells(Me.ExRow, Me.CurrentCol).Value = Me.chkMa.Text
         ExRow = ExRow + 1
-        Dim InFile As New IO.StreamReader("C:\BugWin\" & Project)
+        Dim InFile As New IO.StreamReader(BugWinDir & "\" & Project)
         Dim s, A As String
 
         While InFile.Peek() <> -1 'mientras no sea el final del archivo

@@ -28,9 +28,9 @@ Public Class frmRecoverBakSamps
     ''' </summary>
     Public Sub BackUpOrigBWD()
         Dim backupDirectory As String
-        backupDirectory = "C:\BugWin\"
+        backupDirectory = BugWinDir & "\"
         backupDirectory = backupDirectory & Project
-        Dim filename As String = "C:\BugWin\" & Project & ".bak"
+        Dim filename As String = BugWinDir & "\" & Project & ".bak"
         File.Copy(backupDirectory, filename, True)
     End Sub
 
@@ -74,7 +74,7 @@ HandleErr:
             ' bottom of the file.
             File.AppendAllText(BackupPath & "RecoverSamp.tmp", File.ReadAllText(BackupPath & RecoverSampList(cnt)), System.Text.Encoding.Default) ' adds
         Next
-        FileCopy(BackupPath & "RecoverSamp.tmp", "C:\BugWin\" & Project)
+        FileCopy(BackupPath & "RecoverSamp.tmp", BugWinDir & "\" & Project)
         Exit Sub
 HandleErr:
         MsgBox("Error recovering sample(s). " & Err.Number & " - " & ErrorToString(Err.Number))
@@ -124,7 +124,7 @@ HandleErr:
     Private Sub cmdHelp_Click(sender As Object, e As EventArgs) Handles cmdHelp.Click
         txtViewSample.WordWrap = True
         txtViewSample.Text = ""
-        txtViewSample.Text = "- Backups of each sample are stored in discrete files with .sam extensions. These files are stored at C:\BugWin\[your project]\ " & Environment.NewLine & Environment.NewLine
+        txtViewSample.Text = "- Backups of each sample are stored in discrete files with .sam extensions. These files are stored at " & BugWinDir & "\[your project]\ " & Environment.NewLine & Environment.NewLine
         txtViewSample.Text = txtViewSample.Text & "- When you click the Recover Samples from the menu, a backup of your entire original file is created in that folder with the extension .BKR ." & Environment.NewLine & Environment.NewLine
         txtViewSample.Text = txtViewSample.Text & "- Click the sample that you wish to recover once to view it, click twice to select it for recovery." & Environment.NewLine & Environment.NewLine
         txtViewSample.Text = txtViewSample.Text & "- If the sample you wish to recover still exists in the original file, it is removed." & Environment.NewLine & Environment.NewLine

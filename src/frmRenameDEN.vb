@@ -11,18 +11,18 @@ Public Class frmRenameDEN
             Dim periodLocation As Integer = InStr(CurDen, ".")
             Dim NewBWD As String = CurDen.Substring(0, periodLocation - 1)
             NewBWD = NewBWD & ".BWD"
-            My.Computer.FileSystem.RenameFile("C:\BugWin\" & CurDen, NewBWD)
+            My.Computer.FileSystem.RenameFile(BugWinDir & "\" & CurDen, NewBWD)
         Next
         Me.Hide()
     End Sub
     Public Sub LoadListbox()
         ' The list is cleared once, then .DEN names are added before .DEF names.
-        Dim Files As String() = Directory.GetFiles("c:\BugWin\", "*.DEN")
+        Dim Files As String() = Directory.GetFiles(BugWinDir & "\", "*.DEN")
         listboxAll_DEN_files.Items.Clear()
         For Each sFile In Files
             listboxAll_DEN_files.Items.Add(Path.GetFileName(sFile))
         Next
-        Dim Files2 As String() = Directory.GetFiles("c:\BugWin\", "*.DEF")
+        Dim Files2 As String() = Directory.GetFiles(BugWinDir & "\", "*.DEF")
         For Each sFile2 In Files2
             listboxAll_DEN_files.Items.Add(Path.GetFileName(sFile2))
         Next

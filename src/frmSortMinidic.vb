@@ -11,10 +11,10 @@ Public Class frmSortMinidic
         On Error GoTo LoadGridError
         'Need to increase number of rows in grid to accommodate size of minidic
         dgvMiniDicSortGrid.RowCount = 1000
-        If Not (File.Exists("c:\BugWin\" & CurrentMini)) Then
+        If Not (File.Exists(BugWinDir & "\" & CurrentMini)) Then
             Exit Sub
         End If
-        Dim myFile As New System.IO.StreamReader("c:\BugWin\" & CurrentMini)
+        Dim myFile As New System.IO.StreamReader(BugWinDir & "\" & CurrentMini)
         'While there is something on each line
         NumInMini = 0
         Do While (myFile.Peek = -1) = False
@@ -59,7 +59,7 @@ LoadGridError:
         Dim p1row, p2row As Integer
         On Error GoTo LoadArrayError
         ' The StreamWriter replaces the file's contents, so only what this loop writes survives.
-        Dim myFile As New StreamWriter("C:\BugWin\" & CurrentMini)
+        Dim myFile As New StreamWriter(BugWinDir & "\" & CurrentMini)
         NumInMini = dgvMiniDicSortGrid.RowCount
         ' A row is written only if no later row has the same trimmed name, so the last copy of
         ' each duplicate is kept at its later position. For A, B, A the file gets B, A.

@@ -14,11 +14,11 @@ Public Class frmSortSamples
             ' "Bugs.BKS". A name without "." gives a length of -1 and jumps to ErrHand.
             BackFile = Project.Substring(0, position - 1) & ".BKS"
             lblBackFile.Text = "Data backup file: " & BackFile
-            FileCopy("C:\BugWin\" & Project, "C:\BugWin\" & BackFile)
+            FileCopy(BugWinDir & "\" & Project, BugWinDir & "\" & BackFile)
 
-            Dim SamSort As New IO.StreamWriter("C:\BugWin\samsort.out")
+            Dim SamSort As New IO.StreamWriter(BugWinDir & "\samsort.out")
             Dim Reader As IO.StreamReader
-            Reader = New IO.StreamReader("C:\BugWin\" & Project)
+            Reader = New IO.StreamReader(BugWinDir & "\" & Project)
             Iend = 0
             While Reader.Peek <> -1
                 InputLine = Reader.ReadLine
@@ -46,7 +46,7 @@ Public Class frmSortSamples
             End If
 
             Reader.Close()
-            Reader = New IO.StreamReader("C:\BugWin\" & Project)
+            Reader = New IO.StreamReader(BugWinDir & "\" & Project)
             While Reader.Peek <> -1
                 InputLine = Reader.ReadLine
                 If Trim(InputLine) <> "" Then
@@ -98,7 +98,7 @@ Public Class frmSortSamples
             SamSort.Close()
 
             ' The project is replaced only after the whole sorted copy is closed.
-            FileCopy("C:\BugWin\samsort.out", "C:\BugWin\" & Project)
+            FileCopy(BugWinDir & "\samsort.out", BugWinDir & "\" & Project)
             LoadSampleCombo()
             Beep()
             Exit Sub
@@ -108,7 +108,7 @@ ErrHand:
     End Sub
     Sub LoadSampleCombo()
             Dim SampleTag As String, InputLine As String
-            Dim DataLoader As New System.IO.StreamReader("C:\BugWin\" & Project)
+            Dim DataLoader As New System.IO.StreamReader(BugWinDir & "\" & Project)
 
             'LOAD SAMPLE LIST FROM FILE
             cmbSampleList.Items.Clear()

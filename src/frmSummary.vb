@@ -50,8 +50,8 @@ Public Class frmSummary
         ' example, "Well1.bug" becomes "Well1.sum". A name without a dot gives just "sum".
         Pos = InStr(Project, ".")
         OutputFile = Project.Substring(0, Pos) & "sum"
-        Dim ReaderFile As StreamReader = New StreamReader("C:\BugWin\" & Project)
-        Dim WriterFile As StreamWriter = New StreamWriter("C:\BugWin\" & OutputFile)
+        Dim ReaderFile As StreamReader = New StreamReader(BugWinDir & "\" & Project)
+        Dim WriterFile As StreamWriter = New StreamWriter(BugWinDir & "\" & OutputFile)
         Line = ReaderFile.ReadLine()
         ' Up to 50 header lines are copied trimmed, stopping at a line that starts with " @@". The
         ' first file line is read and dropped.
@@ -339,7 +339,7 @@ Public Class frmSummary
         End If
         ReaderFile.Close()
         WriterFile.Close()
-        System.Diagnostics.Process.Start("notepad.exe", "C:\BugWin\" & OutputFile)
+        System.Diagnostics.Process.Start("notepad.exe", BugWinDir & "\" & OutputFile)
         Exit Sub
 ErrorHandler:
         MsgBox("Error creating Summary. " & Err.Number & " - " & ErrorToString(Err.Number), vbOKOnly)
@@ -362,7 +362,7 @@ ErrorHandler:
     Public Sub WriteSettings()
         Dim SettingsFile As StreamWriter
         On Error GoTo ErrorHandler
-        SettingsFile = New StreamWriter("C:\BugWin\SummarySettings.txt")
+        SettingsFile = New StreamWriter(BugWinDir & "\SummarySettings.txt")
         ' The line order here must match ReadCheckValues exactly. Each value is written as True or
         ' False.
         SettingsFile.WriteLine(chkMa.Checked)
@@ -387,8 +387,8 @@ ErrorHandler:
         Dim readerFile As StreamReader
         Dim inputString As String
         On Error GoTo ErrorHandler
-        If System.IO.File.Exists("C:\BugWin\SummarySettings.txt") = True Then
-            readerFile = New StreamReader("C:\BugWin\SummarySettings.txt")
+        If System.IO.File.Exists(BugWinDir & "\SummarySettings.txt") = True Then
+            readerFile = New StreamReader(BugWinDir & "\SummarySettings.txt")
             ' Each pass reads the twelve lines written by WriteSettings. A normal file takes one
             ' pass.
             Do While (readerFile.Peek() <> -1)

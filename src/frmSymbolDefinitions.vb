@@ -23,7 +23,7 @@ Partial Public Class frmSymbolDefinitions
         ' The second argument opens the file for append, so each save adds ten more lines. The
         ' loaders read every block of ten in turn, so the last block in the file is the one that
         ' remains.
-        w1 = New StreamWriter("C:\BugWin\XLtoBW definitions.txt", True)
+        w1 = New StreamWriter(BugWinDir & "\XLtoBW definitions.txt", True)
         ' This runs before any row is written, so the label changes even if a later write fails.
         XLtoBW.lblUsing.Text = FileToSave
         ' Nothing escapes the commas. A description containing a comma splits into extra fields
@@ -64,7 +64,7 @@ ErrorHandler: 'generic error handler for this subroutine
     ''' </summary>
     Public Sub LoadSymbolsToArray()
         On Error GoTo ErrorHandler
-        FileToOpen = "C:\BugWin 2014\XLtoBW definitions.txt"
+        FileToOpen = BugWinDir & "\XLtoBW definitions.txt"
         Dim InFile As String()
         Dim rs2 As StreamReader
         ' A missing file returns without any message.
@@ -136,7 +136,7 @@ ErrorHandler: 'generic error handler for this subroutine
         On Error GoTo ErrorHandler
         ' Cleared first so that closing after a load asks whether to save.
         DefinitionsAreSaved = False
-        FileToOpen = "C:\BugWin 2014\XLtoBW definitions.txt"
+        FileToOpen = BugWinDir & "\XLtoBW definitions.txt"
         Dim InFile As String()
         Dim rs2 As StreamReader
         If System.IO.File.Exists(FileToOpen) Then

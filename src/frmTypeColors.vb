@@ -11,8 +11,8 @@ Public Class frmTypeColors
         dgvTypeColors.RowCount = 50
 
         ' Only the first 50 lines of the file fit, because the grid holds a fixed 50 rows.
-        If File.Exists("C:\BugWin\Type Colors.txt") Then
-            Dim fs As StreamReader = File.OpenText("C:\BugWin\Type Colors.txt")
+        If File.Exists(BugWinDir & "\Type Colors.txt") Then
+            Dim fs As StreamReader = File.OpenText(BugWinDir & "\Type Colors.txt")
             sLineIn = fs.ReadToEnd
             fs.Close()
             Dim arrLine As String() = Split(sLineIn, vbCrLf)
@@ -33,7 +33,7 @@ Public Class frmTypeColors
     End Sub
 
     Private Sub cmdSave_Click(sender As Object, e As EventArgs) Handles cmdSave.Click
-        Dim fs As New StreamWriter("C:\BugWin\Type Colors.txt")
+        Dim fs As New StreamWriter(BugWinDir & "\Type Colors.txt")
         Dim rowCounter As Integer
 
         With dgvTypeColors
@@ -54,7 +54,7 @@ Public Class frmTypeColors
     End Sub
 
     Private Sub cmdLoadFromMaster_Click(sender As Object, e As EventArgs) Handles cmdLoadFromMaster.Click
-        Dim fs As StreamReader = New StreamReader("C:\BugWin\" & MasterDict)
+        Dim fs As StreamReader = New StreamReader(BugWinDir & "\" & MasterDict)
         Dim sLineIn As String
         Dim sTempID As String
         Dim TypeID(100) As String

@@ -91,7 +91,7 @@ Public Class frmXL_Summary
         Excel.Cells(1, 1).Value = strItem & " Summary"
         Excel.Cells(2, 1).Value = TxtSubHeader.Text
 
-        Dim WELL As StreamReader = New StreamReader("C:\BugWin\" & Project)
+        Dim WELL As StreamReader = New StreamReader(BugWinDir & "\" & Project)
         Well_Info = 0
 
         strCheck = ""
@@ -370,8 +370,8 @@ L17:
         k = 0
         ' The file lists "[Well Info]" items, a blank line, "[Well Data]" items, a blank line,
         ' then "[Subheader]" with its text and colour name, as SaveSettings writes it.
-        If File.Exists("C:\BugWin\XL_Summary.fil") Then
-            Dim EST As StreamReader = New StreamReader("C:\BugWin\XL_Summary.fil")
+        If File.Exists(BugWinDir & "\XL_Summary.fil") Then
+            Dim EST As StreamReader = New StreamReader(BugWinDir & "\XL_Summary.fil")
             str_import = EST.ReadLine
             If Trim(str_import) = "" Then
                 EST.Close()
@@ -591,7 +591,7 @@ EXIT_FOR:
     Private Sub SaveSettings()
         Dim k As Integer
         Dim ATest As StreamWriter
-        ATest = New StreamWriter("C:\BugWin\XL_Summary.fil")
+        ATest = New StreamWriter(BugWinDir & "\XL_Summary.fil")
         ATest.WriteLine("[Well Info]")
         For k = 0 To 25 - 1
             If Trim(dgvWell_Info.Rows(k).Cells(1).Value) = "" Then Exit For

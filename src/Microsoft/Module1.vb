@@ -1,13 +1,3 @@
-Namespace Microsoft
-''' <summary>
-''' Inside namespace BugWin_2020, Microsoft.Office or Microsoft.VisualBasic binds to these empty
-''' classes first, not to the framework namespaces; write Global.Microsoft to reach those.
-''' </summary>
-Class Office
-End Class
-Class VisualBasic
-End Class
-End Namespace
 ''' <summary>
 ''' Module members are shared by the whole process, so every form reads and writes the same single
 ''' copy.
@@ -27,6 +17,8 @@ Module Module1
     End Structure
 
     Public LogFileString As String
+    ' The data folder: BUGWIN_DIR when it is set, else C:\BugWin.
+    Public BugWinDir As String = If(Environment.GetEnvironmentVariable("BUGWIN_DIR"), "C:\BugWin")
     ''' <summary>
     ''' VB array bounds are inclusive: 800 gives 801 slots, indices 0 to 800. The other fixed arrays
     ''' here follow the same rule.
@@ -181,5 +173,13 @@ Module Module1
 
     Public AbbrevArray(5000) As String
 
+
+    ''' <summary>
+    ''' Directory.GetFiles with the pattern's letter case ignored, as Windows lists files, so that
+    ''' "*.bwd" also finds "X.BWD".
+    ''' </summary>
+    Public Function GetFilesAnyCase(ByVal Folder As String, ByVal Pattern As String) As String()
+        Return IO.Directory.GetFiles(Folder).Where(Function(F) LCase(IO.Path.GetFileName(F)) Like LCase(Pattern)).ToArray()
+    End Function
 
 End Module
