@@ -98,8 +98,8 @@ Friend Module Ui
         Return Folder
     End Function
 
-    ''' <summary>Starts the program on the folder: shows the main window as the program does.</summary>
-    Public Function Start(ByVal Folder As String) As Form1
+    ''' <summary>Starts the program on the new data folder: shows the main window as the program does.</summary>
+    Public Function Start() As Form1
         Dim Main As Form1 = Nothing
         Run(Sub()
                 Main = BugWin_2020.My.MyProject.Forms.Form1
