@@ -90,6 +90,7 @@ ErrorHandler:
     End Sub
 
     Private Sub mnuCloseSample_Click(sender As Object, e As EventArgs) Handles mnuCloseSample.Click
+        SaveAndQuitSampleMode = True
         ' The cancel flag is reset before FinalSampleView so an earlier cancel cannot block this
         ' close.
         If ShowFinalSampleView = True Then

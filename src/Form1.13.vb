@@ -81,6 +81,7 @@ Partial Public Class Form1
         frmBiostratComments.ShowDialog()
     End Sub
     Private Sub butSaveCurrentSample_Click(sender As System.Object, e As System.EventArgs) Handles butSaveCurrentSample.Click
+        SaveAndQuitSampleMode = True
         If ShowFinalSampleView Then
             ' FinalSampleView can set this flag, so it is reset first so that only this call's
             ' answer decides the save.

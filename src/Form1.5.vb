@@ -104,7 +104,7 @@ Partial Public Class Form1
         Next CountMe
         For CountMe = 0 To 19
             If Trim(SignifReocc(CountMe)) <> "" Then frmFinalSampleView.txtFinalSampleView.Text = _
-           frmFinalSampleView.txtFinalSampleView.Text & "Important First Occurrence: " & ImpFirstOcc(CountMe) & vbNewLine
+           frmFinalSampleView.txtFinalSampleView.Text & "Significant Reoccurrence: " & SignifReocc(CountMe) & vbNewLine
         Next CountMe
         If Trim(Zone) <> "" Then frmFinalSampleView.txtFinalSampleView.Text = _
         frmFinalSampleView.txtFinalSampleView.Text & "Zone: " & Trim(Zone) & vbNewLine
@@ -177,7 +177,7 @@ Partial Public Class Form1
             frmFinalSampleView.txtFinalSampleView.Text = frmFinalSampleView.txtFinalSampleView.Text & "Time: " & MinuteCount & ":" & SecondCount & vbNewLine
         End If
         frmFinalSampleView.txtFinalSampleView.Text = frmFinalSampleView.txtFinalSampleView.Text & "..." & vbNewLine
-        frmFinalSampleView.Show()
+        frmFinalSampleView.ShowDialog()
         Exit Sub
 Errhand:
         MsgBox("Error viewing sample before closing. " & Err.Number & " - " & ErrorToString(Err.Number))
@@ -209,12 +209,12 @@ Errhand:
         SavePreExistingSample = False
     End Sub
     ''' <summary>
-    ''' Overwrites EditSamp.tmp with every project line before the header of the current sample. The
+    ''' Overwrites editsamp.tmp with every project line before the header of the current sample. The
     ''' header line itself is not copied, and if no header matches, the whole file is copied.
     ''' </summary>
     Sub CreateEditSampTmp()
         Dim ReadMe As System.IO.StreamReader = New StreamReader(BugWinDir & "\" & Project)
-        Dim WriteMe As IO.StreamWriter = New StreamWriter(BugWinDir & "\EditSamp.tmp")
+        Dim WriteMe As IO.StreamWriter = New StreamWriter(BugWinDir & "\editsamp.tmp")
         Dim TesterString As String
         On Error GoTo Errorhandler
         Do While ReadMe.Peek() <> -1

@@ -185,6 +185,11 @@ Partial Public Class Form1
             End If
         Next i
         Me.statlblTotAbund.Text = "Total: " & Str(TotalInSamp)
+        ' The set total beeps once per sample, when the count first reaches it.
+        If BeepTotAbund > 0 And TotalInSamp >= BeepTotAbund And Not HasBeepedForTotal Then
+            Beep()
+            HasBeepedForTotal = True
+        End If
         Exit Sub
 ErrorHandler:
         MsgBox("Error updating Current Sample Grid. " & Err.Number & " - " & Err.Description)
@@ -196,7 +201,7 @@ ErrorHandler:
         ' Each list skips blank lines and selects its last entry, so each file needs at least one
         ' non-blank line.
         If File.Exists(BugWinDir & "\Country.fil") Then
-            Dim FReader As New StreamReader(BugWinDir & "\country.fil")
+            Dim FReader As New StreamReader(BugWinDir & "\Country.fil")
             While FReader.Peek <> -1
                 Dummy = FReader.ReadLine()
                 If Trim(Dummy) <> "" Then frmNewProject.cmbOffCountry.Items.Add(Dummy)
@@ -234,8 +239,8 @@ ErrorHandler:
         End If
 
         frmNewProject.cmbOnCountry.Items.Clear() 'populate onsite on country
-        If File.Exists(BugWinDir & "\country.fil") Then
-            Dim FReader As New StreamReader(BugWinDir & "\country.fil")
+        If File.Exists(BugWinDir & "\Country.fil") Then
+            Dim FReader As New StreamReader(BugWinDir & "\Country.fil")
 
 
             While FReader.Peek <> -1

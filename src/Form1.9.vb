@@ -153,10 +153,12 @@ Processline:
                         ElseIf UCase(InputLine.Substring(0, 12)) = "SAMPLE TYPE:" Then
                             SearchLoc = InStr(InputLine, ":")
                             cboSampleType2.Text = Mid(InputLine, SearchLoc + 1)
+                            SampType = Trim(Mid(InputLine, SearchLoc + 1))
                             frmNewSample.cboSampleTypes.Text = Mid(InputLine, SearchLoc + 1)
                         ElseIf UCase(InputLine.Substring(0, 12)) = "SAMPLE SIZE:" Then
                             SearchLoc = InStr(InputLine, ":")
                             cboSampleSize2.Text = Mid(InputLine, SearchLoc + 1)
+                            SampSize = Trim(Mid(InputLine, SearchLoc + 1))
                             frmNewSample.cboSampleSize.Text = Mid(InputLine, SearchLoc + 1)
 
                         ElseIf UCase(InputLine.Substring(0, 20)) = "SAMPLE PRESERVATION:" Then
@@ -166,6 +168,7 @@ Processline:
                         ElseIf UCase(InputLine.Substring(0, 13)) = "SCALE FACTOR:" Then
                             SearchLoc = InStr(InputLine, ":")
                             frmSampAttribs.txtScaleFactor.Text = Mid(InputLine, SearchLoc + 1)
+                            ScaleFactor = Trim(Mid(InputLine, SearchLoc + 1))
 
                         ElseIf InputLine.Substring(0, 1) = "*" Then
                             ' FootnoteRow counts from 0, so this assumes dgvFootnotes has no rows

@@ -51,6 +51,8 @@ Public Class frmSetup
             .radSampType5.Text = txtSampleType5.Text
         End With
 
+        SampleTypeArray = {txtSampleType0.Text, txtSampleType1.Text, txtSampleType2.Text, txtSampleType3.Text, txtSampleType4.Text, txtSampleType5.Text}
+
         'Set sample size values
         With frmNewSample
             .cboSampleSize.Items.Add(txtSampSize0.Text)
@@ -82,6 +84,8 @@ Public Class frmSetup
             .radSampSize4.Text = txtSampSize4.Text
             .radSampSize5.Text = txtSampSize5.Text
         End With
+
+        SampleSizeArray = {txtSampSize0.Text, txtSampSize1.Text, txtSampSize2.Text, txtSampSize3.Text, txtSampSize4.Text, txtSampSize5.Text}
 
         'Set sample preservation values
         With Form1

@@ -54,20 +54,36 @@ Friend Module Ui
     Private Sub Answer(ByVal Sender As Object, ByVal E As EventArgs)
         For Each Open As Form In Application.OpenForms.Cast(Of Form).ToList()
             If Not Open.Visible Then Continue For
-            If Open.GetType.Name = "MessageBoxForm" Then
-                Dim Text = Open.GetType.GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
-                Messages.Add(CStr(Text?.GetValue(Open)))
-                Open.Close()
-                Continue For
-            End If
             Dim Match As KeyValuePair(Of String, Action(Of Form)) = Nothing
             SyncLock Pending
-                Match = Pending.FirstOrDefault(Function(P) P.Key = Open.Name)
+                Match = Pending.FirstOrDefault(Function(P) P.Key = Open.Name Or P.Key = Open.GetType.Name)
                 If Match.Key IsNot Nothing Then Pending.Remove(Match)
             End SyncLock
-            If Match.Key IsNot Nothing Then Match.Value.Invoke(Open)
+            If Open.GetType.Name = "MessageBoxForm" Then
+                Messages.Add(CStr(Open.GetType.GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(Open)))
+                If Match.Key Is Nothing Then Open.Close()
+            End If
+            ' Posted, not run here, so that a dialog the answer opens is answered in its turn.
+            If Match.Key IsNot Nothing Then Host.BeginInvoke(Match.Value, Open)
         Next
     End Sub
+
+    ''' <summary>The next message box is answered with the button of that text (its text is still kept in Messages).</summary>
+    Public Sub AnswerMessage(ByVal ButtonText As String)
+        WhenShown("MessageBoxForm", Sub(F) Buttons(F).First(Function(B) B.Text.Replace("&", "") = ButtonText).PerformClick())
+    End Sub
+
+    ''' <summary>The next file dialog gets the file name typed in and its Open or Save button pressed.</summary>
+    Public Sub AnswerFileDialog(ByVal FileName As String)
+        WhenShown("DialogForm", Sub(F)
+                                    F.Controls.OfType(Of ComboBox).First(Function(C) C.GetType Is GetType(ComboBox) And C.DropDownStyle = ComboBoxStyle.DropDown).Text = FileName
+                                    Buttons(F).First(Function(B) B.Text = "Open" Or B.Text = "Save").PerformClick()
+                                End Sub)
+    End Sub
+
+    Private Function Buttons(ByVal F As Form) As IEnumerable(Of Button)
+        Return F.Controls.OfType(Of Button)()
+    End Function
 
     ''' <summary>
     ''' A new data folder holding the support files that the program copies there on its first
@@ -82,21 +98,33 @@ Friend Module Ui
                 File.Copy(Support, Path.Combine(Folder, Path.GetFileName(Support)))
             Next
         End If
+        Restart(Folder)
+        Return Folder
+    End Function
+
+    ''' <summary>Ends the program (its forms disposed, its shared state as at a new start) so that the next Start finds the folder as it was left.</summary>
+    Public Sub Restart(Optional ByVal Folder As String = Nothing)
         Run(Sub()
                 For Each P In GetType(BugWin_2020.My.MyProject.MyForms).GetProperties()
                     If P.CanWrite Then P.SetValue(BugWin_2020.My.MyProject.Forms, Nothing)
                 Next
+                Folder = If(Folder, Module1.BugWinDir)
+                For Each Field In GetType(Module1).GetFields()
+                    Dim Value = Field.GetValue(Nothing)
+                    If TypeOf Value Is Array Then
+                        Value = Array.CreateInstance(Field.FieldType.GetElementType(), Enumerable.Range(0, CType(Value, Array).Rank).Select(Function(D) CType(Value, Array).GetLength(D)).ToArray())
+                    Else
+                        Value = Nothing
+                    End If
+                    Field.SetValue(Nothing, Value)
+                Next
                 Module1.BugWinDir = Folder
-                Module1.Project = ""
-                Module1.SampleID = ""
-                Module1.ClientType = ""
             End Sub)
         Messages.Clear()
         SyncLock Pending
             Pending.Clear()
         End SyncLock
-        Return Folder
-    End Function
+    End Sub
 
     ''' <summary>Starts the program on the new data folder: shows the main window as the program does.</summary>
     Public Function Start() As Form1
@@ -107,4 +135,34 @@ Friend Module Ui
             End Sub)
         Return Main
     End Function
+
+    ''' <summary>Raises a control's or menu item's event as the user's action does, through its protected On... method.</summary>
+    Public Sub Raise(ByVal Target As Object, ByVal EventName As String, ByVal Args As EventArgs)
+        Dim T As Type = Target.GetType()
+        Dim M As Reflection.MethodInfo = Nothing
+        Do Until M IsNot Nothing Or T Is Nothing
+            M = T.GetMethod("On" & EventName, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance Or Reflection.BindingFlags.DeclaredOnly)
+            T = T.BaseType
+        Loop
+        M.Invoke(Target, {Args})
+    End Sub
+
+    ''' <summary>A left click on a grid cell: the cell becomes current, then the grid's MouseClick is raised.</summary>
+    Public Sub ClickCell(ByVal Grid As DataGridView, ByVal Row As Integer, ByVal Col As Integer, Optional ByVal Button As MouseButtons = MouseButtons.Left)
+        Grid.CurrentCell = Grid.Rows(Row).Cells(Col)
+        Raise(Grid, "MouseClick", New MouseEventArgs(Button, 1, 5, 5, 0))
+    End Sub
+
+    ''' <summary>The lines of a file in the data folder.</summary>
+    Public Function Lines(ByVal Name As String) As String()
+        Return File.ReadAllLines(Path.Combine(Module1.BugWinDir, Name))
+    End Function
+
+    ''' <summary>Waits, letting the UI thread work, until the condition holds (at most 20 s).</summary>
+    Public Sub WaitFor(ByVal Condition As Func(Of Boolean))
+        Dim Waited = Stopwatch.StartNew()
+        Do Until Condition() Or Waited.Elapsed.TotalSeconds > 20
+            Threading.Thread.Sleep(100)
+        Loop
+    End Sub
 End Module
