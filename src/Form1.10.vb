@@ -42,7 +42,7 @@ ErrorHandler:
         On Error GoTo ErrorHandler
 
         fileDialog.InitialDirectory = BugWinDir
-        fileDialog.Filter = "BugWin Data Files (*.BWD)|*.BWD"
+        fileDialog.Filter = "BugWin Data Files (*.BWD)|*.BWD;*.bwd"
         fileDialog.RestoreDirectory = True
 
         If fileDialog.ShowDialog() = DialogResult.OK Then
@@ -172,7 +172,7 @@ ErrorHandler:
             ' it.
             System.Diagnostics.Process.Start(BugWinDir & "\" + CSVName)
         Else
-            System.Diagnostics.Process.Start("notepad.exe", BugWinDir & "\" + CSVName)
+            System.Diagnostics.Process.Start("notepad.exe", """" & BugWinDir & "\" + CSVName & """")
         End If
 
         Exit Sub
@@ -181,11 +181,11 @@ ErrorHandler:
     End Sub
 
     Private Sub mnuViewEditCurrrentMiniDic_Click(sender As Object, e As EventArgs) Handles mnuViewEditCurrrentMiniDic.Click
-        System.Diagnostics.Process.Start("notepad.exe", BugWinDir & "\" + CurrentMini)
+        System.Diagnostics.Process.Start("notepad.exe", """" & BugWinDir & "\" + CurrentMini & """")
     End Sub
 
     Private Sub OpenDataFileInWordPadToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles OpenDataFileInWordPadToolStripMenuItem.Click
-        System.Diagnostics.Process.Start("notepad.exe", BugWinDir & "\" + Project)
+        System.Diagnostics.Process.Start("notepad.exe", """" & BugWinDir & "\" + Project & """")
     End Sub
 
     Private Sub SelectMasterDictionaryToolStripMenuItem_Click_1(sender As Object, e As EventArgs) Handles SelectMasterDictionaryToolStripMenuItem.Click

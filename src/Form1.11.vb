@@ -80,7 +80,7 @@ ErrHandle:
     Private Sub mnuMasterDictViewEdit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuMasterDictViewEdit.Click
         ' The path is wrapped in quotes so that a name with spaces reaches the editor as one
         ' argument.
-        Process.Start("notepad.exe", """" & Project & """")
+        Process.Start("notepad.exe", """" & BugWinDir & "\" & MasterDict & """")
     End Sub
 
     Private Sub SetupToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SetupToolStripMenuItem.Click
@@ -317,11 +317,10 @@ ErrHandle:
                     ' The colour name is stored as the cell text, so it is what gets saved with
                     ' the dictionary.
                     DataGridMastDict.Rows(I).Cells(3).Value = SelectedColorText
-                    Exit Sub
+                    Exit For
                 End If
             Next
-            'If it gets here the abbrev is not in the master dictionary, and we need to apply all changes, or
-            'else the mini dictionary color change will be lost.
+            'Apply all changes, or else the mini dictionary color change will be lost.
             ApplyMastDictChanges()
         End If
     End Sub
@@ -470,11 +469,10 @@ ErrHandle:
                     ' The colour name is stored as text so the text colour is saved with the
                     ' dictionary.
                     DataGridMastDict.Rows(I).Cells(4).Value = SelectedColorText
-                    Exit Sub
+                    Exit For
                 End If
             Next
-            'If it gets here the abbrev is not in the master dictionary, and we need to apply all changes, or
-            'else the mini dictionary color change will be lost.
+            'Apply all changes, or else the mini dictionary color change will be lost.
             ApplyMastDictChanges()
         End If
     End Sub

@@ -308,7 +308,7 @@ DontWantAnError:
 
         On Error GoTo MiniDictError
         openFileDialog1.InitialDirectory = BugWinDir
-        openFileDialog1.Filter = "BugWin Mini Dic (*.DIC)|*.DIC"
+        openFileDialog1.Filter = "BugWin Mini Dic (*.DIC)|*.DIC;*.dic"
         openFileDialog1.RestoreDirectory = True
         If openFileDialog1.ShowDialog() = System.Windows.Forms.DialogResult.OK Then
             thePath = openFileDialog1.FileName

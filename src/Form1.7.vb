@@ -17,7 +17,7 @@ Partial Public Class Form1
 
         NumTaxAbundDefs = 0 'The number of standard or user-defined Rel. Abund assignments... would includes AC, A, etc.
 
-        ' This flag is cleared only when the whole file has been read without error.
+        ' This flag is cleared once the whole file has been read without error, or found missing.
         In_LoadDefaults = True
 
         If System.IO.File.Exists(BugWinDir & "\default.fil") = True Then 'if default is missing from C:\BugWin, the manage via the startup message....
@@ -729,6 +729,7 @@ Partial Public Class Form1
             frmSetup.Text = "BugWin 2016 Setup"
 
             frmSetup.ShowDialog()
+            In_LoadDefaults = False
             Exit Sub
 
         End If

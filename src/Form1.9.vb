@@ -423,18 +423,18 @@ ErrorHandler:
     Private Sub ViewEditMasterDictToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles ViewEditMasterDictToolStripMenuItem.Click
         ' Notepad runs on its own and this handler returns at once. Edits are seen only when the
         ' code next reads the file.
-        Process.Start("notepad.exe", BugWinDir & "\" & MasterDict)
+        Process.Start("notepad.exe", """" & BugWinDir & "\" & MasterDict & """")
     End Sub
 
     Private Sub toolbutViewEditDataFile_Click(sender As Object, e As EventArgs) Handles toolbutViewEditDataFile.Click
         ' OpenExistingSample, GetSpecs and GetMatrix reopen this file on every call, so saved
         ' edits appear on their next run.
         Dim tempString As String = BugWinDir & "\" & Project
-        Process.Start("notepad.exe", tempString)
+        Process.Start("notepad.exe", """" & tempString & """")
     End Sub
 
     Private Sub toolbutViewEditMiniDic_Click(sender As Object, e As EventArgs) Handles toolbutViewEditMiniDic.Click
-        Process.Start("notepad.exe", BugWinDir & "\" & CurrentMini)
+        Process.Start("notepad.exe", """" & BugWinDir & "\" & CurrentMini & """")
     End Sub
 
     Private Sub cboMiniDicts_MouseDown(sender As Object, e As MouseEventArgs) Handles cboMiniDicts.MouseDown

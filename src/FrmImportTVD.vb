@@ -149,7 +149,7 @@ Err1:
     Private Sub CmdViewTVDFile_Click(sender As System.Object, e As System.EventArgs) Handles CmdViewTVDFile.Click
         On Error GoTo Err1
         TVDFile = txtTVDFile.Text
-        System.Diagnostics.Process.Start("notepad.exe", TVDFile)
+        System.Diagnostics.Process.Start("notepad.exe", """" & TVDFile & """")
         Exit Sub
 Err1:
         FileClose()

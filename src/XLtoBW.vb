@@ -427,8 +427,7 @@ Errhand:
         On Error GoTo Errhand
 
         ' After a conversion Project is a bare file name, so the path is rebuilt under C:\BugWin.
-        Call Process.Start("notepad.exe", BugWinDir & "\" & Project)
-
+        Call Process.Start("notepad.exe", """" & BugWinDir & "\" & Project & """")
         Exit Sub
 
 Errhand:

@@ -158,7 +158,7 @@ L3:
             LongShortFileName = BugWinDir & "\Paly Long_Short Names.txt"
         End If
 
-        Process.Start("notepad.exe", LongShortFileName)
+        Process.Start("notepad.exe", """" & LongShortFileName & """")
     End Sub
 
     Private Sub radNanno_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles radNanno.CheckedChanged
@@ -592,7 +592,7 @@ L0:
         SpRecReader.Close()
         BWDfileWriter.Close()
         lblStatus.Text = "Finished"
-        Process.Start("notepad.exe", BW_OutputFile)
+        Process.Start("notepad.exe", """" & BW_OutputFile & """")
         Exit Sub
 
 L0:
@@ -655,11 +655,11 @@ L0:
     End Sub
 
     Private Sub cmdViewBW_Outfile_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdViewBW_Outfile.Click
-        Process.Start("notepad.exe", BW_OutputFile)
+        Process.Start("notepad.exe", """" & BW_OutputFile & """")
     End Sub
 
     Private Sub cmdViewDex_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdViewDex.Click
-        Process.Start("notepad.exe", DEX_Filename)
+        Process.Start("notepad.exe", """" & DEX_Filename & """")
     End Sub
 
 End Class

@@ -15,7 +15,7 @@ Public Class frmMiniDicEditBug
 
         ' Same order for the master: back it up before its writer truncates it.
         File.Copy(BugWinDir & "\" & MasterDict, BugWinDir & "\CurrentMaster.bak", True)
-        Dim MastDictStreamW As New StreamWriter(MasterDict)
+        Dim MastDictStreamW As New StreamWriter(BugWinDir & "\" & MasterDict)
 
 
         ' Get the rest of the data, first the new name record

@@ -339,7 +339,7 @@ Public Class frmSummary
         End If
         ReaderFile.Close()
         WriterFile.Close()
-        System.Diagnostics.Process.Start("notepad.exe", BugWinDir & "\" & OutputFile)
+        System.Diagnostics.Process.Start("notepad.exe", """" & BugWinDir & "\" & OutputFile & """")
         Exit Sub
 ErrorHandler:
         MsgBox("Error creating Summary. " & Err.Number & " - " & ErrorToString(Err.Number), vbOKOnly)

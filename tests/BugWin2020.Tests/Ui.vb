@@ -13,6 +13,8 @@ Friend Module Ui
     Public ReadOnly Messages As New List(Of String)
 
     Private Sub StartHost()
+        ' The program's Notepad is the stand-in, found on PATH as the start command puts it there.
+        Environment.SetEnvironmentVariable("PATH", Path.GetFullPath(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "../../../../../stubs/bin")) & ":" & Environment.GetEnvironmentVariable("PATH"))
         Dim Ready As New ManualResetEvent(False)
         Dim T As New Thread(
             Sub()
@@ -30,17 +32,29 @@ Friend Module Ui
         Ready.WaitOne()
     End Sub
 
-    ''' <summary>Runs the action on the UI thread and waits for it.</summary>
+    ''' <summary>
+    ''' Runs the action on the UI thread and waits for it. An action still running after a minute
+    ''' fails the test, naming the windows open, which are then closed.
+    ''' </summary>
     Public Sub Run(ByVal Action As Action)
         If Host Is Nothing Then StartHost()
         Dim Failure As Exception = Nothing
-        Host.Invoke(Sub()
-                        Try
-                            Action()
-                        Catch Ex As Exception
-                            Failure = Ex
-                        End Try
-                    End Sub)
+        Dim Done = Host.BeginInvoke(Sub()
+                                        Try
+                                            Action()
+                                        Catch Ex As Exception
+                                            Failure = Ex
+                                        End Try
+                                    End Sub)
+        If Not Done.AsyncWaitHandle.WaitOne(60000) Then
+            Dim Open As String = ""
+            Host.Invoke(Sub()
+                            Dim Shown = Application.OpenForms.Cast(Of Form).Where(Function(F) F.Visible And Not TypeOf F Is Form1).ToList()
+                            Open = String.Join(", ", Shown.Select(Function(F) F.Name & " " & F.GetType.Name & " '" & F.Text & "'")) & " " & String.Join(" | ", Messages)
+                            Shown.ForEach(Sub(F) F.Close())
+                        End Sub)
+            Throw New TimeoutException("Still running with " & Open)
+        End If
         If Failure IsNot Nothing Then Throw New Exception(Failure.Message, Failure)
     End Sub
 
@@ -64,7 +78,13 @@ Friend Module Ui
                 If Match.Key Is Nothing Then Open.Close()
             End If
             ' Posted, not run here, so that a dialog the answer opens is answered in its turn.
-            If Match.Key IsNot Nothing Then Host.BeginInvoke(Match.Value, Open)
+            If Match.Key IsNot Nothing Then Host.BeginInvoke(Sub()
+                                                                 Try
+                                                                     Match.Value.Invoke(Open)
+                                                                 Catch Ex As Exception
+                                                                     Messages.Add(Ex.ToString())
+                                                                 End Try
+                                                             End Sub)
         Next
     End Sub
 
@@ -165,4 +185,29 @@ Friend Module Ui
             Threading.Thread.Sleep(100)
         Loop
     End Sub
+
+    ''' <summary>
+    ''' The file that the Notepad stand-in was started with, once one is running; the stand-in is
+    ''' then closed. Its command line is read from /proc.
+    ''' </summary>
+    Public Function NotepadFile() As String
+        Dim Found As String = Nothing
+        WaitFor(Function()
+                    For Each Proc In Directory.GetDirectories("/proc").Where(Function(D) Path.GetFileName(D).All(AddressOf Char.IsDigit))
+                        Dim Args As String()
+                        Try
+                            Args = File.ReadAllText(Path.Combine(Proc, "cmdline")).Split(ChrW(0))
+                        Catch
+                            Continue For
+                        End Try
+                        If Args.Length > 2 AndAlso Args(1).EndsWith("NotepadStandIn.exe") Then
+                            Found = String.Join(" ", Args.Skip(2)).Trim()
+                            Process.GetProcessById(CInt(Path.GetFileName(Proc))).Kill()
+                            Return True
+                        End If
+                    Next
+                    Return False
+                End Function)
+        Return Found
+    End Function
 End Module
