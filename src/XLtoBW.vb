@@ -58,7 +58,7 @@ Partial Public Class XLtoBW
 
         Dim OpenFileDialog1 As OpenFileDialog = New OpenFileDialog()
         OpenFileDialog1.InitialDirectory = BugWinDir
-        OpenFileDialog1.Filter = "Excel Files (*.xls)|*.xls|Excel Files (*.xlsx)|*.xlsx"
+        OpenFileDialog1.Filter = "Excel Files (*.xls)|*.xls;*.XLS|Excel Files (*.xlsx)|*.xlsx;*.XLSX"
         ' Index 2 makes .xlsx the default filter.
         OpenFileDialog1.FilterIndex = 2
         OpenFileDialog1.ShowDialog()
@@ -217,8 +217,8 @@ ErrOpenXL:
         On Error GoTo HandleErrorTag
 
         'Let user set file name:
-        OpenFileDialog1.Filter = "BugWare file (*.bwd)|*.BWD*"
-        SaveFileDialog1.Filter = "BugWare file (*.bwd)|*.BWD"
+        OpenFileDialog1.Filter = "BugWare file (*.bwd)|*.BWD*;*.bwd*"
+        SaveFileDialog1.Filter = "BugWare file (*.bwd)|*.BWD;*.bwd"
         SaveFileDialog1.ShowDialog()
         OpenFileDialog1.FileName = SaveFileDialog1.FileName
         Project = OpenFileDialog1.FileName
@@ -451,9 +451,9 @@ Errhand:
         MsgBox("Your current project has been changed to: " & Project)
 
 ' A successful close falls through to here as well. On any error, such as no workbook ever opened,
-' the project switch is skipped and the form is only hidden.
+' the project switch is skipped and the form is only closed.
 CloseErr:
-        Me.Hide()
+        Me.Close()
 
     End Sub
 

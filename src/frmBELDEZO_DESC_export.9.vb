@@ -50,7 +50,7 @@ L0:
 
     Private Sub cmdCancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdCancel.Click
 
-        Me.Hide()
+        Me.Close()
 
     End Sub
 End Class

@@ -107,7 +107,7 @@ DoneDicts:
         MastDictStreamW.Close()
         MiniStreamW.Close()
 
-        Me.Hide()
+        Me.Close()
         Exit Sub
 
 ErrHandler:
@@ -133,6 +133,6 @@ ErrHandler:
     End Sub
 
     Private Sub cmdCancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdCancel.Click
-        Me.Hide()
+        Me.Close()
     End Sub
 End Class

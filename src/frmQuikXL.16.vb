@@ -101,10 +101,10 @@ XLCheckBoxBug:
                 ' from column 2.
                 If (Strings.Left(L, 1) = "=" Or Strings.Left(L, 1) = "-") Then
                     TempSpeciesName = Mid(L, 2, 32)
-                    ' The type ID comes from columns 52 to 61 and is padded with ten spaces, so
+                    ' The type ID comes from columns 53 to 62 and is padded with ten spaces, so
                     ' the Substring below stays in range for a restriction of up to ten digits.
                     ' For example, ID 12345 restricted to 3 gives 123.
-                    TempTypeID = Trim(Mid(L, 52, 10)) & "          "
+                    TempTypeID = Trim(Mid(L, 53, 10)) & "          "
 
                     If txtRestrictTypeIDtoDigits.Text <> "" Then
                         ' Text that Val cannot read as a number gives 0, which leaves an empty

@@ -80,7 +80,7 @@ Partial Class frmQuikXL
         Next
     End Sub
 
-    Private Sub chkColorGroups_CheckedChanged(sender As Object, e As EventArgs)
+    Private Sub chkColorGroups_CheckedChanged(sender As Object, e As EventArgs) Handles chkColorGroups.CheckedChanged
         If chkColorGroups.Checked = True Then
             chkTypeID.Checked = True
         End If

@@ -251,8 +251,8 @@ ClearAll_err:
     End Sub
 
     ''' <summary>
-    ''' Hides rather than closes, so the form instance and its controls survive until the form is
-    ''' shown again. The Excel references are released without quitting Excel, which leaves the
+    ''' Closing a dialog shown with ShowDialog only hides it, so the form instance and its controls
+    ''' survive until the form is shown again. The Excel references are released without quitting Excel, which leaves the
     ''' exported workbook open for the user.
     ''' </summary>
     Private Sub cmdQuit_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdQuit.Click
@@ -266,7 +266,7 @@ ClearAll_err:
         'saved values of checkboxes must be written here so that when continue button is clicked, checkboxes will come up correctly
 
         WriteCheckValues()
-        Me.Hide()
+        Me.Close()
 
         Exit Sub
 

@@ -114,7 +114,7 @@ Partial Friend Class frmQuikXL
 
                     ' The last piece after the final line break is skipped, and reading stops at
                     ' the first blank line or empty code.
-                    Lines = Split(ColorFile, vbCrLf)
+                    Lines = Split(ColorFile.Replace(vbCr, ""), vbLf)
                     ' Loop through each line
 
                     For I = 0 To UBound(Lines) - 1

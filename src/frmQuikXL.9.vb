@@ -27,7 +27,7 @@ Partial Friend Class frmQuikXL
             objSSRange.Orientation = 90
         End If
         objSSRange.HorizontalAlignment = 3
-        X.Cells(Me.ExRow, Me.CurrentCol).Value = Me.chkCore_Cutting.Text
+        X.Cells(Me.ExRow, Me.CurrentCol).Value = Me.chkSampSize.Text
         ExRow = ExRow + 1
         Dim InFile As New IO.StreamReader(BugWinDir & "\" & Project)
         Dim s As String

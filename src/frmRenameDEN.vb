@@ -13,7 +13,7 @@ Public Class frmRenameDEN
             NewBWD = NewBWD & ".BWD"
             My.Computer.FileSystem.RenameFile(BugWinDir & "\" & CurDen, NewBWD)
         Next
-        Me.Hide()
+        Me.Close()
     End Sub
     Public Sub LoadListbox()
         ' The list is cleared once, then .DEN names are added before .DEF names.

@@ -88,9 +88,9 @@ Public Class frmSampAttribs
             ScaleFactor = Trim(txtScaleFactor.Text)
         End If
 
-        ' Hiding rather than closing keeps this instance and its checked buttons for the next
-        ' showing.
-        Me.Hide()
+        ' A dialog shown with ShowDialog is only hidden by Close, which keeps this instance and its
+        ' checked buttons for the next showing (Hide does not end ShowDialog under Mono).
+        Me.Close()
     End Sub
 
 End Class

@@ -15,7 +15,7 @@ Public Class frmTypeColors
             Dim fs As StreamReader = File.OpenText(BugWinDir & "\Type Colors.txt")
             sLineIn = fs.ReadToEnd
             fs.Close()
-            Dim arrLine As String() = Split(sLineIn, vbCrLf)
+            Dim arrLine As String() = Split(sLineIn.Replace(vbCr, ""), vbLf)
             Dim arrT As String()
 
             ' The last split piece is skipped because it is the text after the final line break,

@@ -38,6 +38,10 @@ Friend Module Ui
     ''' </summary>
     Public Sub Run(ByVal Action As Action)
         If Host Is Nothing Then StartHost()
+        If Not Host.InvokeRequired Then
+            Action()
+            Return
+        End If
         Dim Failure As Exception = Nothing
         Dim Done = Host.BeginInvoke(Sub()
                                         Try
@@ -128,6 +132,9 @@ Friend Module Ui
                 For Each P In GetType(BugWin_2020.My.MyProject.MyForms).GetProperties()
                     If P.CanWrite Then P.SetValue(BugWin_2020.My.MyProject.Forms, Nothing)
                 Next
+                For Each Open In Application.OpenForms.Cast(Of Form).Where(Function(F) F IsNot Host).ToList()
+                    Open.Dispose()
+                Next
                 Folder = If(Folder, Module1.BugWinDir)
                 For Each Field In GetType(Module1).GetFields()
                     Dim Value = Field.GetValue(Nothing)
@@ -209,5 +216,29 @@ Friend Module Ui
                     Return False
                 End Function)
         Return Found
+    End Function
+
+    ''' <summary>
+    ''' The grid of the newest window of the Excel stand-in, once it shows the sheet: what the user
+    ''' sees of the workbook the program built.
+    ''' </summary>
+    Public Function ExcelWindow() As DataGridView
+        Dim Grid As DataGridView = Nothing
+        WaitFor(Function()
+                    Run(Sub()
+                            Dim Window = Application.OpenForms.Cast(Of Form).LastOrDefault(Function(F) F.GetType.Name = "SheetWindow")
+                            Grid = Window?.Controls.OfType(Of DataGridView).FirstOrDefault()
+                            If Grid IsNot Nothing AndAlso Grid.RowCount < 2 Then Grid = Nothing
+                        End Sub)
+                    Return Grid IsNot Nothing
+                End Function)
+        Return Grid
+    End Function
+
+    ''' <summary>A row of the Excel stand-in's window, from column 1, as text.</summary>
+    Public Function ExcelRow(ByVal Grid As DataGridView, ByVal Row As Integer) As String()
+        Dim Values As String() = Nothing
+        Run(Sub() Values = Grid.Rows(Row - 1).Cells.Cast(Of DataGridViewCell).Select(Function(C) If(C.Value, "").ToString()).ToArray())
+        Return Values
     End Function
 End Module
