@@ -61,9 +61,8 @@ Partial Public Class Form1
             'read thru file until, then first sample, copy to StrOut
             'each of samples after - Sort - Combine - remove blank lines
             Dim dataLines() As String
-            ' The file must use CRLF line endings; with bare LF the whole file arrives as one
-            ' element and no depths are found.
-            dataLines = Split(Str.ReadToEnd, Chr(13) + Chr(10))
+            ' Lines may end with CRLF or, as this program writes them here, with LF.
+            dataLines = Split(Str.ReadToEnd.Replace(Chr(13), ""), Chr(10))
             NumTaxa = dataLines.Count
             While True
 
@@ -144,7 +143,7 @@ Partial Public Class Form1
                                 DepthBef(nrowsort - 1) = DepthBef(nrowsort - 3)
                                 nrowsort -= 1
                             End While
-                            For nrowsort = DepthBef(1) To NumAbundSamps - 1
+                            For nrowsort = 2 To NumAbundSamps - 1
                                 DepthBef(nrowsort) += "    "
                                 If DepthBef(nrowsort).Substring(0, 1) = "@" Then
                                     DepthBef(0) = DepthBef(nrowsort)
@@ -219,8 +218,10 @@ Partial Public Class Form1
                         End If
 
                         For nrow = 0 To NumAbundSamps - 1
-                            ' This also restores "..." for depths written without merging.
+                            ' This also restores "..." and the zone lines for depths written without
+                            ' merging.
                             If Trim(DepthBef(nrow)) = "xxx" Then DepthBef(nrow) = "..."
+                            If Strings.Left(DepthBef(nrow), 4) = " AAA" Then DepthBef(nrow) = "Zone: " + Mid(DepthBef(nrow), 7)
                             'write DepthBef array and move cursor down one line
                             If Trim(DepthBef(nrow)) <> "" Then strOut.WriteLine(Trim(DepthBef(nrow)))
                         Next

@@ -50,8 +50,8 @@ Public Class FrmImportTVD
 TopLoop:
         Do While objStream2.Peek <> -1
             LineInBWD = objStream2.ReadLine()
-            ' Padding keeps the Substring calls below from failing on short lines. The padded text
-            ' is what gets written.
+            ' Padding keeps the Substring calls below from failing on short lines. The padding is
+            ' removed again before a line is written.
             LineInBWD = LineInBWD + "                       "
             ' Old TVD lines and blank lines are dropped, so running this again does not stack up
             ' TVD lines.
@@ -64,10 +64,10 @@ TopLoop:
                     ' The depth is the text between "@" and the first dash, e.g. "@1250-1260"
                     ' gives 1250.
                     DepInt = Mid(LineInBWD, 2, pos1 - 2)
-                    objWrite2.WriteLine(LineInBWD)
+                    objWrite2.WriteLine(LineInBWD.Remove(LineInBWD.Length - 23))
                 Else
                     DepInt = Mid(LineInBWD, 2)
-                    objWrite2.WriteLine(LineInBWD)
+                    objWrite2.WriteLine(LineInBWD.Remove(LineInBWD.Length - 23))
                 End If
                 ' The first grid row with the same numeric depth wins. A depth with no matching
                 ' row gets no TVD line.
@@ -78,7 +78,7 @@ TopLoop:
                     End If
                 Next
             Else
-                objWrite2.WriteLine(LineInBWD)
+                objWrite2.WriteLine(LineInBWD.Remove(LineInBWD.Length - 23))
             End If
         Loop
         objStream2.Close()
@@ -177,9 +177,8 @@ Err1:
         NumTVD = 0
         allstuff = oneRead.ReadToEnd()
         oneRead.Close()
-        ' Splits only on CR LF. A file with bare line feeds reads as one line and trips the
-        ' under-10-points warning.
-        twodig = Split(allstuff, vbCrLf)
+        ' Lines may end with CR LF or with a bare line feed.
+        twodig = Split(allstuff.Replace(vbCr, ""), vbLf)
 
         For IntCount = 0 To UBound(twodig)
             ' Header and text lines read as zero and are skipped. Data lines need at least 20
@@ -251,7 +250,7 @@ GetRow:
         End If
 
         For IntCount = 0 To NumDeps - 1
-            For I = 0 To NumTVD - 1
+            For I = 1 To NumTVD
                 ' LAS values need an exact numeric depth match, with no interpolation.
                 If Val(DgvMD_TVD.Rows(IntCount).Cells(0).Value) = Val(MDSrv(I)) Then
                     DgvMD_TVD.Rows(IntCount).Cells(1).Value = TVDSrv(I)

@@ -272,14 +272,14 @@ L1:
         On Error GoTo L0
         NumHeaderLines = 0
 
-        ' A blank line turns writing back on. "Discipline = N" turns it off until the next blank
-        ' line or "Discipline = M", so N blocks are left out of OutDEXtemp.txt. The DEX file
-        ' itself is not changed.
+        ' A blank line turns writing back on. The discipline to eliminate (for example "Discipline
+        ' = N") turns it off until the next blank line or "Discipline = M", so its blocks are left
+        ' out of OutDEXtemp.txt. The DEX file itself is not changed.
         Do While OutDexReader.Peek <> -1
             LineRead = OutDexReader.ReadLine
             If Trim(LineRead) = "" Then WriteStatus = "Write"
-            If Trim(LineRead) = "Discipline = N" Then WriteStatus = ""
             If Trim(LineRead) = "Discipline = M" Then WriteStatus = "Write"
+            If Trim(LineRead) = "Discipline = " & ToBeEliminated Then WriteStatus = ""
             If WriteStatus = "Write" Then OutDexWriter.Write(LineRead & vbCrLf)
         Loop
         OutDexReader.Close()
@@ -313,7 +313,7 @@ L0:
 
             ldFileDlg = New OpenFileDialog
             ldFileDlg.InitialDirectory = BugWinDir
-            ldFileDlg.Filter = "S-bugs Data Files (*.DEX)|*.DEX"
+            ldFileDlg.Filter = "S-bugs Data Files (*.DEX)|*.DEX;*.dex"
             ldFileDlg.RestoreDirectory = True
             ldDlgResult = ldFileDlg.ShowDialog()
 

@@ -96,7 +96,7 @@ Public Class frmExportWord
         objDoc.Range.ParagraphFormat.SpaceAfter = 0
 
         sr.Close()
-        objDoc.SaveAs(ProjectPrefix & ".doc", True)
+        objDoc.SaveAs(BugWinDir & "\" & ProjectPrefix & ".doc", True)
         Label1.Text = ProjectPrefix & ".doc is saved in " & BugWinDir
         Exit Sub
 DocHandle:

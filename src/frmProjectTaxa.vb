@@ -9,8 +9,8 @@ Public Class frmProjectTaxa
         For ListCount = 0 To Me.listboxProjectTaxa.Items.Count - 1
             PTStreamW.WriteLine(Me.listboxProjectTaxa.Items(ListCount))
         Next ListCount
-        System.Diagnostics.Process.Start("notepad.exe", """" & BugWinDir & "\Project Taxa.txt" & """")
         PTStreamW.Close()
+        System.Diagnostics.Process.Start("notepad.exe", """" & BugWinDir & "\Project Taxa.txt" & """")
 
     End Sub
 End Class

@@ -17,12 +17,12 @@ Public Class frmRenameDEN
     End Sub
     Public Sub LoadListbox()
         ' The list is cleared once, then .DEN names are added before .DEF names.
-        Dim Files As String() = Directory.GetFiles(BugWinDir & "\", "*.DEN")
+        Dim Files As String() = GetFilesAnyCase(BugWinDir & "\", "*.DEN")
         listboxAll_DEN_files.Items.Clear()
         For Each sFile In Files
             listboxAll_DEN_files.Items.Add(Path.GetFileName(sFile))
         Next
-        Dim Files2 As String() = Directory.GetFiles(BugWinDir & "\", "*.DEF")
+        Dim Files2 As String() = GetFilesAnyCase(BugWinDir & "\", "*.DEF")
         For Each sFile2 In Files2
             listboxAll_DEN_files.Items.Add(Path.GetFileName(sFile2))
         Next

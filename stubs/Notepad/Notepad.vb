@@ -1,6 +1,7 @@
 ' Stand-in for Windows Notepad, which Mono does not have: a window showing the text file it is
 ' given, which the user can edit and save. Like Notepad, it takes its whole command line as the
-' file name, so a path with spaces needs no quotes.
+' file name, so a path with spaces needs no quotes. Started as xdg-open, it also stands in for the
+' desktop's default program: a file is shown the same way, and an address is shown and printed.
 Imports System.Drawing
 Imports System.IO
 Imports System.Windows.Forms
@@ -20,7 +21,13 @@ Public Class NotepadWindow
         Menu.Items.Add(New ToolStripMenuItem("&File", Nothing, SaveItem))
         Controls.Add(Editor)
         Controls.Add(Menu)
-        If File.Exists(Name) Then Editor.Text = File.ReadAllText(Name)
+        If File.Exists(Name) Then
+            Editor.Text = File.ReadAllText(Name)
+        Else
+            Text = Name
+            Editor.Text = Name
+            Console.WriteLine(Name)
+        End If
     End Sub
 
     <STAThread>
