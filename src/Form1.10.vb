@@ -348,7 +348,7 @@ ErrorHandler:
         If CurrentlySelectedBug = Nothing Then Exit Sub
 
         If File.Exists(BugWinDir & "\User Pictures\" + CurrentlySelectedBug + ".jpg") Then
-            frmBugBio.QueenImage2.Image = System.Drawing.Image.FromFile(BugWinDir & "\User Pictures\" + CurrentlySelectedBug + ".jpg")
+            frmBugBio.QueenImage2.Image = System.Drawing.Image.FromFile(Path.GetFullPath(BugWinDir & "\User Pictures\" + CurrentlySelectedBug + ".jpg"))
         End If
 
         If File.Exists(BugWinDir & "\User Pictures\" + CurrentlySelectedBug + ".bio") Then
@@ -365,7 +365,7 @@ ErrorHandler:
                     If File.Exists(FileName) = False Then
                         GoTo SkipAround
                     End If
-                    frmBugBio.pictThumb1.Image = System.Drawing.Image.FromFile(FileName)
+                    frmBugBio.pictThumb1.Image = System.Drawing.Image.FromFile(Path.GetFullPath(FileName))
                     frmBugBio.pictThumb1.Image.Tag = FileName
                     ' PictureFound is set only by image 001, so the main picture below is loaded
                     ' only when 001 exists.
@@ -375,77 +375,77 @@ ErrorHandler:
                     If File.Exists(FileName) = False Then
                         GoTo SkipAround
                     End If
-                    frmBugBio.pictThumb2.Image = System.Drawing.Image.FromFile(FileName)
+                    frmBugBio.pictThumb2.Image = System.Drawing.Image.FromFile(Path.GetFullPath(FileName))
                     frmBugBio.pictThumb2.Image.Tag = FileName
                 Case 3
                     FileName = BugWinDir & "\User Pictures\" + CurrentlySelectedBug + " 003.jpg"
                     If File.Exists(FileName) = False Then
                         GoTo SkipAround
                     End If
-                    frmBugBio.pictThumb3.Image = System.Drawing.Image.FromFile(FileName)
+                    frmBugBio.pictThumb3.Image = System.Drawing.Image.FromFile(Path.GetFullPath(FileName))
                     frmBugBio.pictThumb3.Image.Tag = FileName
                 Case 4
                     FileName = BugWinDir & "\User Pictures\" + CurrentlySelectedBug + " 004.jpg"
                     If File.Exists(FileName) = False Then
                         GoTo SkipAround
                     End If
-                    frmBugBio.pictThumb4.Image = System.Drawing.Image.FromFile(FileName)
+                    frmBugBio.pictThumb4.Image = System.Drawing.Image.FromFile(Path.GetFullPath(FileName))
                     frmBugBio.pictThumb4.Image.Tag = FileName
                 Case 5
                     FileName = BugWinDir & "\User Pictures\" + CurrentlySelectedBug + " 005.jpg"
                     If File.Exists(FileName) = False Then
                         GoTo SkipAround
                     End If
-                    frmBugBio.pictThumb5.Image = System.Drawing.Image.FromFile(FileName)
+                    frmBugBio.pictThumb5.Image = System.Drawing.Image.FromFile(Path.GetFullPath(FileName))
                     frmBugBio.pictThumb5.Image.Tag = FileName
                 Case 6
                     FileName = BugWinDir & "\User Pictures\" + CurrentlySelectedBug + " 006.jpg"
                     If File.Exists(FileName) = False Then
                         GoTo SkipAround
                     End If
-                    frmBugBio.pictThumb6.Image = System.Drawing.Image.FromFile(FileName)
+                    frmBugBio.pictThumb6.Image = System.Drawing.Image.FromFile(Path.GetFullPath(FileName))
                     frmBugBio.pictThumb6.Image.Tag = FileName
                 Case 7
                     FileName = BugWinDir & "\User Pictures\" + CurrentlySelectedBug + " 007.jpg"
                     If File.Exists(FileName) = False Then
                         GoTo SkipAround
                     End If
-                    frmBugBio.pictThumb7.Image = System.Drawing.Image.FromFile(FileName)
+                    frmBugBio.pictThumb7.Image = System.Drawing.Image.FromFile(Path.GetFullPath(FileName))
                     frmBugBio.pictThumb7.Image.Tag = FileName
                 Case 8
                     FileName = BugWinDir & "\User Pictures\" + CurrentlySelectedBug + " 008.jpg"
                     If File.Exists(FileName) = False Then
                         GoTo SkipAround
                     End If
-                    frmBugBio.pictThumb8.Image = System.Drawing.Image.FromFile(FileName)
+                    frmBugBio.pictThumb8.Image = System.Drawing.Image.FromFile(Path.GetFullPath(FileName))
                     frmBugBio.pictThumb8.Image.Tag = FileName
                 Case 9
                     FileName = BugWinDir & "\User Pictures\" + CurrentlySelectedBug + " 009.jpg"
                     If File.Exists(FileName) = False Then
                         GoTo SkipAround
                     End If
-                    frmBugBio.pictThumb9.Image = System.Drawing.Image.FromFile(FileName)
+                    frmBugBio.pictThumb9.Image = System.Drawing.Image.FromFile(Path.GetFullPath(FileName))
                     frmBugBio.pictThumb9.Image.Tag = FileName
                 Case 10
                     FileName = BugWinDir & "\User Pictures\" + CurrentlySelectedBug + " 010.jpg"
                     If File.Exists(FileName) = False Then
                         GoTo SkipAround
                     End If
-                    frmBugBio.pictThumb10.Image = System.Drawing.Image.FromFile(FileName)
+                    frmBugBio.pictThumb10.Image = System.Drawing.Image.FromFile(Path.GetFullPath(FileName))
                     frmBugBio.pictThumb10.Image.Tag = FileName
                 Case 11
                     FileName = BugWinDir & "\User Pictures\" + CurrentlySelectedBug + " 011.jpg"
                     If File.Exists(FileName) = False Then
                         GoTo SkipAround
                     End If
-                    frmBugBio.pictThumb11.Image = System.Drawing.Image.FromFile(FileName)
+                    frmBugBio.pictThumb11.Image = System.Drawing.Image.FromFile(Path.GetFullPath(FileName))
                     frmBugBio.pictThumb11.Image.Tag = FileName
             End Select
         Next
 SkipAround:
         If PictureFound = True Then
             'load Original image
-            frmBugBio.picThmbOriginal.Image = System.Drawing.Image.FromFile(BugWinDir & "\User Pictures\" + CurrentlySelectedBug + ".jpg")
+            frmBugBio.picThmbOriginal.Image = System.Drawing.Image.FromFile(Path.GetFullPath(BugWinDir & "\User Pictures\" + CurrentlySelectedBug + ".jpg"))
             frmBugBio.picThmbOriginal.Image.Tag = BugWinDir & "\User Pictures\" + CurrentlySelectedBug + ".jpg"
         End If
 

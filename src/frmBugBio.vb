@@ -30,84 +30,84 @@ Public Class frmBugBio
         ' The thumbnail's Image.Tag holds the path of the full-size picture; when the thumbnail is
         ' empty, Image is Nothing and the error path is taken.
         Dim FileName As String = pictThumb1.Image.Tag
-        QueenImage2.Image = Image.FromFile(FileName)
+        QueenImage2.Image = Image.FromFile(Path.GetFullPath(FileName))
 AbortCode:
     End Sub
 
     Private Sub pictThumb2_Click(sender As Object, e As EventArgs) Handles pictThumb2.Click
         On Error GoTo AbortCode
         Dim FileName As String = pictThumb2.Image.Tag
-        QueenImage2.Image = Image.FromFile(FileName)
+        QueenImage2.Image = Image.FromFile(Path.GetFullPath(FileName))
 AbortCode:
     End Sub
 
     Private Sub pictThumb3_Click(sender As Object, e As EventArgs) Handles pictThumb3.Click
         On Error GoTo AbortCode
         Dim FileName As String = pictThumb3.Image.Tag
-        QueenImage2.Image = Image.FromFile(FileName)
+        QueenImage2.Image = Image.FromFile(Path.GetFullPath(FileName))
 AbortCode:
     End Sub
 
     Private Sub pictThumb4_Click(sender As Object, e As EventArgs) Handles pictThumb4.Click
         On Error GoTo AbortCode
         Dim FileName As String = pictThumb4.Image.Tag
-        QueenImage2.Image = Image.FromFile(FileName)
+        QueenImage2.Image = Image.FromFile(Path.GetFullPath(FileName))
 AbortCode:
     End Sub
 
     Private Sub pictThumb5_Click(sender As Object, e As EventArgs) Handles pictThumb5.Click
         On Error GoTo AbortCode
         Dim FileName As String = pictThumb5.Image.Tag
-        QueenImage2.Image = Image.FromFile(FileName)
+        QueenImage2.Image = Image.FromFile(Path.GetFullPath(FileName))
 AbortCode:
     End Sub
 
     Private Sub pictThumb6_Click(sender As Object, e As EventArgs) Handles pictThumb6.Click
         On Error GoTo AbortCode
         Dim FileName As String = pictThumb6.Image.Tag
-        QueenImage2.Image = Image.FromFile(FileName)
+        QueenImage2.Image = Image.FromFile(Path.GetFullPath(FileName))
 AbortCode:
     End Sub
 
     Private Sub pictThumb7_Click(sender As Object, e As EventArgs) Handles pictThumb7.Click
         On Error GoTo AbortCode
         Dim FileName As String = pictThumb7.Image.Tag
-        QueenImage2.Image = Image.FromFile(FileName)
+        QueenImage2.Image = Image.FromFile(Path.GetFullPath(FileName))
 AbortCode:
     End Sub
 
     Private Sub pictThumb8_Click(sender As Object, e As EventArgs) Handles pictThumb8.Click
         On Error GoTo AbortCode
         Dim FileName As String = pictThumb8.Image.Tag
-        QueenImage2.Image = Image.FromFile(FileName)
+        QueenImage2.Image = Image.FromFile(Path.GetFullPath(FileName))
 AbortCode:
     End Sub
 
     Private Sub pictThumb9_Click(sender As Object, e As EventArgs) Handles pictThumb9.Click
         On Error GoTo AbortCode
         Dim FileName As String = pictThumb9.Image.Tag
-        QueenImage2.Image = Image.FromFile(FileName)
+        QueenImage2.Image = Image.FromFile(Path.GetFullPath(FileName))
 AbortCode:
     End Sub
 
     Private Sub pictThumb10_Click(sender As Object, e As EventArgs) Handles pictThumb10.Click
         On Error GoTo AbortCode
         Dim FileName As String = pictThumb10.Image.Tag
-        QueenImage2.Image = Image.FromFile(FileName)
+        QueenImage2.Image = Image.FromFile(Path.GetFullPath(FileName))
 AbortCode:
     End Sub
 
     Private Sub pictThumb11_Click(sender As Object, e As EventArgs) Handles pictThumb11.Click
         On Error GoTo AbortCode
         Dim FileName As String = pictThumb11.Image.Tag
-        QueenImage2.Image = Image.FromFile(FileName)
+        QueenImage2.Image = Image.FromFile(Path.GetFullPath(FileName))
 AbortCode:
     End Sub
 
     Private Sub picThmbOriginal_Click(sender As Object, e As EventArgs) Handles picThmbOriginal.Click
         On Error GoTo AbortCode
         Dim FileName As String = picThmbOriginal.Image.Tag
-        QueenImage2.Image = Image.FromFile(FileName)
+        QueenImage2.Image = Image.FromFile(Path.GetFullPath(FileName))
 AbortCode:
     End Sub
 
@@ -133,7 +133,7 @@ AbortCode:
 AbortCode:
     End Sub
 
-    Private Sub richtxtBio_TextChanged(sender As Object, e As EventArgs)
+    Private Sub richtxtBio_TextChanged(sender As Object, e As EventArgs) Handles richtxtBio2.TextChanged
         On Error GoTo AbortCode
         ' While the flag is set, text changes made by the form itself do not mark the notes as
         ' unsaved.
@@ -149,7 +149,7 @@ AbortCode:
         Dim fd As New OpenFileDialog
         On Error GoTo AbortCode
         fd.InitialDirectory = BugWinDir & "\User Pictures\"
-        fd.Filter = "Bug Images (*.JPG)|*.JPG"
+        fd.Filter = "Bug Images (*.JPG)|*.JPG;*.jpg"
         fd.RestoreDirectory = True
         If fd.ShowDialog() <> DialogResult.OK Then
             Exit Sub
@@ -192,7 +192,7 @@ AbortCode:
             Dim d As String
             ' Only file names are listed; the selection handler puts the folder back in front. If
             ' the folder is missing, the error is shown and the list stays empty.
-            For Each d In System.IO.Directory.GetFiles(BugWinDir & "\User Pictures\", "*.jpg")
+            For Each d In GetFilesAnyCase(BugWinDir & "\User Pictures\", "*.jpg")
                 cboAltPicList.Items.Add(System.IO.Path.GetFileName(d))
             Next d
         Catch ex As Exception
@@ -216,7 +216,7 @@ AbortCode:
         ' .bio file.
         richtxtBio3.Text = ""
         If System.IO.File.Exists(BugWinDir & "\User Pictures\" & SelectedBug) = True Then
-            QueenImage3.Image = Image.FromFile(BugWinDir & "\User Pictures\" & SelectedBug)
+            QueenImage3.Image = Image.FromFile(Path.GetFullPath(BugWinDir & "\User Pictures\" & SelectedBug))
         End If
         ' If SelectedBug has no dot, result is 0 and Left is given -1, which raises an error.
         result = InStr(SelectedBug, ".")

@@ -9,7 +9,7 @@ Public Class frmBugCompareWindow
     Private Sub frmBugCompareWindow_Load(sender As Object, e As EventArgs) Handles Me.Load
         cboComparePicList.Items.Clear()
         If Not Directory.Exists(BugWinDir & "\User Pictures") Then Exit Sub
-        For Each PicFile As String In Directory.GetFiles(BugWinDir & "\User Pictures\", "*.jpg")
+        For Each PicFile As String In GetFilesAnyCase(BugWinDir & "\User Pictures\", "*.jpg")
             cboComparePicList.Items.Add(Path.GetFileName(PicFile))
         Next
     End Sub

@@ -201,8 +201,13 @@ ErrH:
         If SpeechRecogRunning = False Then
             Exit Sub
         End If
-        ' Every recognized phrase is echoed here first, including commands.
-        txtBugNumber.Text = e.Result.Text
+        ' Every recognized phrase is echoed here first, including commands. With numbers as input
+        ' the box keeps only the digits said so far, which "Go" submits.
+        If radUseAbbrevs.Checked = True Then
+            txtBugNumber.Text = e.Result.Text
+        ElseIf Not IsNumeric(txtBugNumber.Text) Then
+            txtBugNumber.Text = ""
+        End If
 
         'These allow speech control even though speech recognition 
         '  'turned off' by sending to back.
@@ -667,6 +672,7 @@ ErrH:
         ' Val reads leading digits and skips spaces. For example, "1 2" gives 12 and "12x" gives
         ' 12.
         BugNumber = Val(txtBugNumber.Text)
+        CurrentBugNumber = BugNumber
         Call GetBugName(BugNumber)
         lblMasterDictFullName.Text = BugNumber & ". " & Fossil(BugNumber - 1).SpecName
         txtBugNumber.Text = ""

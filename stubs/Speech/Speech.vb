@@ -120,6 +120,8 @@ Namespace System.Speech.Recognition
                     Dim Heard As String = Console.In.ReadLine()
                     If Heard Is Nothing Then Return
                     Context.Post(Sub() Recognize(Heard.Trim()), Nothing)
+                    ' Raised apart, so listening goes on while a handler shows a dialog.
+                    Context.Post(Sub() If Not Disposed Then RaiseEvent RecognizeCompleted(Me, New RecognizeCompletedEventArgs), Nothing)
                 End Sub)
         End Sub
 
@@ -133,7 +135,6 @@ Namespace System.Speech.Recognition
                     Exit For
                 End If
             Next
-            If Not Disposed Then RaiseEvent RecognizeCompleted(Me, New RecognizeCompletedEventArgs)
         End Sub
 
         Public Sub Dispose() Implements IDisposable.Dispose

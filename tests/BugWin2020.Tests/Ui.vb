@@ -11,6 +11,7 @@ Friend Module Ui
     Private Host As Form
     Private ReadOnly Pending As New List(Of KeyValuePair(Of String, Action(Of Form)))
     Public ReadOnly Messages As New List(Of String)
+    Private ReadOnly Answering As New HashSet(Of Form)
 
     Private Sub StartHost()
         ' The program's Notepad is the stand-in, found on PATH as the start command puts it there.
@@ -71,7 +72,7 @@ Friend Module Ui
 
     Private Sub Answer(ByVal Sender As Object, ByVal E As EventArgs)
         For Each Open As Form In Application.OpenForms.Cast(Of Form).ToList()
-            If Not Open.Visible Then Continue For
+            If Not Open.Visible Or Answering.Contains(Open) Then Continue For
             Dim Match As KeyValuePair(Of String, Action(Of Form)) = Nothing
             SyncLock Pending
                 Match = Pending.FirstOrDefault(Function(P) P.Key = Open.Name Or P.Key = Open.GetType.Name)
@@ -81,14 +82,19 @@ Friend Module Ui
                 Messages.Add(CStr(Open.GetType.GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(Open)))
                 If Match.Key Is Nothing Then Open.Close()
             End If
-            ' Posted, not run here, so that a dialog the answer opens is answered in its turn.
-            If Match.Key IsNot Nothing Then Host.BeginInvoke(Sub()
-                                                                 Try
-                                                                     Match.Value.Invoke(Open)
-                                                                 Catch Ex As Exception
-                                                                     Messages.Add(Ex.ToString())
-                                                                 End Try
-                                                             End Sub)
+            If Match.Key Is Nothing Then Continue For
+            ' Posted, not run here, so that a dialog the answer opens is answered in its turn; the
+            ' form gets no other answer meanwhile.
+            Answering.Add(Open)
+            Host.BeginInvoke(Sub()
+                                 Try
+                                     Match.Value.Invoke(Open)
+                                 Catch Ex As Exception
+                                     Messages.Add(Ex.ToString())
+                                 Finally
+                                     Answering.Remove(Open)
+                                 End Try
+                             End Sub)
         Next
     End Sub
 
@@ -100,6 +106,13 @@ Friend Module Ui
     ''' <summary>The next file dialog gets the file name typed in and its Open or Save button pressed.</summary>
     Public Sub AnswerFileDialog(ByVal FileName As String)
         WhenShown("DialogForm", Sub(F)
+                                    ' Mono's dialog makes picture thumbnails on a thread that waits on this one, and
+                                    ' closing it before they are made hangs: they get a second first.
+                                    Dim Shown = Stopwatch.StartNew()
+                                    Do While Shown.ElapsedMilliseconds < 1000
+                                        Application.DoEvents()
+                                        Thread.Sleep(20)
+                                    Loop
                                     F.Controls.OfType(Of ComboBox).First(Function(C) C.GetType Is GetType(ComboBox) And C.DropDownStyle = ComboBoxStyle.DropDown).Text = FileName
                                     Buttons(F).First(Function(B) B.Text = "Open" Or B.Text = "Save").PerformClick()
                                 End Sub)
