@@ -70,10 +70,10 @@ ErrorHandler:
                 ' run past the end of a short or empty line.
                 Dummy = IODPinput.ReadLine() + "                                                 "
                 ' Mid is 1-based, so it skips the label and one space: "BELDEZO Expedition: 379" has
-                ' a 16-character label, and Mid(..., 18) returns "379".
-                If Dummy.Substring(0, 16) = "BELDEZO Expedition:" Then BELDEZO_Expedition = Trim(Mid(Dummy, 18))
-                If Dummy.Substring(0, 10) = "BELDEZO Site:" Then BELDEZO_Site = Trim(Mid(Dummy, 12))
-                If Dummy.Substring(0, 10) = "BELDEZO Hole:" Then BELDEZO_Hole = Trim(Mid(Dummy, 12))
+                ' a 19-character label, and Mid(..., 21) returns "379".
+                If Dummy.Substring(0, 19) = "BELDEZO Expedition:" Then BELDEZO_Expedition = Trim(Mid(Dummy, 21))
+                If Dummy.Substring(0, 13) = "BELDEZO Site:" Then BELDEZO_Site = Trim(Mid(Dummy, 15))
+                If Dummy.Substring(0, 13) = "BELDEZO Hole:" Then BELDEZO_Hole = Trim(Mid(Dummy, 15))
                 If Dummy.Substring(0, 12) = "Fossil Type:" Then BELDEZO_FossilType = Trim(Mid(Dummy, 14))
                 ' The loop has no other exit; the header fields must come before a line starting
                 ' with a space and five @ signs.

@@ -158,11 +158,11 @@ ErrorHandler:
         BackupPath = BugWinDir & "\" & ProjectPrefix & "\"
         Dim directoryInfo As System.IO.DirectoryInfo = System.IO.Directory.CreateDirectory(BackupPath)
         SW = New StreamWriter(BackupPath & "\" & SampleID & ".sam")
-        ' BELDEZO samples get labelled header lines. All other client types get a single line with
-        ' "@" and the sample ID.
+        ' As in the project file, BELDEZO samples get labelled header lines after the line with "@"
+        ' and the sample ID.
         If ClientType = "BELDEZO" Then
-
-            SW.WriteLine("BELDEZO Sample ID: " & SampleID)
+            SW.WriteLine("@" & SampleID)
+            SW.WriteLine("BELDEZO Sample ID: " & BELDEZO_Sample_ID)
             If Trim(BELDEZO_Top_cm) <> "" Then SW.WriteLine("BELDEZO Top [cm]: " & Trim(BELDEZO_Top_cm))
             If Trim(BELDEZO_Bottom_cm) <> "" Then SW.WriteLine("BELDEZO Bottom [cm]: " & Trim(BELDEZO_Bottom_cm))
             If Trim(BELDEZO_Top_Depth_m) <> "" Then SW.WriteLine("BELDEZO Top Depth [m]: " & Trim(BELDEZO_Top_Depth_m))

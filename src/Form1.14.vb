@@ -200,7 +200,7 @@ ErrorHandler:
 
             ' Header lines are copied unchanged up to and including the " @@@" marker. Without a
             ' marker the loop stops after 101 lines.
-            If DESCRecString.Substring(0, 4) = " @@@" Then
+            If DESCRecString.StartsWith(" @@@") Then
                 Exit Do
             End If
 
@@ -252,10 +252,10 @@ ErrorHandler:
             Do
                 If Trim(FullSampleData(SampCounter, CommentCounter)) <> "" Then
                     FullSampleData(SampCounter, CommentCounter) = FullSampleData(SampCounter, CommentCounter) & "                                    "
-                    ' "BELDEZO SAMPLE ID:" is 15 characters and is compared in upper case. The ID is
-                    ' everything from character 16 on.
-                    If UCase(FullSampleData(SampCounter, CommentCounter).Substring(0, 15)) = "BELDEZO SAMPLE ID:" Then
-                        SampID = Mid(FullSampleData(SampCounter, CommentCounter), 16)
+                    ' "BELDEZO SAMPLE ID:" is 18 characters and is compared in upper case. The ID is
+                    ' everything from character 19 on.
+                    If UCase(FullSampleData(SampCounter, CommentCounter).Substring(0, 18)) = "BELDEZO SAMPLE ID:" Then
+                        SampID = Mid(FullSampleData(SampCounter, CommentCounter), 19)
 
                         ' The loop does not stop at the first match. If an ID appears twice in the
                         ' CSV, the later depth wins.

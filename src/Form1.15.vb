@@ -164,7 +164,7 @@ Partial Public Class Form1
                     xlRange.Font.Bold = True
                     xlRange.font.size = 8
                     xlApp.Cells(Row, 1).Value = "Status"
-                    xlRange = xlSheet.Range(xlSheet.Cells(Row, 2), xlSheet.Cells(Row, 8))
+                    xlRange = xlSheet.Range(xlSheet.Cells(Row, 2), xlSheet.Cells(Row, 9))
                     xlRange.HorizontalAlignment = 3
                     xlRange.verticalAlignment = 2
                     xlRange.Font.Bold = True
@@ -173,8 +173,9 @@ Partial Public Class Form1
                     xlApp.Cells(Row, 4).Value = "Main Markers (Nannos)"
                     xlApp.Cells(Row, 5).Value = "Secondary Comment"
                     xlApp.Cells(Row, 6).Value = "Age"
-                    xlApp.Cells(Row, 7).Value = "BELDEVIA Event"
+                    xlApp.Cells(Row, 7).Value = "Zone"
                     xlApp.Cells(Row, 8).Value = "Ma"
+                    xlApp.Cells(Row, 9).Value = "BELDEVIA Event"
                     Row = Row + 1
                 End If
             End If

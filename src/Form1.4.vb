@@ -70,7 +70,7 @@ Partial Public Class Form1
             ' Both branches start the record with "@" and the sample ID.
             ErrF.WriteLine("@" & SampleID)
 
-            ErrF.WriteLine("BELDEZO Sample ID:" & BELDEZO_Sample_ID)
+            ErrF.WriteLine("BELDEZO Sample ID: " & BELDEZO_Sample_ID)
             If Trim$(BELDEZO_Top_cm) <> "" Then ErrF.WriteLine("BELDEZO Top [cm]: " & Trim$(BELDEZO_Top_cm))
             If Trim$(BELDEZO_Bottom_cm) <> "" Then ErrF.WriteLine("BELDEZO Bottom [cm]: " & Trim$(BELDEZO_Bottom_cm))
             If Trim$(BELDEZO_Top_Depth_m) <> "" Then ErrF.WriteLine("BELDEZO Top Depth [m]: " & Trim$(BELDEZO_Top_Depth_m))

@@ -31,7 +31,7 @@ Partial Public Class Form1
             Exit Sub
         End If
         If ClientType = "BELDEZO" Then
-            frmFinalSampleView.txtFinalSampleView.Text = frmFinalSampleView.txtFinalSampleView.Text & "BELDEZO Sample ID:" & BELDEZO_Sample_ID & vbNewLine
+            frmFinalSampleView.txtFinalSampleView.Text = frmFinalSampleView.txtFinalSampleView.Text & "BELDEZO Sample ID: " & BELDEZO_Sample_ID & vbNewLine
             frmFinalSampleView.Text = "Sample ID: " & BELDEZO_Sample_ID
             If (Trim(BELDEZO_Top_cm) <> "") Then
                 frmFinalSampleView.txtFinalSampleView.Text = frmFinalSampleView.txtFinalSampleView.Text & "BELDEZO Top [cm]: " & Trim(BELDEZO_Top_cm) & vbNewLine

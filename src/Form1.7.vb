@@ -122,19 +122,19 @@ Partial Public Class Form1
                                 ' again.
                                 Line = srProjectFil.ReadLine & Space(45)
 
-                                If Line.Substring(0, 16) = "BELDEZO Expedition:" Then
-                                    ' Mid is 1-based. The 16-character label plus one separator
-                                    ' means the value starts at 18, e.g. "BELDEZO Expedition: 342"
+                                If Line.Substring(0, 19) = "BELDEZO Expedition:" Then
+                                    ' Mid is 1-based. The 19-character label plus one separator
+                                    ' means the value starts at 21, e.g. "BELDEZO Expedition: 342"
                                     ' gives "342".
-                                    BELDEZO_Expedition = Trim(Mid(Line, 18))
+                                    BELDEZO_Expedition = Trim(Mid(Line, 21))
                                 End If
-                                If Line.Substring(0, 10) = "BELDEZO Site:" Then
-                                    ' "BELDEZO Site:" and "BELDEZO Hole:" are 10 characters, so the
-                                    ' value starts at 12.
-                                    BELDEZO_Site = Trim(Mid(Line, 12))
+                                If Line.Substring(0, 13) = "BELDEZO Site:" Then
+                                    ' "BELDEZO Site:" and "BELDEZO Hole:" are 13 characters, so the
+                                    ' value starts at 15.
+                                    BELDEZO_Site = Trim(Mid(Line, 15))
                                 End If
-                                If Line.Substring(0, 10) = "BELDEZO Hole:" Then
-                                    BELDEZO_Hole = Trim(Mid(Line, 12))
+                                If Line.Substring(0, 13) = "BELDEZO Hole:" Then
+                                    BELDEZO_Hole = Trim(Mid(Line, 15))
                                 End If
                                 If Line.Substring(0, 12) = "Fossil Type:" Then
                                     BELDEZO_FossilType = Trim(Mid(Line, 14))

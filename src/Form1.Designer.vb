@@ -996,7 +996,7 @@ Partial Class Form1
         '
         'SynchronizeSampleIDWithDatabaseToolStripMenuItem
         '
-        Me.SynchronizeSampleIDWithDatabaseToolStripMenuItem.Enabled = False
+        Me.SynchronizeSampleIDWithDatabaseToolStripMenuItem.Enabled = True
         Me.SynchronizeSampleIDWithDatabaseToolStripMenuItem.Name = "SynchronizeSampleIDWithDatabaseToolStripMenuItem"
         Me.SynchronizeSampleIDWithDatabaseToolStripMenuItem.Size = New System.Drawing.Size(412, 34)
         Me.SynchronizeSampleIDWithDatabaseToolStripMenuItem.Text = "Synchronize Sample ID with Database"

@@ -84,13 +84,13 @@ DiaErr1:
             If Strings.Left(stringReader, 1) = "@" Then
                 Do While Strings.Left(stringReader, 1) <> "."
                     stringReader = fileReader.ReadLine
-                    ' The padding keeps Substring(0, 14) from throwing on lines shorter than 14
+                    ' The padding keeps Substring(0, 17) from throwing on lines shorter than 17
                     ' characters.
                     stringReader = stringReader & "                                      "
-                    If UCase$(stringReader.Substring(0, 14)) = "BELDEZO SAMPLE ID" Then
-                        ' Mid$ counts from 1, so this skips the 14-character label plus one
+                    If UCase$(stringReader.Substring(0, 17)) = "BELDEZO SAMPLE ID" Then
+                        ' Mid$ counts from 1, so this skips the 17-character label plus one
                         ' separator character.
-                        stringReader = Trim$(Mid$(stringReader, 16))
+                        stringReader = Trim$(Mid$(stringReader, 19))
                         X.Cells(ExRow, CurrentCol).Value = stringReader
                         Exit Do
                     End If

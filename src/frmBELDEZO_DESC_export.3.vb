@@ -24,13 +24,13 @@ Partial Public Class frmBELDEZO_DESC_export
             If Strings.Left(obj, 1) = "@" Then
                 Do While Strings.Left(obj, 1) <> "."
                     obj = myFile.ReadLine()
-                    ' Pads the line so Substring(0, 13) cannot fail on lines shorter than the
-                    ' 13-character label.
+                    ' Pads the line so Substring(0, 16) cannot fail on lines shorter than the
+                    ' 16-character label.
                     obj = obj & "                                      "
-                    If UCase(obj.Substring(0, 13)) = "BELDEZO TOP [CM]" Then
-                        ' Mid is 1-based, so position 15 skips the label and one separator: "BELDEZO
+                    If UCase(obj.Substring(0, 16)) = "BELDEZO TOP [CM]" Then
+                        ' Mid is 1-based, so position 18 skips the label and one separator: "BELDEZO
                         ' Top [cm] 12.5" gives "12.5".
-                        obj = Trim(Mid(obj, 15))
+                        obj = Trim(Mid(obj, 18))
                         X.Cells(ExRow, CurrentCol).Value = obj
                         Exit Do
                     End If
@@ -77,9 +77,9 @@ Err_Handler:
                 Do While Strings.Left(obj, 1) <> "."
                     obj = myFile.ReadLine()
                     obj = obj & "                                           "
-                    If UCase(obj.Substring(0, 16)) = "BELDEZO BOTTOM [CM]" Then
-                        ' Position 18 skips the 16-character label and one separator.
-                        obj = Trim(Mid(obj, 18))
+                    If UCase(obj.Substring(0, 19)) = "BELDEZO BOTTOM [CM]" Then
+                        ' Position 21 skips the 19-character label and one separator.
+                        obj = Trim(Mid(obj, 21))
                         X.Cells(ExRow, CurrentCol).Value = obj
                         Exit Do
                     End If

@@ -23,13 +23,13 @@ On Error GoTo Error_Renamed
             If Microsoft.VisualBasic.Left(nextline, 1) = "@" Then
                 While Microsoft.VisualBasic.Left(nextline, 1) <> "."
                     nextline = reader.ReadLine
-                    ' Padding keeps the 18-character Substring from throwing on short or empty
+                    ' Padding keeps the 21-character Substring from throwing on short or empty
                     ' lines.
                     nextline = nextline & "                                         "
-                    If UCase(nextline.Substring(0, 18)) = "BELDEZO TOP DEPTH [M]" Then
-                        ' Mid is 1-based: the label and one separator take positions 1 to 19, so
-                        ' the value starts at 20.
-                        nextline = Trim(Mid(nextline, 20))
+                    If UCase(nextline.Substring(0, 21)) = "BELDEZO TOP DEPTH [M]" Then
+                        ' Mid is 1-based: the label and one separator take positions 1 to 22, so
+                        ' the value starts at 23.
+                        nextline = Trim(Mid(nextline, 23))
                         X.Cells(ExRow, CurrentCol).Value = nextline
                         Exit While
                     End If
@@ -64,10 +64,10 @@ On Error GoTo Error_Renamed
                 While Microsoft.VisualBasic.Left(nextline, 1) <> "."
                     nextline = reader.ReadLine
                     nextline = nextline & "                                 "
-                    If UCase(nextline.Substring(0, 21)) = "BELDEZO BOTTOM DEPTH [M]" Then
-                        ' The 21-character label and one separator come first, so the value starts
-                        ' at position 23.
-                        nextline = Trim(Mid(nextline, 23))
+                    If UCase(nextline.Substring(0, 24)) = "BELDEZO BOTTOM DEPTH [M]" Then
+                        ' The 24-character label and one separator come first, so the value starts
+                        ' at position 26.
+                        nextline = Trim(Mid(nextline, 26))
                         X.Cells(ExRow, CurrentCol).Value = nextline
                         Exit While
                     End If

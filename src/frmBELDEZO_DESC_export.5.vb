@@ -19,14 +19,14 @@ Partial Public Class frmBELDEZO_DESC_export
             If Microsoft.VisualBasic.Left(MyLine, 1) = "@" Then    ' if @, then table of contents record is found below
                 Do While Microsoft.VisualBasic.Left(MyLine, 1) <> "."
                     MyLine = SpecFile.ReadLine()
-                    ' Padding guarantees at least 25 characters, so Substring(0, 25) cannot throw
+                    ' Padding guarantees at least 28 characters, so Substring(0, 28) cannot throw
                     ' on a short or empty line.
                     Dim templine As String = MyLine + "                                     "
                     ' UCase makes the label match regardless of case.
-                    If UCase(templine.Substring(0, 25)) = "BELDEZO GENUS SPECIES UPPER:" Then
-                        ' Mid is 1-based, so this keeps the text after the 25-character label;
+                    If UCase(templine.Substring(0, 28)) = "BELDEZO GENUS SPECIES UPPER:" Then
+                        ' Mid is 1-based, so this keeps the text after the 28-character label;
                         ' "BELDEZO Genus Species Upper: G. bulloides" gives "G. bulloides".
-                        MyLine = Trim(Mid(MyLine, 26))
+                        MyLine = Trim(Mid(MyLine, 29))
                         X.Cells(ExRow, CurrentCol).Value = MyLine
                         Exit Do
                     End If
@@ -66,8 +66,8 @@ ErrorHandler:
                     MyLine = SpecFile.ReadLine()
                     Dim templine As String = MyLine + "                                     "
                     ' Same scan as GenSpecUpper, matching the lower label instead.
-                    If UCase(templine.Substring(0, 25)) = "BELDEZO GENUS SPECIES LOWER:" Then
-                        MyLine = Trim(Mid(MyLine, 26))
+                    If UCase(templine.Substring(0, 28)) = "BELDEZO GENUS SPECIES LOWER:" Then
+                        MyLine = Trim(Mid(MyLine, 29))
                         X.Cells(ExRow, CurrentCol).Value = MyLine
                         Exit Do
                     End If

@@ -40,10 +40,10 @@ Partial Public Class frmBELDEZO_DESC_export
 				Do While VB.Left(A, 1) <> "."
 					A = MyReader.ReadLine
 					A = A & "                                     "
-					If UCase(Mid(A, 1, 22)) = "BELDEZO ZONE NAME (SHORT)" Then
-						' Skips the 22-character label and the one character after it, so a line
-						' of 24 characters or fewer yields an empty value.
-						A = Trim(Mid(A, 24))
+					If UCase(Mid(A, 1, 25)) = "BELDEZO ZONE NAME (SHORT)" Then
+						' Skips the 25-character label and the one character after it, so a line
+						' of 26 characters or fewer yields an empty value.
+						A = Trim(Mid(A, 27))
 						X.Cells(ExRow, CurrentCol).Value = A
 						' Only the first matching line in a record is used. A record with no match
 						' leaves its cell empty.
@@ -95,8 +95,8 @@ MyErrorHandler:
 				Do While VB.Left(A, 1) <> "."
 					A = MyReader.ReadLine
 					A = A & "                                       "
-					If UCase(Mid(A, 1, 15)) = "BELDEZO ZONE NAME:" Then
-						A = Trim(Mid(A, 16))
+					If UCase(Mid(A, 1, 18)) = "BELDEZO ZONE NAME:" Then
+						A = Trim(Mid(A, 19))
 						X.Cells(ExRow, CurrentCol).Value = A
 						Exit Do
 					End If

@@ -20,12 +20,12 @@ Partial Public Class frmBELDEZO_DESC_export
             If Microsoft.VisualBasic.Left(OneLine, 1) = "@" Then
                 Do While Microsoft.VisualBasic.Left(OneLine, 1) <> "."
                     OneLine = FileReader.ReadLine
-                    ' Padding keeps Substring(0, 15) from throwing on lines shorter than the key.
+                    ' Padding keeps Substring(0, 18) from throwing on lines shorter than the key.
                     OneLine = OneLine + "                               "
-                    If UCase(OneLine.Substring(0, 15)) = "BELDEZO DATUM NAME" Then
-                        ' Skips the 15-character key and one separator character, so the value
-                        ' starts at column 17.
-                        OneLine = Trim(Microsoft.VisualBasic.Mid(OneLine, 17))
+                    If UCase(OneLine.Substring(0, 18)) = "BELDEZO DATUM NAME" Then
+                        ' Skips the 18-character key and one separator character, so the value
+                        ' starts at column 20.
+                        OneLine = Trim(Microsoft.VisualBasic.Mid(OneLine, 20))
                         X.Cells(ExRow, CurrentCol).Value = OneLine
                         Exit Do
                     End If

@@ -145,10 +145,10 @@ ErrorHandler: 'General error handler.
                 Do While VB.Left(Tmp, 1) <> "."
                     Tmp = ReadFile.ReadLine()
                     Tmp = Tmp & "                           "
-                    If UCase(Tmp.Substring(0, 21)) = "BELDEZO BIOSTRAT COMMENT" Then
-                        ' Skips the 21-character tag and one separator, and the trim drops the
+                    If UCase(Tmp.Substring(0, 24)) = "BELDEZO BIOSTRAT COMMENT" Then
+                        ' Skips the 24-character tag and one separator, and the trim drops the
                         ' padding added above.
-                        Tmp = VB.Trim(VB.Mid(Tmp, 23))
+                        Tmp = VB.Trim(VB.Mid(Tmp, 26))
                         X.Cells(ExRow, CurrentCol).Value = Tmp
                         Exit Do
                     End If
