@@ -41,7 +41,7 @@ Public Class BeldezoTests
         Lims?.Kill()
     End Sub
 
-    ''' <summary>Sets the client type to BELDEZO in Setup and starts the program again, with the project file given, if any.</summary>
+    ''' <summary>Sets the client type to BELDEZO in Setup and starts the program again; a project file given is then written and opened.</summary>
     Private Shared Function StartBeldezo(Optional ByVal ProjectLines As String() = Nothing) As Form1
         NewDataFolder()
         Dim Main = Start()
@@ -53,7 +53,9 @@ Public Class BeldezoTests
         Restart()
         If ProjectLines IsNot Nothing Then File.WriteAllLines(Path.Combine(Module1.BugWinDir, Project), ProjectLines)
         Main = Start()
-        If ProjectLines IsNot Nothing Then Run(Sub() Main.cboProjects.SelectedItem = Project)
+        If ProjectLines Is Nothing Then Return Main
+        AnswerFileDialog(Path.Combine(Module1.BugWinDir, Project))
+        Run(Sub() Main.mnuOpenProject.PerformClick())
         Return Main
     End Function
 
@@ -103,11 +105,11 @@ Public Class BeldezoTests
 
         Assert.Equal({"Sample Type field must have value."}, Messages)
 
+        Run(Sub() Main.Close())
         Restart()
         Main = Start()
+        Assert.Equal({"379", "U1532", "A", "NANNO"}, {Module1.BELDEZO_Expedition, Module1.BELDEZO_Site, Module1.BELDEZO_Hole, Module1.BELDEZO_FossilType})
         Run(Sub()
-                Main.cboProjects.SelectedItem = Project
-                Assert.Equal({"379", "U1532", "A", "NANNO"}, {Module1.BELDEZO_Expedition, Module1.BELDEZO_Site, Module1.BELDEZO_Hole, Module1.BELDEZO_FossilType})
                 Main.cboSamples.SelectedItem = "1.7-1.71"
                 Assert.Equal("379-U1532A-1H-2-W 20/21-NANNO", Module1.BELDEZO_Sample_ID)
                 Assert.Equal("NN19", Trim(Module1.BELDEZO_Zone_Name_Short))
@@ -118,6 +120,7 @@ Public Class BeldezoTests
     <Fact>
     Public Sub EveryBeldezoFieldIsReadBackFromTheRecord()
         Dim Main = StartBeldezo(Fixture())
+        Assert.Equal({"379", "U1532", "A", "NANNO"}, {Module1.BELDEZO_Expedition, Module1.BELDEZO_Site, Module1.BELDEZO_Hole, Module1.BELDEZO_FossilType})
         Run(Sub() Main.cboSamples.SelectedItem = "1.7-1.71")
         Assert.Equal({"379-U1532A-1H-2-W 20/21-NANNO", "20", "21", "1.7", "1.71", "Pseudoemiliania lacunosa Zone", "NN19", "Top Pseudoemiliania lacunosa",
                       "Gephyrocapsa omega", "Pseudoemiliania lacunosa", "Well preserved assemblage"},
