@@ -10,12 +10,10 @@ Public Class frmDeleteSample
         LoadSampleList()
     End Sub
 
+    ' The main window's sample list, which LoadSampleCombo reads from the project's "@" lines.
     Private Sub LoadSampleList()
         lstSamples.Items.Clear()
-        If Not File.Exists(BugWinDir & "\" & Project) Then Exit Sub
-        For Each Line As String In File.ReadAllLines(BugWinDir & "\" & Project)
-            If Strings.Left(Line, 1) = "@" Then lstSamples.Items.Add(Trim(Mid(Line, 2)))
-        Next
+        lstSamples.Items.AddRange(Form1.cboSamples.Items.Cast(Of Object).ToArray())
     End Sub
 
     Private Sub cmdDelete_Click(sender As Object, e As EventArgs) Handles cmdDelete.Click
@@ -37,7 +35,7 @@ Public Class frmDeleteSample
         File.Copy(BugWinDir & "\" & Project, BugWinDir & "\" & Project & ".bak", True)
         File.WriteAllLines(BugWinDir & "\" & Project, Kept)
 
-        LoadSampleList()
         Form1.LoadSampleCombo()
+        LoadSampleList()
     End Sub
 End Class
