@@ -6,12 +6,10 @@ Imports System.IO
 ''' </summary>
 Public Class frmBugCompareWindow
 
+    ' The pictures are the ones frmBugBio, which opens this window, lists beside its taxon.
     Private Sub frmBugCompareWindow_Load(sender As Object, e As EventArgs) Handles Me.Load
         cboComparePicList.Items.Clear()
-        If Not Directory.Exists(BugWinDir & "\User Pictures") Then Exit Sub
-        For Each PicFile As String In GetFilesAnyCase(BugWinDir & "\User Pictures\", "*.jpg")
-            cboComparePicList.Items.Add(Path.GetFileName(PicFile))
-        Next
+        cboComparePicList.Items.AddRange(frmBugBio.cboAltPicList.Items.Cast(Of Object).ToArray())
     End Sub
 
     Private Sub cboComparePicList_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cboComparePicList.SelectedIndexChanged
