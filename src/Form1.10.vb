@@ -40,6 +40,10 @@ ErrorHandler:
         Dim fileDialog As New OpenFileDialog
 
         On Error GoTo ErrorHandler
+        If SampleID <> "" Then
+            MsgBox("You have a sample open.  Close the sample before changing Projects.")
+            Exit Sub
+        End If
 
         fileDialog.InitialDirectory = BugWinDir
         fileDialog.Filter = "BugWin Data Files (*.BWD)|*.BWD;*.bwd"
@@ -112,6 +116,7 @@ ErrorHandler:
             statlblTimer.Text = ""
             statlblTotAbund.Text = "Total: "
             InitializeSampleInfo()
+            SavePreExistingSample = False
         ElseIf nResponse = Windows.Forms.DialogResult.No Then
         ElseIf nResponse = Windows.Forms.DialogResult.Cancel Then
         End If

@@ -97,8 +97,8 @@ ErrHandle:
 
         If SaveFileDialog1.ShowDialog() = Windows.Forms.DialogResult.OK Then
             ' The copy is taken from the C:\BugWin folder. An existing file at the chosen
-            ' destination is overwritten.
-            My.Computer.FileSystem.CopyFile(BugWinDir & "\" & Project, SaveFileDialog1.FileName, True)
+            ' destination is overwritten; the project itself is left as it is.
+            If Path.GetFullPath(SaveFileDialog1.FileName) <> Path.GetFullPath(BugWinDir & "\" & Project) Then My.Computer.FileSystem.CopyFile(BugWinDir & "\" & Project, SaveFileDialog1.FileName, True)
         End If
         Exit Sub
 ErrorHandler:

@@ -168,7 +168,8 @@ Partial Public Class Form1
         If LastCol Mod 2 = 0 Then
             CurrentMiniDictRow = LastRow
             CurrentMiniDictCol = LastCol
-            If e.Button = System.Windows.Forms.MouseButtons.Left Then
+            ' A right click selects the taxon for the context menu without counting it.
+            If e.Button = System.Windows.Forms.MouseButtons.Left Or e.Button = System.Windows.Forms.MouseButtons.Right Then
                 ' A cell matches a taxon by either its abbreviation or its full name, after
                 ' trimming. The lowest index wins, so a duplicate name or abbreviation in the
                 ' master always resolves to its first entry. CheckForDupesinMaster reports such
@@ -180,7 +181,7 @@ Partial Public Class Form1
                         CurrentlySelectedBug = Trim(Fossil(j).SpecName)
                         ' With no sample open, the taxon still becomes the current selection but
                         ' its count is left alone.
-                        If Trim(SampleID) = "" Then Exit Sub
+                        If Trim(SampleID) = "" Or e.Button = System.Windows.Forms.MouseButtons.Right Then Exit Sub
                         '******************Update the Minidict cell *******************************
                         Fossil(j).BugCount = Fossil(j).BugCount + 1
                         ' In NUMS mode the cell shows the raw count. Otherwise it shows the symbol

@@ -96,8 +96,8 @@ Partial Public Class Form1
         ' The taxon name is appended with no separator.
         txtBiostrat.Text = txtBiostrat.Text + CurrentlySelectedBug
     End Sub
-    Private Sub UserMultiplierText_KeyPress(sender As System.Object, e As System.Windows.Forms.KeyPressEventArgs) Handles UserMultiplierText.KeyPress
-        If e.KeyChar = vbCr Then
+    Private Sub UserMultiplierText_KeyUp(sender As System.Object, e As System.Windows.Forms.KeyEventArgs) Handles UserMultiplierText.KeyUp
+        If e.KeyValue = 13 Then 'the Enter Key
             MultiplierVariable = Val(UserMultiplierText.Text)
             ' Val gives 0 for empty or non-numeric text, so such input, like a negative value,
             ' changes nothing.
@@ -136,8 +136,8 @@ Partial Public Class Form1
 
         For r = 0 To NumInMast - 1
             ' Counts are multiplied in place, so repeated use compounds. Example: x2 then x3
-            ' leaves each count at six times its value.
-            Fossil(r).BugCount = Fossil(r).BugCount * MultiplierVariable
+            ' leaves each count at six times its value. The flags "?" (-1) and "+" (-2) stay.
+            If Fossil(r).BugCount > 0 Then Fossil(r).BugCount = Fossil(r).BugCount * MultiplierVariable
         Next
         ' The grid is refreshed before the backup, and the mini-dictionary is reloaded last so it
         ' shows the new counts.

@@ -616,12 +616,13 @@ errhand:
         DataGridCurrentSamp.Columns(2).Width = 100
         DataGridCurrentSamp.Columns(3).Width = 75
 
-        ' The current sample grid has a fixed 200 rows, each 15 px high.
+        ' The current sample grid has a fixed 200 rows, each 20 px high: Mono draws no cell text in
+        ' lower rows.
         DataGridCurrentSamp.RowCount = 200
 
 
         For counter = 0 To DataGridCurrentSamp.RowCount - 1
-            DataGridCurrentSamp.Rows(counter).Height = 15
+            DataGridCurrentSamp.Rows(counter).Height = 20
         Next
         DataGridCurrentSamp.Columns(0).HeaderText = "Num Count"
         DataGridCurrentSamp.Columns(1).HeaderText = "Taxon"

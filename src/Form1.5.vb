@@ -275,6 +275,16 @@ Errorhandler:
         txtZone.Text = ""
         txtMa.Text = ""
         txtEvent.Text = ""
+        cmbConfidence.Text = ""
+        txtSequence.Text = ""
+        ScaleFactor = ""
+        frmSampAttribs.txtScaleFactor.Text = ""
+        System.Array.Clear(ImpFirstOcc, 0, ImpFirstOcc.Length)
+        System.Array.Clear(SignifReocc, 0, SignifReocc.Length)
+        If chkRememberBath.Checked = False Then
+            txtBathymetry.Text = ""
+            CurrentBathNum = ""
+        End If
         ' With a "remember" box checked, the preservation, size or type carries over to the next
         ' sample.
         If chkRemembPreservation.Checked = False Then

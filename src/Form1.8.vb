@@ -288,6 +288,7 @@ ErrorHandler:
         ' ShowDialog blocks, so the prefix below comes from Project as it stands after the dialog
         ' closes.
         frmNewProject.ShowDialog()
+        frmNewProject.Dispose()
 
         'set the project prefix
         Dim ProjBreak As Integer

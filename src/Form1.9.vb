@@ -133,8 +133,8 @@ Processline:
                             Ma = Mid(InputLine, 4)
                             txtMa.Text = Ma
                         ElseIf UCase(InputLine.Substring(0, 10)) = "FORMATION:" Then
-                            frmBiostratComments.txtFormation.Text = Mid(InputLine, 11)
-                            Formation = Mid(InputLine, 11)
+                            frmBiostratComments.txtFormation.Text = Trim(Mid(InputLine, 11))
+                            Formation = Trim(Mid(InputLine, 11))
 
                         ElseIf UCase(InputLine.Substring(0, 5)) = "TIME:" Then
                             ' Worked example: "TIME: 12:30" gives MinuteCount 12 and SecondCount
@@ -148,7 +148,7 @@ Processline:
 
                         ElseIf UCase(InputLine.Substring(0, 6)) = "SECOND" Then
                             SearchLoc = InStr(InputLine, ":")
-                            txtSecondaryComment.Text = Mid(InputLine, SearchLoc + 1)
+                            txtSecondaryComment.Text = Trim(Mid(InputLine, SearchLoc + 1))
 
                         ElseIf UCase(InputLine.Substring(0, 12)) = "SAMPLE TYPE:" Then
                             SearchLoc = InStr(InputLine, ":")
@@ -170,11 +170,22 @@ Processline:
                             frmSampAttribs.txtScaleFactor.Text = Mid(InputLine, SearchLoc + 1)
                             ScaleFactor = Trim(Mid(InputLine, SearchLoc + 1))
 
+                        ElseIf UCase(InputLine.Substring(0, 11)) = "BATHYMETRY:" Then
+                            ' Split at the first "-" as frmBathymetry does: "Bathymetry: 3 - Shelf" gives 3 and Shelf.
+                            SearchLoc = InStr(InputLine, "-")
+                            CurrentBathNum = Trim(Mid(InputLine, 12, SearchLoc - 12))
+                            CurrentBathDescription = Trim(Mid(InputLine, SearchLoc + 1))
+                            txtBathymetry.Text = CurrentBathNum & " - " & CurrentBathDescription
+                        ElseIf UCase(InputLine.Substring(0, 27)) = "IMPORTANT FIRST OCCURRENCE:" Then
+                            ImpFirstOcc(System.Array.IndexOf(ImpFirstOcc, Nothing)) = Trim(Mid(InputLine, 28))
+                        ElseIf UCase(InputLine.Substring(0, 25)) = "SIGNIFICANT REOCCURRENCE:" Then
+                            SignifReocc(System.Array.IndexOf(SignifReocc, Nothing)) = Trim(Mid(InputLine, 26))
+
                         ElseIf InputLine.Substring(0, 1) = "*" Then
                             ' FootnoteRow counts from 0, so this assumes dgvFootnotes has no rows
                             ' when the load starts.
                             dgvFootnotes.RowCount = dgvFootnotes.RowCount + 1
-                            dgvFootnotes.Rows(FootnoteRow).Cells(0).Value = Mid(InputLine, 2)
+                            dgvFootnotes.Rows(FootnoteRow).Cells(0).Value = Trim(Mid(InputLine, 2))
                             FootnoteRow = FootnoteRow + 1
 
                         Else

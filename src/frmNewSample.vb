@@ -18,6 +18,18 @@ Public Class frmNewSample
         Dim SampleCount As Integer
         Dim LastSamplefile As StreamWriter
 
+        SampleID = txtNewSample.Text
+        For SampleCount = 0 To (Form1.cboSamples.Items.Count - 1)
+            ' Comparison uses the trimmed ID against the existing sample list; a match clears the
+            ' entry and leaves the main window unchanged.
+            If Trim(SampleID) = Form1.cboSamples.Items(SampleCount) Then
+                MsgBox("This sample already exists.  You must create a new sample.")
+                txtNewSample.Text = ""
+                SampleID = ""
+                Exit Sub
+            End If
+        Next
+
         ' Split mode writes two empty records, suffixed _coarse and _fine, to the project file
         ' instead of making the new ID the current sample.
         If chkSplit.Checked = True Then
@@ -38,19 +50,6 @@ Public Class frmNewSample
 
         ' stop timer from saving to Bugwin.txt file until sample data is input
         Form1.Timer1.Enabled = True
-
-        SampleID = txtNewSample.Text
-        For SampleCount = 0 To (Form1.cboSamples.Items.Count - 1)
-            ' Comparison uses the trimmed ID against the existing sample list; a match clears the
-            ' entry and leaves the main window unchanged.
-            If Trim(SampleID) = Form1.cboSamples.Items(SampleCount) Then
-                MsgBox("This sample already exists.  You must create a new sample.")
-                txtNewSample.Text = ""
-                SampleID = ""
-                LastSamplefile.Close()
-                Exit Sub
-            End If
-        Next
 
         LastSamplefile.WriteLine(SampleID)
         If chkSplit.Checked = False Then

@@ -67,7 +67,8 @@ HandleErr:
             NumRecoverSamps = NumRecoverSamps + 1
         Next
         ' The list must be filled before this call, which drops the listed samples from the .BKR
-        ' copy.
+        ' copy, taken again here so that an earlier recovery in this dialog is kept.
+        FileCopy(BugWinDir & "\" & Project, BackupPath & ProjectPrefix & ".BKR")
         CreateRecoverSampTmp()
         For cnt = 0 To NumRecoverSamps - 1
             ' Recovered samples are appended after the remaining data, so they end up at the

@@ -79,14 +79,15 @@ Public Class frmSortSamples
                             SamSort.WriteLine(InputLine)
 
                             ' Copies the sample's lines up to and including the first one starting
-                            ' with ".". The added spaces keep Substring valid on empty lines.
+                            ' with ".". The added spaces keep Substring valid on empty lines; they
+                            ' are not written.
                             Do
                                 Flag1 = Flag1 + 1
 
                                 InputLine = Data2(Flag1) & "   "
 
                                 If Trim(InputLine) <> "" Then
-                                    SamSort.WriteLine(InputLine)
+                                    SamSort.WriteLine(Data2(Flag1))
                                 End If
                             Loop Until InputLine.Substring(0, 1) = "."
                             Exit For

@@ -78,11 +78,12 @@ Public Class ProjectTests
         Dim Offered As String() = Nothing
         WhenShown("frmNewProject", Sub(F)
                                        Dim P = CType(F, frmNewProject)
-                                       Offered = {P.cmbOffCountry.Text, P.cmbArea.Text, P.cmbOffOperator.Text, P.cmbOnCountry.Text, P.cmbOnOperator.Text}
+                                       Offered = {P.cmbOffCountry.Text, P.cmbArea.Text, P.cmbOffOperator.Text, P.cmbOnCountry.Text, P.cmbOnOperator.Text, P.txtProspect.Text, P.txtProjectName.Text}
                                        P.butCancel.PerformClick()
                                    End Sub)
         Run(Sub() Main.mnubutNewProject.PerformClick())
-        Assert.Equal({"Norway", "North Sea", "Acme", "Norway", "Acme"}, Offered)
+        ' The lists are offered again; what was typed for the last project is not.
+        Assert.Equal({"Norway", "North Sea", "Acme", "Norway", "Acme", "", ""}, Offered)
         Assert.Empty(Messages)
     End Sub
 
@@ -101,6 +102,26 @@ Public Class ProjectTests
         AnswerFileDialog(Path.Combine(Folder, "Copy of Other.bwd"))
         Run(Sub() Main.mnuSaveProjectAs.PerformClick())
         Assert.Equal(Lines("Other.BWD"), Lines("Copy of Other.bwd"))
+
+        ' Saved as itself, the project is left as it is.
+        Dim Before = Lines("Other.BWD")
+        AnswerFileDialog(Path.Combine(Folder, "Other.BWD"))
+        AnswerMessage("OK")
+        Run(Sub() Main.mnuSaveProjectAs.PerformClick())
+        Assert.Equal(Before, Lines("Other.BWD"))
+        Messages.Clear()
+
+        ' With a sample open, another project is not opened.
+        Run(Sub()
+                Main.cboSamples.SelectedItem = "500"
+                Main.mnuOpenProject.PerformClick()
+            End Sub)
+        Assert.Equal({"You have a sample open.  Close the sample before changing Projects."}, Messages)
+        Assert.Equal("Other.BWD", Module1.Project)
+        Messages.Clear()
+        AnswerMessage("Yes")
+        Run(Sub() Raise(Main.mnuAbortCurrentSample, "MouseUp", New MouseEventArgs(MouseButtons.Left, 1, 1, 1, 0)))
+        Messages.Clear()
 
         Run(Sub()
                 Main.cboProjects.SelectedItem = "Crazy Cat MC 999 TX1 ST2.bwd"

@@ -47,6 +47,9 @@ Public Class SampleTests
                 Assert.Equal("3", CStr(Main.DataGridMiniDict.Rows(1).Cells(1).Value))
                 Assert.Equal("Total:  4", Main.statlblTotAbund.Text)
                 Assert.True(Main.Timer1.Enabled)
+                ' Mono draws no cell text in rows lower than 20 px.
+                Assert.Equal({"3", "Coccolithus pelagicus"}, {CStr(Main.DataGridCurrentSamp.Rows(0).Cells(0).Value), Trim(Main.DataGridCurrentSamp.Rows(0).Cells(1).Value)})
+                Assert.True(Main.DataGridCurrentSamp.Rows(0).Height >= 20)
             End Sub)
         Assert.Contains("=Coccolithus pelagicus                     [3    ]  0200000000", Lines("Crazy Cat MC 999 TX1 ST2\1060.sam"))
         Assert.Equal("1060", Lines("LastSample.txt")(0))
@@ -61,13 +64,24 @@ Public Class SampleTests
         Assert.Empty(Messages)
     End Sub
 
+    ''' <summary>An ID already in the project is refused before LastSample.txt or the split records are written.</summary>
     <Fact>
     Public Sub SplitSampleWritesCoarseAndFineRecords()
         NewDataFolder()
+        Dim Before = Lines(Project)
         Dim Main = Start()
         Run(Sub()
                 Main.ts1butNewSample.PerformClick()
                 NewSample().chkSplit.Checked = True
+                NewSample().txtNewSample.Text = "1000"
+                NewSample().butOK.PerformClick()
+            End Sub)
+        Assert.Equal({"This sample already exists.  You must create a new sample."}, Messages)
+        Assert.Equal(Before, Lines(Project))
+        Assert.Equal("1030", Lines("LastSample.txt")(0))
+        Messages.Clear()
+        Run(Sub()
+                NewSample().txtNewSample.Text = "1060"
                 NewSample().butOK.PerformClick()
             End Sub)
         Assert.Equal({"@1060_coarse", "Total Abundance:                            [    0]", "...", "@1060_fine", "Total Abundance:                            [    0]", "..."}, Lines(Project).Skip(Lines(Project).Length - 6))
@@ -94,6 +108,11 @@ Public Class SampleTests
                 Raise(Main.DataGridMiniDict, "CellEndEdit", New DataGridViewCellEventArgs(1, 2))
                 Assert.Equal(25, Module1.Fossil(2).BugCount)
 
+                ' The context menu counts the taxon right-clicked, not the one clicked before.
+                ClickCell(Main.DataGridMiniDict, 3, 0, MouseButtons.Right)
+                MiniMenu(Main, "+10")
+                Assert.Equal({25, 10}, {Module1.Fossil(2).BugCount, Module1.Fossil(3).BugCount})
+
                 Main.butShowMaster.PerformClick()
                 Main.DataGridMastDict.CurrentCell = Main.DataGridMastDict.Rows(0).Cells(0)
                 Raise(Main.DataGridMastDict, "CellMouseClick", New DataGridViewCellMouseEventArgs(0, 0, 1, 1, New MouseEventArgs(MouseButtons.Left, 1, 1, 1, 0)))
@@ -101,9 +120,10 @@ Public Class SampleTests
                 Main.mnuCountPlus1.PerformClick()
                 Main.mnuCountMinus1.PerformClick()
                 Assert.Equal(1, Module1.Fossil(0).BugCount)
-                Assert.Equal("Total:  26", Main.statlblTotAbund.Text)
+                Assert.Equal("Total:  36", Main.statlblTotAbund.Text)
             End Sub)
         Assert.Contains("=Cyclicargolithus floridanus               [25   ]  0200000000", Lines("Crazy Cat MC 999 TX1 ST2\1060.sam"))
+        Assert.Contains("=Discoaster brouweri                       [10   ]  0200000000", Lines("Crazy Cat MC 999 TX1 ST2\1060.sam"))
         Assert.Empty(Messages)
     End Sub
 
@@ -145,10 +165,14 @@ Public Class SampleTests
                     ClickCell(Main.DataGridMiniDict, 1, 0)
                 Next
                 ClickCell(Main.DataGridMiniDict, 8, 0)
+                ClickCell(Main.DataGridMiniDict, 4, 0, MouseButtons.Right)
+                Main.mnuFlagQuestionable2.PerformClick()
+                ClickCell(Main.DataGridMiniDict, 5, 0, MouseButtons.Right)
+                Main.mnuFlagsPlus.PerformClick()
                 Main.Multiply_2.PerformClick()
-                Assert.Equal({6, 2}, {Module1.Fossil(1).BugCount, Module1.Fossil(8).BugCount})
+                Assert.Equal({6, 2, -1, -2}, {Module1.Fossil(1).BugCount, Module1.Fossil(8).BugCount, Module1.Fossil(4).BugCount, Module1.Fossil(5).BugCount})
                 Main.UserMultiplierText.Text = "3"
-                Raise(Main.UserMultiplierText, "KeyPress", New KeyPressEventArgs(vbCr))
+                Raise(Main.UserMultiplierText, "KeyUp", New KeyEventArgs(Keys.Enter))
                 Assert.Equal({18, 6}, {Module1.Fossil(1).BugCount, Module1.Fossil(8).BugCount})
                 Main.DataGridMiniDict.CurrentCell = Main.DataGridMiniDict.Rows(1).Cells(0)
                 Main.txtMultiplyIndivBugCount.Text = "10"
@@ -163,9 +187,9 @@ Public Class SampleTests
     Public Sub FlagsOccurrencesAndCommentsAreSaved()
         Dim Main = StartInNewSample()
         Run(Sub()
-                ClickCell(Main.DataGridMiniDict, 4, 0)
+                ClickCell(Main.DataGridMiniDict, 4, 0, MouseButtons.Right)
                 Main.mnuFlagQuestionable2.PerformClick()
-                ClickCell(Main.DataGridMiniDict, 5, 0)
+                ClickCell(Main.DataGridMiniDict, 5, 0, MouseButtons.Right)
                 Main.mnuFlagsPlus.PerformClick()
                 ClickCell(Main.DataGridMiniDict, 6, 0)
                 Main.mnuImpFirstOcc.PerformClick()
@@ -187,6 +211,15 @@ Public Class SampleTests
                       "=Helicosphaera carteri                     [    1]  0200000000",
                       "=Reticulofenestra pseudoumbilicus          [    1]  0200000000",
                       "Total Abundance:                           [    3]", "..."}, Record("1060"))
+
+        ' Re-opened and saved again, the sample keeps its occurrences; another sample gets none.
+        Dim Saved = Lines(Project)
+        Run(Sub() Main.cboSamples.SelectedItem = "1060")
+        SaveSample(Main)
+        Assert.Equal(Saved, Lines(Project))
+        Run(Sub() Main.cboSamples.SelectedItem = "1000")
+        SaveSample(Main)
+        Assert.Equal(Saved, Lines(Project))
         Assert.Empty(Messages)
     End Sub
 
@@ -232,16 +265,31 @@ Public Class SampleTests
                                     End Sub)
         Run(Sub()
                 Main.toolbutSampAttribs.PerformClick()
+                Main.cmbConfidence.Text = "High"
+                Main.txtSequence.Text = "S1"
                 Main.dgvFootnotes.Rows.Add("Caved material")
                 ClickCell(Main.DataGridMiniDict, 1, 0)
             End Sub)
         SaveSample(Main)
-        Assert.Equal({"! Top NN5", "Secondary Comment: some reworking", "Sample Type: Sidewall Core", "Sample Size: 50 g",
+        Assert.Equal({"! Top NN5", "Confidence: High", "Sequence: S1", "Secondary Comment: some reworking", "Sample Type: Sidewall Core", "Sample Size: 50 g",
                       "Sample Preservation: Good", "Scale Factor: 2", "Bathymetry: 3 - Outer Neritic (100-200 m)",
                       "Zone: NN5", "Age: Middle Miocene", "Ma: 14.5", "Formation: Example Fm", "Event: LO S. heteromorphus",
                       "=Coccolithus pelagicus                     [    1]  0200000000",
                       "Total Abundance:                           [    1]", "$ Lithology: 70% Sand,30% Shale,",
                       "Lithologic Accessories: pyrite", "*Caved material", "..."}, Record("1060"))
+
+        ' Re-opened and saved again, the record stays as it was; the next sample carries none of it.
+        Dim Saved = Lines(Project)
+        Run(Sub() Main.cboSamples.SelectedItem = "1060")
+        SaveSample(Main)
+        Assert.Equal(Saved, Lines(Project))
+        Run(Sub()
+                Main.ts1butNewSample.PerformClick()
+                NewSample().butOK.PerformClick()
+                ClickCell(Main.DataGridMiniDict, 1, 0)
+            End Sub)
+        SaveSample(Main)
+        Assert.Empty(Record("1090").Where(Function(L) L.StartsWith("Confidence") Or L.StartsWith("Sequence") Or L.StartsWith("Scale") Or L.StartsWith("Bathymetry")))
         Assert.Empty(Messages)
     End Sub
 
@@ -306,6 +354,17 @@ Public Class SampleTests
         Assert.Equal("", Module1.SampleID)
         Assert.Equal(0, Module1.Fossil(1).BugCount)
         Assert.Equal(Before, Lines(Project))
+
+        ' Aborting a re-opened sample leaves the next new sample a new one, appended when saved.
+        Run(Sub() Main.cboSamples.SelectedItem = "1000")
+        AnswerMessage("Yes")
+        Run(Sub()
+                Raise(Main.mnuAbortCurrentSample, "MouseUp", New MouseEventArgs(MouseButtons.Left, 1, 1, 1, 0))
+                Main.ts1butNewSample.PerformClick()
+                NewSample().butOK.PerformClick()
+            End Sub)
+        SaveSample(Main)
+        Assert.Equal(Before.Concat({"@1090", "Sample Type: Ditch Cuttings", "Sample Size: 10 g", "Total Abundance:                           [    0]", "..."}), Lines(Project))
     End Sub
 
     ''' <summary>Delete removes the chosen record from its "@" line through its "." line, and refuses the open sample.</summary>
@@ -336,23 +395,34 @@ Public Class SampleTests
         Assert.Contains("@1030", Lines(Project))
     End Sub
 
+    ''' <summary>Each Recover Now in the dialog adds its samples to what the earlier ones recovered.</summary>
     <Fact>
     Public Sub BackupSamplesAreRecovered()
         Dim Main = StartInNewSample()
-        Run(Sub() ClickCell(Main.DataGridMiniDict, 1, 0))
-        AnswerMessage("Yes")
-        Run(Sub() Raise(Main.mnuAbortCurrentSample, "MouseUp", New MouseEventArgs(MouseButtons.Left, 1, 1, 1, 0)))
+        For Each Id In {"1060", "1090"}
+            If Id = "1090" Then Run(Sub()
+                                        Main.ts1butNewSample.PerformClick()
+                                        NewSample().butOK.PerformClick()
+                                    End Sub)
+            Run(Sub() ClickCell(Main.DataGridMiniDict, 1, 0))
+            AnswerMessage("Yes")
+            Run(Sub() Raise(Main.mnuAbortCurrentSample, "MouseUp", New MouseEventArgs(MouseButtons.Left, 1, 1, 1, 0)))
+        Next
         Assert.DoesNotContain("@1060", Lines(Project))
 
         WhenShown("frmRecoverBakSamps", Sub(F)
                                             Dim R = CType(F, frmRecoverBakSamps)
-                                            Assert.Equal({"1060.sam"}, R.CheckedListBox1.Items.Cast(Of String).ToArray())
-                                            R.CheckedListBox1.SetItemChecked(0, True)
+                                            Assert.Equal({"1060.sam", "1090.sam"}, R.CheckedListBox1.Items.Cast(Of String).OrderBy(Function(I) I).ToArray())
+                                            R.CheckedListBox1.SetItemChecked(R.CheckedListBox1.Items.IndexOf("1060.sam"), True)
+                                            R.cmdRecoverNow.PerformClick()
+                                            R.CheckedListBox1.SetItemChecked(R.CheckedListBox1.Items.IndexOf("1060.sam"), False)
+                                            R.CheckedListBox1.SetItemChecked(R.CheckedListBox1.Items.IndexOf("1090.sam"), True)
                                             R.cmdRecoverNow.PerformClick()
                                             R.cmdExit.PerformClick()
                                         End Sub)
         Run(Sub() Main.RecoverBackupSamplesToolStripMenuItem.PerformClick())
-        Assert.Equal({"@1060", "Sample Type: Ditch Cuttings", "Sample Size: 10 g", "=Coccolithus pelagicus                     [1    ]  0200000000", "..."}, Lines(Project).Skip(Lines(Project).Length - 5))
+        Assert.Equal({"@1060", "Sample Type: Ditch Cuttings", "Sample Size: 10 g", "=Coccolithus pelagicus                     [1    ]  0200000000", "...",
+                      "@1090", "Sample Type: Ditch Cuttings", "Sample Size: 10 g", "=Coccolithus pelagicus                     [1    ]  0200000000", "..."}, Lines(Project).Skip(Lines(Project).Length - 10))
         Assert.Empty(Messages.Where(Function(M) Not M.StartsWith("Are you SURE")))
     End Sub
 
@@ -368,7 +438,7 @@ Public Class SampleTests
                                         CType(F, frmSortSamples).cmdExit.PerformClick()
                                     End Sub)
         Run(Sub() Main.ToolStripMenuItem1.PerformClick())
-        Assert.Equal(Before.Where(Function(L) L.Trim <> ""), Lines(Project).Select(Function(L) L.TrimEnd()))
+        Assert.Equal(Before.Where(Function(L) L.Trim <> ""), Lines(Project))
     End Sub
     <Fact>
     Public Sub BeepsOnceWhenTheTotalReachesTheSetValue()
