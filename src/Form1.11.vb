@@ -312,7 +312,7 @@ ErrHandle:
             For I = 0 To NumInMast - 1
                 ' Only the first master entry with the same trimmed abbreviation is recoloured.
                 ' The loop exits as soon as it finds it.
-                If Trim(CurrentAbbrev) = Trim(Fossil(I).Abbrev) Then
+                If Trim(CurrentAbbrev) = Trim(Fossil(I).Abbrev) Or Trim(CurrentAbbrev) = Trim(Fossil(I).SpecName) Then
                     DataGridMastDict.Rows(I).Cells(3).Style.BackColor = SelectedColor
                     ' The colour name is stored as the cell text, so it is what gets saved with
                     ' the dictionary.
@@ -464,7 +464,7 @@ ErrHandle:
             For I = 0 To NumInMast - 1
                 ' Text colour is handled the same way as background colour, but uses master column
                 ' 4.
-                If Trim(CurrentAbbrev) = Trim(Fossil(I).Abbrev) Then
+                If Trim(CurrentAbbrev) = Trim(Fossil(I).Abbrev) Or Trim(CurrentAbbrev) = Trim(Fossil(I).SpecName) Then
                     DataGridMastDict.Rows(I).Cells(4).Style.ForeColor = SelectedColor
                     ' The colour name is stored as text so the text colour is saved with the
                     ' dictionary.

@@ -297,6 +297,7 @@ DontWantAnError:
         End If
         ' This also runs after Cancel, putting the current mini dictionary name back in the combo.
         cboMiniDicts.Text = CurrentMini
+        statlblMiniDic.Text = "Mini Dic: " & CurrentMini
         Exit Sub
 DontWantAnError:
         'close any open files:
@@ -319,6 +320,7 @@ DontWantAnError:
         ' This runs whether or not a file was chosen. On Cancel the current mini dictionary is
         ' reloaded.
         cboMiniDicts.Text = CurrentMini
+        statlblMiniDic.Text = "Mini Dic: " & CurrentMini
         LoadMiniDict()
 
         Exit Sub

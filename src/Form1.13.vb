@@ -413,18 +413,20 @@ Snock:
         MsgBox("Error getting list of bugs from data file. " & Err.Number & " - " & Err.Description)
     End Sub
     Private Sub butIncreaseFont_Click(sender As Object, e As EventArgs) Handles butIncreaseFont.Click
-        MasterDictFontSize = DataGridMastDict.Font.Size
+        MasterDictFontSize = DataGridMastDict.DefaultCellStyle.Font.Size
         MasterDictFontSize = MasterDictFontSize + 2
         ' The size changes in steps of 2 from the current font size and is kept between 5 and 50
         ' points.
         If MasterDictFontSize > 50 Then MasterDictFontSize = 50
-        DataGridMastDict.Font = New Font("Arial", MasterDictFontSize, FontStyle.Regular)
+        DataGridMastDict.DefaultCellStyle.Font = New Font("Arial", MasterDictFontSize, FontStyle.Regular)
+        DataGridMastDict.Invalidate()
     End Sub
     Private Sub butDecreaseFont_Click(sender As Object, e As EventArgs) Handles butDecreaseFont.Click
-        MasterDictFontSize = DataGridMastDict.Font.Size
+        MasterDictFontSize = DataGridMastDict.DefaultCellStyle.Font.Size
         MasterDictFontSize = MasterDictFontSize - 2
         If MasterDictFontSize < 5 Then MasterDictFontSize = 5
-        DataGridMastDict.Font = New Font("Arial", MasterDictFontSize, FontStyle.Regular)
+        DataGridMastDict.DefaultCellStyle.Font = New Font("Arial", MasterDictFontSize, FontStyle.Regular)
+        DataGridMastDict.Invalidate()
     End Sub
     Public Sub mnuSendToMini_Click(sender As Object, e As EventArgs) Handles mnuSendToMini.Click
         On Error GoTo Snock

@@ -347,7 +347,7 @@ ErrorHandler:
 
         If CurrentAbbrev <> "" Then
             For CurrentMastNum = 0 To NumInMast - 1
-                If Trim(CurrentAbbrev) = Trim(Fossil(CurrentMastNum).Abbrev) Then
+                If Trim(CurrentAbbrev) = Trim(Fossil(CurrentMastNum).Abbrev) Or Trim(CurrentAbbrev) = Trim(Fossil(CurrentMastNum).SpecName) Then
                     CurrentlySelectedBug = Trim(Fossil(CurrentMastNum).SpecName)
                     Exit For
                 End If

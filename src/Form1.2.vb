@@ -29,6 +29,8 @@ Partial Public Class Form1
 
         'Split the form between the left (DatagridView for Current Sample) and the right (DatagridView for Master and Mini Dict)
         ToolStripContainer1.Height = 95
+        ' Mono lays out a toolbar text box 0 px wide unless the box inside has a minimum width.
+        txtSearchMaster.TextBox.MinimumSize = New Size(txtSearchMaster.Width, 0)
         ' DoubleBuffered is not public on DataGridView, so it is set through reflection to reduce
         ' flicker when the grids redraw.
         Dim Propinfo As PropertyInfo = GetType(DataGridView).GetProperty("DoubleBuffered", BindingFlags.Instance Or BindingFlags.NonPublic)

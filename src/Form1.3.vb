@@ -53,9 +53,9 @@ MiniDictTaxonColWidth:
         End If
 SetMiniDictFont:
         If frmGridSettings.chkBold.Checked Then
-            DataGridMiniDict.Font = New Font("Arial", MiniDictFontSize, FontStyle.Bold)
+            DataGridMiniDict.DefaultCellStyle.Font = New Font("Arial", MiniDictFontSize, FontStyle.Bold)
         Else
-            DataGridMiniDict.Font = New Font("Arial", MiniDictFontSize, FontStyle.Regular)
+            DataGridMiniDict.DefaultCellStyle.Font = New Font("Arial", MiniDictFontSize, FontStyle.Regular)
         End If
         Exit Sub
 PROC_ERR:

@@ -669,7 +669,7 @@ Partial Public Class Form1
                         ' 5.
                         If MasterDictFontSize > 50 Then MasterDictFontSize = 50
                         If MasterDictFontSize < 5 Then MasterDictFontSize = 10
-                        DataGridMastDict.Font = New System.Drawing.Font("Arial", MasterDictFontSize, FontStyle.Regular)
+                        DataGridMastDict.DefaultCellStyle.Font = New System.Drawing.Font("Arial", MasterDictFontSize, FontStyle.Regular)
                     Case "[BELDEZO Preservation Code]"
                         frmBELDEZO_DESC_export.txtPresCode.Text = sr.ReadLine()
 

@@ -448,8 +448,8 @@ ErrorHandler:
         Process.Start("notepad.exe", """" & BugWinDir & "\" & CurrentMini & """")
     End Sub
 
-    Private Sub cboMiniDicts_MouseDown(sender As Object, e As MouseEventArgs) Handles cboMiniDicts.MouseDown
-        ' Refills the list on every mouse-down, before the drop-down opens.
+    Private Sub cboMiniDicts_DropDown(sender As Object, e As EventArgs) Handles cboMiniDicts.DropDown
+        ' Refills the list every time it drops down (Mono raises no MouseDown for a toolbar combo).
         LoadMiniDictCombo()
     End Sub
 

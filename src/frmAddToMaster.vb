@@ -2,9 +2,6 @@ Public Class frmAddToMaster
     Private Sub cmdAddNow_Click(sender As Object, e As EventArgs) Handles cmdAddNow.Click
         On Error GoTo Err_AddNow
 
-        NumInMast = NumInMast + 1
-        Form1.DataGridMastDict.RowCount = NumInMast + 1
-
         Dim Add As String = txtAddToMaster.Text
 
         If Add = "" Then
@@ -17,6 +14,9 @@ Public Class frmAddToMaster
             txt10DigitCode.BackColor = Color.Red
             Exit Sub
         End If
+        ' The taxon is counted only once it is accepted.
+        NumInMast = NumInMast + 1
+        Form1.DataGridMastDict.RowCount = NumInMast + 1
 
         'load into data grid on Form1
         Form1.DataGridMastDict.Rows(NumInMast - 1).HeaderCell.Value = Str(NumInMast)

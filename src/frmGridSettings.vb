@@ -125,9 +125,9 @@ ErrorHandler:
     Private Sub chkBold_Click(sender As System.Object, e As System.EventArgs) Handles chkBold.Click
 
         If chkBold.Checked Then
-            Form1.DataGridMiniDict.Font = New Font("Arial", MiniDictFontSize, FontStyle.Bold)
+            Form1.DataGridMiniDict.DefaultCellStyle.Font = New Font("Arial", MiniDictFontSize, FontStyle.Bold)
         Else
-            Form1.DataGridMiniDict.Font = New Font("Arial", MiniDictFontSize, FontStyle.Regular)
+            Form1.DataGridMiniDict.DefaultCellStyle.Font = New Font("Arial", MiniDictFontSize, FontStyle.Regular)
         End If
     End Sub
 

@@ -71,6 +71,8 @@ Public Class frmMiniDicEditBug
             ' with the new abbreviation.
             Form1.DataGridMiniDict.Rows(CurrentMiniDictRow).Cells(CurrentMiniDictCol).Value = Trim(txtBugAbbrev.Text)
         End If
+        ' In full-name mode the cell shows the full name instead.
+        If Full_Abbrev_Mode = "FULLNAME" Then Form1.DataGridMiniDict.Rows(CurrentMiniDictRow).Cells(CurrentMiniDictCol).Value = Trim(txtFullMasterName.Text)
         Dim MiniDictRow, MiniDictCol As Integer
         Dim ThisBug As String
         ' Walk down each column, then jump two columns right; stop at the first blank cell or once
@@ -85,9 +87,9 @@ Loop1:
         Else
             '     find the name in the dictionary and write full name to new minidict after the change
             For CandNum = 0 To NumInMast
-                ' Every master record with this trimmed abbreviation writes its full padded name;
-                ' no match writes nothing.
-                If ThisBug = Trim(Fossil(CandNum).Abbrev) Then
+                ' Every master record with this trimmed abbreviation or full name writes its full
+                ' padded name; no match writes nothing.
+                If ThisBug = Trim(Fossil(CandNum).Abbrev) Or ThisBug = Trim(Fossil(CandNum).SpecName) Then
                     MiniStreamW.WriteLine(Fossil(CandNum).SpecName)
                 End If
             Next CandNum

@@ -67,6 +67,8 @@ Public Class DictionaryTests
         Dim Main = Start()
         Run(Sub()
                 Main.butShowMaster.PerformClick()
+                ' Mono lays out a toolbar text box 0 px wide, where nothing can be typed.
+                Assert.True(Main.txtSearchMaster.TextBox.Width >= 100)
                 Main.txtSearchMaster.Text = "Sphenolithus"
                 Main.butSearchMaster.PerformClick()
                 Assert.Equal(8, Main.DataGridMastDict.CurrentCell.RowIndex)
@@ -124,8 +126,11 @@ Public Class DictionaryTests
                 Main.SelectMiniDictionaryToolStripMenuItem.PerformClick()
                 Assert.Equal("Dis kugler", Main.DataGridMiniDict.Rows(1).Cells(0).Value)
                 Assert.Equal("", Main.DataGridMiniDict.Rows(2).Cells(0).Value)
-                Main.LoadMiniDictCombo()
-                Assert.Equal({"Miocene.dic", "Short.DIC"}, Main.cboMiniDicts.Items.Cast(Of String).OrderBy(Function(N) N))
+                Assert.Equal("Mini Dic: Short.DIC", Main.statlblMiniDic.Text)
+                ' The combo lists the folder's mini dictionaries as it drops down, a new one too.
+                File.WriteAllLines(Path.Combine(Folder, "Later.dic"), {"Discoaster hamatus"})
+                Raise(Main.cboMiniDicts, "DropDown", EventArgs.Empty)
+                Assert.Equal({"Later.dic", "Miocene.dic", "Short.DIC"}, Main.cboMiniDicts.Items.Cast(Of String).OrderBy(Function(N) N))
                 Main.cboMiniDicts.SelectedItem = "Miocene.dic"
                 Assert.Equal("Miocene.dic", Module1.CurrentMini)
                 Assert.Equal("Rew Cretac", Main.DataGridMiniDict.Rows(11).Cells(0).Value)
@@ -141,6 +146,7 @@ Public Class DictionaryTests
         Run(Sub()
                 Main.CreateNewMiniDicToolStripMenuItem.PerformClick()
                 Assert.Equal("New.dic", Module1.CurrentMini)
+                Assert.Equal("Mini Dic: New.dic", Main.statlblMiniDic.Text)
                 For Each Row In {4, 8, 2}
                     SelectMasterCell(Main, Row, 0)
                     Main.mnuSendToMini.PerformClick()
@@ -192,12 +198,52 @@ Public Class DictionaryTests
         Assert.Empty(Messages)
     End Sub
 
+    ''' <summary>In full-name mode a taxon's colours and name are found and kept by its full name.</summary>
+    <Fact>
+    Public Sub FullNameModeFindsTheTaxonByItsFullName()
+        NewDataFolder()
+        Dim Main = Start()
+        WhenShown("frmGridSettings", Sub(F)
+                                         Raise(CType(F, frmGridSettings).radioFullName, "Click", EventArgs.Empty)
+                                         CType(F, frmGridSettings).butOK.PerformClick()
+                                     End Sub)
+        Run(Sub()
+                Main.toolbutGridSettings.PerformClick()
+                ClickCell(Main.DataGridMiniDict, 1, 0, MouseButtons.Right)
+                Raise(Main.DataGridMiniDict, "CellMouseEnter", New DataGridViewCellEventArgs(0, 1))
+                Main.MiniDicBkgOrange.PerformClick()
+                Main.BlueMiniDicText.PerformClick()
+                Main.toolbutRefreshMinidic.PerformClick()
+                Assert.Equal({Color.Orange, Color.Blue}, {Main.DataGridMiniDict.Rows(1).Cells(0).Style.BackColor, Main.DataGridMiniDict.Rows(1).Cells(0).Style.ForeColor})
+            End Sub)
+        Assert.Equal(MasterLine("Coccolithus pelagicus", "Coc pelagi", "0200000000", "Orange", "Blue"), Lines(Master)(1))
+
+        Dim Dic = Lines("Miocene.dic")
+        WhenShown("frmMiniDicEditBug", Sub(F)
+                                           Dim E = CType(F, frmMiniDicEditBug)
+                                           Assert.Equal("Coccolithus pelagicus", E.txtFullMasterName.Text)
+                                           E.txtFullMasterName.Text = "Coccolithus braarudii"
+                                           E.cmdSave.PerformClick()
+                                       End Sub)
+        Run(Sub()
+                Raise(Main.DataGridMiniDict, "CellMouseEnter", New DataGridViewCellEventArgs(0, 1))
+                Main.EditThisBugNameToolStripMenuItem.PerformClick()
+                Assert.Equal("Coccolithus braarudii", Main.DataGridMiniDict.Rows(1).Cells(0).Value)
+                Main.mnuMastDictApplyChanges.PerformClick()
+            End Sub)
+        Assert.Equal(MasterLine("Coccolithus braarudii", "Coc pelagi", "0200000000", "Orange", "Blue"), Lines(Master)(1))
+        Assert.Equal(12, Lines(Master).Length)
+        Assert.Equal(Dic.Select(Function(L) L.Trim().Replace("Coccolithus pelagicus", "Coccolithus braarudii")), Lines("Miocene.dic").Select(Function(L) L.Trim()))
+        Assert.Empty(Messages)
+    End Sub
+
     ''' <summary>Names the master lacks are offered to it when the mini dictionary loads: added, skipped or removed.</summary>
     <Fact>
     Public Sub UnknownMiniDictionaryNamesAreAddedSkippedOrRemoved()
         Dim Folder = NewDataFolder()
         File.AppendAllLines(Path.Combine(Folder, "Miocene.dic"), {"Amaurolithus primus", "Catinaster coalitus", "Discoaster bellus"})
         For Each Answer As Action(Of frmAddToMaster) In {Sub(A As frmAddToMaster)
+                                                             A.cmdAddNow.PerformClick()
                                                              A.txt10DigitCode.Text = "0200000000"
                                                              A.cmdAddNow.PerformClick()
                                                          End Sub,
@@ -206,13 +252,17 @@ Public Class DictionaryTests
             WhenShown("frmAddToMaster", Sub(F) Answer(CType(F, frmAddToMaster)))
         Next
         Dim Main = Start()
+        ' Refused for its empty Type ID code, the taxon is added once with it.
+        Assert.Equal(13, Lines(Master).Length)
         Assert.Equal(MasterLine("Amaurolithus primus", "Ama prim", "0200000000", "White", "Black"), Lines(Master).Last())
         Assert.Equal({"Amaurolithus primus", "Catinaster coalitus"}, Lines("Miocene.dic").Skip(12))
         Run(Sub()
                 Assert.Equal("Ama prim", Main.DataGridMiniDict.Rows(12).Cells(0).Value)
                 Assert.Equal("", Main.DataGridMiniDict.Rows(13).Cells(0).Value)
+                Main.mnuMastDictApplyChanges.PerformClick()
             End Sub)
-        Assert.Empty(Messages)
+        Assert.Equal(13, Lines(Master).Length)
+        Assert.Equal({"Type ID Code is mandatory. Fossils that are to be totaled with in situ assemblage should be a number greater than 0."}, Messages)
     End Sub
 
     <Fact>
@@ -240,6 +290,9 @@ Public Class DictionaryTests
         Run(Sub()
                 Main.toolbutGridSettings.PerformClick()
                 Assert.Equal(16, Main.DataGridMiniDict.RowCount)
+                ' The cells take the fonts (the designer's cell font would win over the grid's).
+                Assert.Equal({12.0!, 12.0!}, {Main.DataGridMiniDict.DefaultCellStyle.Font.Size, Main.DataGridMastDict.DefaultCellStyle.Font.Size})
+                Assert.True(Main.DataGridMiniDict.DefaultCellStyle.Font.Bold)
                 Main.Close()
             End Sub)
         Assert.Equal(MasterLine("Calcidiscus leptoporus", "Cal leptop", "0200000000", "Red", "Blue"), Lines(Master)(0))
@@ -250,9 +303,9 @@ Public Class DictionaryTests
                 Assert.Equal(16, Main.DataGridMiniDict.RowCount)
                 Assert.Equal(155, Main.DataGridMiniDict.Columns(0).Width)
                 Assert.Equal(23, Main.DataGridMiniDict.Rows(0).Height)
-                Assert.Equal(12.0!, Main.DataGridMiniDict.Font.Size)
-                Assert.True(Main.DataGridMiniDict.Font.Bold)
-                Assert.Equal(12.0!, Main.DataGridMastDict.Font.Size)
+                Assert.Equal(12.0!, Main.DataGridMiniDict.DefaultCellStyle.Font.Size)
+                Assert.True(Main.DataGridMiniDict.DefaultCellStyle.Font.Bold)
+                Assert.Equal(12.0!, Main.DataGridMastDict.DefaultCellStyle.Font.Size)
                 Assert.Equal("Calcidiscus leptoporus", Main.DataGridMiniDict.Rows(0).Cells(0).Value)
                 Assert.Equal(Color.Red, Main.DataGridMiniDict.Rows(0).Cells(0).Style.BackColor)
                 Assert.Equal(Color.Blue, Main.DataGridMiniDict.Rows(0).Cells(0).Style.ForeColor)
