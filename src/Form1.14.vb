@@ -216,10 +216,6 @@ ErrorHandler:
 
             If Trim(DESCRecString) <> "" Then
 
-                ' Padding lets the Substring calls below run on lines shorter than the length they
-                ' cut.
-                DESCRecString = DESCRecString & "                                  "
-
                 ' A sample block starts with a line beginning "@". Row 0 holds that line and the
                 ' block's later lines fill columns 1 upward. Nonblank lines outside a block are
                 ' not stored, so they are not written back.
@@ -236,6 +232,10 @@ ErrorHandler:
                     SampCounter = SampCounter + 1
                     CommentCounter = 1
                 End If
+            Else
+                ' A blank line outside a block is copied at once, so the one after the marker
+                ' keeps its place.
+                TempSamp.WriteLine(DESCRecString)
             End If
 
 
@@ -251,10 +251,9 @@ ErrorHandler:
             CommentCounter = 0
             Do
                 If Trim(FullSampleData(SampCounter, CommentCounter)) <> "" Then
-                    FullSampleData(SampCounter, CommentCounter) = FullSampleData(SampCounter, CommentCounter) & "                                    "
                     ' "BELDEZO SAMPLE ID:" is 18 characters and is compared in upper case. The ID is
                     ' everything from character 19 on.
-                    If UCase(FullSampleData(SampCounter, CommentCounter).Substring(0, 18)) = "BELDEZO SAMPLE ID:" Then
+                    If UCase(Strings.Left(FullSampleData(SampCounter, CommentCounter), 18)) = "BELDEZO SAMPLE ID:" Then
                         SampID = Mid(FullSampleData(SampCounter, CommentCounter), 19)
 
                         ' The loop does not stop at the first match. If an ID appears twice in the

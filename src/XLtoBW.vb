@@ -447,7 +447,9 @@ Errhand:
         xlWorkBooks = Nothing
         X = Nothing
 
-        Form1.cboProjects.Text = Project
+        ' Selected as the user's own choice in the combo is, so that its handler switches to it.
+        If Not Form1.cboProjects.Items.Contains(Project) Then Form1.cboProjects.Items.Add(Project)
+        Form1.cboProjects.SelectedItem = Project
         MsgBox("Your current project has been changed to: " & Project)
 
 ' A successful close falls through to here as well. On any error, such as no workbook ever opened,
@@ -576,6 +578,7 @@ Errhand:
         Dim TOL As Integer = 0
 
         On Error GoTo ErrHand
+        System.Array.Clear(OtherField_1, 0, OtherField_1.Length) ' nothing is kept from an earlier workbook
         
         Do
             FieldCol = FieldCol + 1 ' start with first column.
@@ -604,6 +607,7 @@ ErrHand:
         Dim I As Integer = 0
 
         On Error GoTo ErrHand
+        System.Array.Clear(OtherField_2, 0, OtherField_2.Length) ' nothing is kept from an earlier workbook
 
         Do
             FieldCol = FieldCol + 1 ' start with first column.
@@ -629,6 +633,7 @@ ErrHand:
         Dim I As Integer = 0
 
         On Error GoTo ErrHand
+        System.Array.Clear(OtherField_3, 0, OtherField_3.Length) ' nothing is kept from an earlier workbook
 
         Do
             FieldCol = FieldCol + 1 ' start with first column.
@@ -655,6 +660,7 @@ ErrHand:
         Dim I As Integer = 0
 
         On Error GoTo ErrHand
+        System.Array.Clear(OtherField_4, 0, OtherField_4.Length) ' nothing is kept from an earlier workbook
 
         Do
             FieldCol = FieldCol + 1 ' start with first column.
@@ -681,6 +687,7 @@ ErrHand:
         Dim I As Integer = 0
 
         On Error GoTo ErrHand
+        System.Array.Clear(OtherField_5, 0, OtherField_5.Length) ' nothing is kept from an earlier workbook
 
         Do
             FieldCol = FieldCol + 1 ' start with first column.
@@ -707,6 +714,7 @@ ErrHand:
         Dim I As Integer = 0
 
         On Error GoTo ErrHand
+        System.Array.Clear(OtherField_6, 0, OtherField_6.Length) ' nothing is kept from an earlier workbook
 
         Do
             FieldCol = FieldCol + 1 ' start with first column.
@@ -733,6 +741,7 @@ ErrHand:
         Dim I As Integer = 0
 
         On Error GoTo ErrHand
+        System.Array.Clear(OtherField_7, 0, OtherField_7.Length) ' nothing is kept from an earlier workbook
 
         Do
             FieldCol = FieldCol + 1 ' start with first column.
@@ -759,6 +768,7 @@ ErrHand:
         Dim I As Integer = 0
 
         On Error GoTo ErrHand
+        System.Array.Clear(OtherField_8, 0, OtherField_8.Length) ' nothing is kept from an earlier workbook
 
         Do
             FieldCol = FieldCol + 1 ' start with first column.

@@ -45,7 +45,7 @@ Partial Public Class frmBELDEZO_DESC_export
                             ' overlapping ranges the last one wins. With no match the cell stays
                             ' blank.
                             If Val(tmp) >= TaxLo(positn) And Val(tmp) <= TaxHi(positn) Then
-                                X.Cells(ExRow, CurrentCol).Value = TaxAbundSymb(positn) + " " + "[" + txtBodyCode.Text + "]"
+                                X.Cells(ExRow, CurrentCol).Value = TaxAbundSymb(positn) + " " + "[" + txtGrpAbundCode.Text + "]"
                             End If
                         Next
                         Exit Do

@@ -119,8 +119,9 @@ ErrDesc:
             Me.Height = grpBELDEZO_Sample.Height + 75
             lblExpedSiteHole.Text = BELDEZO_Expedition & "-" & BELDEZO_Site & "-" & BELDEZO_Hole
             cboBELDEZO_SampleType.Text = BELDEZO_Samptype
-            ' Querying the service needs a non-blank sample type, so the type is filled in first.
-            LoadSamplesCombo()
+            ' Querying the service needs a non-blank sample type, so the type is filled in first;
+            ' with none saved yet the list loads once the user picks one.
+            If Trim(BELDEZO_Samptype) <> "" Then LoadSamplesCombo()
         Else
             grpIndustryNewSample.Left = 15
             grpIndustryNewSample.Top = 15

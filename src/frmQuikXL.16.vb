@@ -32,23 +32,23 @@ Partial Class frmQuikXL
                 TempLine = ""
                 Do Until Strings.Left(L, 1) = "."
                     L = tr.ReadLine()
-                    ' Keywords match in any case anywhere in the line, and the value is what
-                    ' follows the first colon; without a colon the whole trimmed line is used. The
+                    ' Keywords match in any case at the start of the line (so "Sample Type: Core"
+                    ' is no Core line), and the value is what follows the colon. The
                     ' CORE line resets the label, so it must come first in a record. For example,
                     ' Core: 3, Section: 2, Interval 1: 10, Interval 2: 12 give 3 - 2, 10 - 12.
-                    If InStr(UCase(L), "CORE") Then
+                    If UCase(Strings.Left(L, 5)) = "CORE:" Then
                         iSlash = InStr(L, ":")
                         TempLine = Trim(Mid(L, iSlash + 1))
                     End If
-                    If InStr(UCase(L), "SECTION") Then
+                    If UCase(Strings.Left(L, 8)) = "SECTION:" Then
                         iSlash = InStr(L, ":")
                         TempLine = TempLine & " - " & Trim(Mid(L, iSlash + 1))
                     End If
-                    If InStr(UCase(L), "INTERVAL 1") Then
+                    If UCase(Strings.Left(L, 11)) = "INTERVAL 1:" Then
                         iSlash = InStr(L, ":")
                         TempLine = TempLine & ", " & Trim(Mid(L, iSlash + 1))
                     End If
-                    If InStr(UCase(L), "INTERVAL 2") Then
+                    If UCase(Strings.Left(L, 11)) = "INTERVAL 2:" Then
                         iSlash = InStr(L, ":")
                         TempLine = TempLine & " - " & Trim(Mid(L, iSlash + 1))
                     End If

@@ -21,7 +21,12 @@ Partial Class frmQuikXL
         cmdClearAll.Visible = False
 
         ' The lists stop at the first blank name, so groups after a gap in the 20 slots are never
-        ' offered.
+        ' offered. They are filled afresh at each opening.
+        cboCustomGroup1.Items.Clear()
+        cboCustomGroup2.Items.Clear()
+        cboCustomGroup3.Items.Clear()
+        cboCustomGroup4.Items.Clear()
+        cboCustomGroup5.Items.Clear()
         For Z = 0 To 19
             If Trim(HistoGroupName(Z)) = "" Then Exit For
             cboCustomGroup1.Items.Add(HistoGroupName(Z))

@@ -249,6 +249,7 @@ LOOP_Well_Info:
             ' columns, while "@ 1000-" puts "1000-" whole in the first column.
             If strXL.Substring(0, 1) = "@" Then
                 Temp = Trim(Mid(strXL, 2))
+                strCheck = ""
                 At_Sign_Chars = InStr(Temp, "-")
                 If At_Sign_Chars <> 0 Then
                     ItemAnalyzed = Temp.Substring(0, At_Sign_Chars - 1)

@@ -103,7 +103,7 @@ Public Class BeldezoTests
         Assert.Equal({"@1.7-1.71", "BELDEZO Sample ID: 379-U1532A-1H-2-W 20/21-NANNO", "BELDEZO Top Depth [m]: 1.7", "BELDEZO Bottom Depth [m]: 1.71",
                       "BELDEZO Zone name (short): NN19", "BELDEZO Datum name: Top P. lacunosa"}, Lines(Project).SkipWhile(Function(L) L <> "@1.7-1.71").Take(6))
 
-        Assert.Equal({"Sample Type field must have value."}, Messages)
+        Assert.Empty(Messages)
 
         Run(Sub() Main.Close())
         Restart()
@@ -135,14 +135,15 @@ Public Class BeldezoTests
         Dim Main = StartBeldezo(Fixture())
         WhenShown("frmBELDEZO_DESC_export", Sub(F)
                                                  CType(F, frmBELDEZO_DESC_export).txtPresCode.Text = "P"
+                                                 CType(F, frmBELDEZO_DESC_export).txtGrpAbundCode.Text = "GA"
                                                  CType(F, frmBELDEZO_DESC_export).cmdExport.PerformClick()
                                                  F.Close()
                                              End Sub)
         Run(Sub() Main.ExportToIODPDESCFormatToolStripMenuItem1.PerformClick())
         Dim Sheet = ExcelWindow()
         Assert.Equal(26, Array.IndexOf(ExcelRow(Sheet, 1), "File Data") + 1)
-        Assert.Equal("379-U1532A-1H-2-W 20/21-NANNO|20|21|1.7|1.71|NN19|Pseudoemiliania lacunosa Zone|Top Pseudoemiliania lacunosa|Gephyrocapsa omega|Pseudoemiliania lacunosa|G [P]|F []||R []|||||||R []||||Well preserved assemblage|", String.Join("|", ExcelRow(Sheet, 2)))
-        Assert.Equal("379-U1532A-2H-CC-PAL-NANNO|||9.55|9.6|||||||C []|||C []|||||||||||", String.Join("|", ExcelRow(Sheet, 3)))
+        Assert.Equal("379-U1532A-1H-2-W 20/21-NANNO|20|21|1.7|1.71|NN19|Pseudoemiliania lacunosa Zone|Top Pseudoemiliania lacunosa|Gephyrocapsa omega|Pseudoemiliania lacunosa|G [P]|F [GA]||R []|||||||R []||||Well preserved assemblage|", String.Join("|", ExcelRow(Sheet, 2)))
+        Assert.Equal("379-U1532A-2H-CC-PAL-NANNO|||9.55|9.6|||||||C [GA]|||C []|||||||||||", String.Join("|", ExcelRow(Sheet, 3)))
         Assert.Empty(Messages)
     End Sub
 
@@ -163,8 +164,8 @@ Public Class BeldezoTests
         File.WriteAllLines(Path.Combine(Module1.BugWinDir, "BELDEZO_DESC_Export.csv"), {"379-U1532A-2H-CC-PAL-NANNO,9.57", "379-U1532A-9H-1-W 1/2-NANNO,80.1"})
         Run(Sub() Main.SynchronizeSampleIDWithDatabaseToolStripMenuItem.PerformClick())
         Assert.Equal(Fixture(), Lines(Project & ".bk2"))
-        Assert.Equal({"@1.7-1.71", "@9.57"}, Lines(Project).Where(Function(L) L.StartsWith("@")).Select(Function(L) Trim(L)))
-        Assert.Equal(Fixture().Where(Function(L) Trim(L) <> "" And Not L.StartsWith("@")), Lines(Project).Where(Function(L) Trim(L) <> "" And Not L.StartsWith("@")).Select(Function(L) L.TrimEnd()))
+        ' Only the @ line of the listed sample changes.
+        Assert.Equal(Fixture().Select(Function(L) If(L = "@9.55-9.6", "@9.57", L)), Lines(Project))
         Assert.Equal({"Your data file has been synched with the BELDEZO database.  Sample depths have been updated."}, Messages)
     End Sub
 End Class

@@ -17,7 +17,9 @@ Public Class ExcelTests
 
     <Fact>
     Public Sub QuickExcelLoadWritesEveryColumn()
-        NewDataFolder()
+        Dim Folder = NewDataFolder()
+        File.AppendAllLines(Path.Combine(Folder, "Crazy Cat MC 999 TX1 ST2.bwd"), {"@1060", "Core: 3", "Section: 2", "Interval 1: 10", "Interval 2: 12", "Sample Type: Core",
+                                                                                   "=Coccolithus pelagicus                     [    1]  0200000000", "Total Abundance:                           [    1]", "..."})
         Dim Main = Start()
         WhenShown("frmSetup", Sub(F)
                                   CType(F, frmSetup).dgvGroups.Rows(0).SetValues("Index taxa", "12")
@@ -50,6 +52,17 @@ Public Class ExcelTests
         Assert.Equal({"4", "4"}, {Sample1000(36), Sample1030(36)})
         Assert.Equal({"12", "8", "5", "3", "2", "0"}, Sample1000.Skip(38))
         Assert.Equal({"10", "6", "0", "4", "0", "1"}, Sample1030.Skip(38))
+        ' The Core line is read, not the "Sample Type: Core" line.
+        Assert.Equal({"1060", "3 - 2, 10 - 12"}, {ExcelRow(Sheet, 6)(0), ExcelRow(Sheet, 6)(37)})
+
+        ' Opened again, the custom group lists offer each group once.
+        Dim Groups As String() = Nothing
+        WhenShown("frmQuikXL", Sub(F)
+                                   Groups = QuikXL.cboCustomGroup1.Items.Cast(Of String).ToArray()
+                                   QuikXL.cmdQuit.PerformClick()
+                               End Sub)
+        Run(Sub() Main.QuickExcelDataLoadToolStripMenuItem.PerformClick())
+        Assert.Equal({"Index taxa"}, Groups)
         Assert.Empty(Messages)
     End Sub
     ''' <summary>Taxa go in first downhole, first uphole, alphabetical or Type ID order.</summary>
@@ -178,9 +191,11 @@ Public Class ExcelTests
                 Assert.Equal(7, Module1.Fossil(1).BugCount)
             End Sub)
         Assert.Equal({"BugWare Data File " & Path.Combine(Folder, "site1.BWD") & " has been created.", "Your current project has been changed to: site1.BWD"}, Messages)
+        ' Quit switches to the new project as choosing it in the combo does.
+        Run(Sub() Assert.Equal("Project: site1.BWD", Main.statlblProject.Text))
+        Assert.Contains("site1.BWD", Lines("default.fil"))
 
-        Restart()
-        Main = Start()
+        ' A second import in the same session takes nothing from the first workbook (site2 has no Lithology).
         AnswerFileDialog(Path.Combine(Folder, "site2.xlsx"))
         AnswerFileDialog(Path.Combine(Folder, "site2.BWD"))
         WhenShown("XLtoBW", Sub(F)
@@ -190,6 +205,9 @@ Public Class ExcelTests
                                 X.txtTaxaColumn.Text = "B"
                                 X.txtSampIDColumn.Text = "A"
                                 X.txtSampIDRow.Text = "3"
+                                X.cmdShowTaxa.PerformClick()
+                                X.cmdShowSampIDs.PerformClick()
+                                X.cboOtherField1.Text = "Lithology"
                                 X.optSymbols.Checked = True
                                 X.cmdDefineSymbols.PerformClick()
                                 X.cmdDoIt.PerformClick()
@@ -213,7 +231,8 @@ Public Class ExcelTests
     ''' <summary>The Excel summary lists the chosen header items and sample columns; its choices are saved and read back.</summary>
     <Fact>
     Public Sub ExcelSummaryListsTheChosenItemsAndKeepsItsSettings()
-        NewDataFolder()
+        Dim Folder = NewDataFolder()
+        File.AppendAllLines(Path.Combine(Folder, "Crazy Cat MC 999 TX1 ST2.bwd"), {"@1060-1090", "! Top A", "...", "@1120", "! Top B", "..."})
         Dim Main = Start()
         WhenShown("frmXL_Summary", Sub(F)
                                        Dim S = CType(F, frmXL_Summary)
@@ -229,6 +248,9 @@ Public Class ExcelTests
         Assert.Equal({"PROSPECT: CRAZY CAT", "AREA: MUSTANG ISLAND", "BLOCK: 999", "OPERATOR: EXAMPLE OPERATOR", "PALEONTOLOGIST: J. SMITH"}, Enumerable.Range(4, 5).Select(Function(R) ExcelRow(Sheet, R)(0)))
         Assert.Equal({"Sample Depth", "", "Sample - TVD", "Biostrat Comments", "Secondary Comment", "Age", "Zone", "Ma", "Event"}, ExcelRow(Sheet, 11).Take(9))
         Assert.Equal({"1030", "", "", "Middle Miocene", "", "Middle Miocene", "NN5", "", ""}, ExcelRow(Sheet, 12).Take(9))
+        ' A single depth after a depth range has no bottom depth of its own.
+        Assert.Equal({"1060", "1090", "", "Top A"}, ExcelRow(Sheet, 13).Take(4))
+        Assert.Equal({"1120", "", "", "Top B"}, ExcelRow(Sheet, 14).Take(4))
 
         Restart()
         Main = Start()
