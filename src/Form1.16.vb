@@ -8,6 +8,7 @@ Partial Public Class Form1
 
     Private Sub ExportToMSWordToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles ExportToMSWordToolStripMenuItem.Click
         frmExportWord.ShowDialog()
+        frmExportWord.Dispose() ' the next export starts with its own Word and document
     End Sub
 
     Private Sub cboProjects_Click(sender As Object, e As EventArgs) Handles cboProjects.Click
@@ -162,10 +163,6 @@ Partial Public Class Form1
                                     DepthBef(nrowsort) = DepthBef(nrowsort).Substring(0, UnderscorePos - 1)
                                     DepthBef(nrowsort + 1) = "                                                     "
                                 End If
-                                If DepthBef(nrowsort).Substring(0, 2) = " A" Then
-                                    DepthBef(nrowsort) = "Zone: " + Mid(DepthBef(nrowsort), 7)
-
-                                End If
                                 'get Line of abundance for 2nd sample on same sheet used for combining and setting to 0 line - also do comments below and make all equal
                                 If DepthBef(nrowsort).Substring(0, 1) = "=" Or DepthBef(nrowsort).Substring(0, 1) = "-" Then
                                     If DepthBef(nrowsort).Substring(0, 33) = DepthBef(nrowsort + 1).Substring(0, 33) Then
@@ -218,8 +215,8 @@ Partial Public Class Form1
                         End If
 
                         For nrow = 0 To NumAbundSamps - 1
-                            ' This also restores "..." and the zone lines for depths written without
-                            ' merging.
+                            ' This also restores "..." and the zone lines, after the merge above has kept
+                            ' one of two equal zone lines.
                             If Trim(DepthBef(nrow)) = "xxx" Then DepthBef(nrow) = "..."
                             If Strings.Left(DepthBef(nrow), 4) = " AAA" Then DepthBef(nrow) = "Zone: " + Mid(DepthBef(nrow), 7)
                             'write DepthBef array and move cursor down one line
@@ -247,6 +244,7 @@ Partial Public Class Form1
 
     Private Sub AddTVDDepthsToBWDToolStripMenuItem_Click_1(sender As Object, e As EventArgs) Handles AddTVDDepthsToBWDToolStripMenuItem.Click
         FrmImportTVD.ShowDialog()
+        FrmImportTVD.Dispose() ' the next opening starts with an empty depth list
     End Sub
 
 

@@ -396,7 +396,7 @@ GetBugData:
                         ' "." ends the current sample's block and returns to the outer loop to
                         ' look for the next "@" line.
                         If InputLine.Substring(0, 1) = "." Then GoTo GotAllSpecs
-                        If UCase(InputLine.Substring(0, 7)) = "PALEONT" Then
+                        If UCase(Strings.Left(InputLine, 7)) = "PALEONT" Then
                             temp = InStr(InputLine, ":")
                             SampleDatArray(NumSamp, 1) = (Trim(Mid(InputLine, temp + 1)))
                         End If

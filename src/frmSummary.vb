@@ -168,10 +168,12 @@ Public Class frmSummary
                     Else
                         Select Case Line.Substring(0, 1)
                             Case "!"
-                                TopComm = Trim(Mid(Line, 2)) & "; "
-                                Found = True
-                                TopComms(TopCommCount) = TopLine & " - " & TopComm
-                                TopCommCount = TopCommCount + 1
+                                If chkTopComment.Checked Then
+                                    TopComm = Trim(Mid(Line, 2)) & "; "
+                                    Found = True
+                                    TopComms(TopCommCount) = TopLine & " - " & TopComm
+                                    TopCommCount = TopCommCount + 1
+                                End If
                             Case ")"
                                 BathymetryChange(BathymetryCount) = TopLine
                                 Bathymetrys(BathymetryCount) = Trim(Mid(Line, 2))
@@ -357,6 +359,8 @@ ErrorHandler:
         chkTopComment.Checked = True
         chkSecondaryComment.Checked = True
         chkZone.Checked = True
+        chkMa.Checked = True
+        chkEvent.Checked = True
     End Sub
 
     Public Sub WriteSettings()

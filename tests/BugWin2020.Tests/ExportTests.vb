@@ -5,12 +5,14 @@ Public Class ExportTests
     <Fact>
     Public Sub CommaDelimitedFileIsWrittenAndViewed()
         Dim Folder = NewDataFolder()
+        ' Lines shorter than 7 characters, as the program writes them, are read past.
+        File.AppendAllLines(Path.Combine(Folder, Project), {"@1060", "! NN5", "Ma: 12", "=Coccolithus pelagicus                     [    3]  0200000000", "Total Abundance:                           [    3]", "..."})
         Dim Main = Start()
         Run(Sub() Main.CreateCommaDelimitedFileToolStripMenuItem.PerformClick())
         Assert.Equal(Path.Combine(Folder, Prefix & ".CSV"), Path.GetFullPath(NotepadFile()))
         Assert.Equal({"BugWin 2016 Data file: " & Project, "",
                       "Depth1,Depth2,Paleont,Coccolithus pelagicus,Cyclicargolithus floridanus,Discoaster brouweri,Sphenolithus heteromorphus,Reworked Cretaceous,Discoaster hamatus",
-                      "1000,,,12,8,5,3,2,", "1030,,,10,6,,4,,1"}, File.ReadAllText(Path.Combine(Folder, Prefix & ".CSV")).Split({vbCrLf, vbLf}, StringSplitOptions.None).Take(5))
+                      "1000,,,12,8,5,3,2,", "1030,,,10,6,,4,,1", "1060,,,3,,,,,"}, File.ReadAllText(Path.Combine(Folder, Prefix & ".CSV")).Split({vbCrLf, vbLf}, StringSplitOptions.None).Take(6))
         Assert.Empty(Messages)
     End Sub
 
@@ -19,9 +21,11 @@ Public Class ExportTests
     Public Sub TextSummaryIsWrittenAndKeepsItsChoices()
         Dim Folder = NewDataFolder()
         Dim Main = Start()
+        Dim SelectedAll As Boolean
         WhenShown("frmSummary", Sub(F)
                                     Dim S = CType(F, frmSummary)
                                     S.Button1.PerformClick()
+                                    SelectedAll = S.chkMa.Checked And S.chkEvent.Checked
                                     S.chkBath.Checked = False
                                     S.cmdCreateSummary.PerformClick()
                                     S.Close()
@@ -32,16 +36,23 @@ Public Class ExportTests
         Assert.Equal("Prospect:         Crazy Cat", Summary(0))
         Assert.Contains(Summary, Function(L) L.Contains("NN5"))
         Assert.Contains(Summary, Function(L) L.Contains("Middle Miocene"))
+        Assert.True(SelectedAll)
 
         Restart()
         Main = Start()
+        Dim Kept As Boolean()
         WhenShown("frmSummary", Sub(F)
                                     Dim S = CType(F, frmSummary)
-                                    Assert.True(S.chkZone.Checked)
-                                    Assert.False(S.chkBath.Checked)
+                                    Kept = {S.chkZone.Checked, S.chkBath.Checked}
+                                    S.chkTopComment.Checked = False
+                                    S.cmdCreateSummary.PerformClick()
                                     S.Close()
                                 End Sub)
         Run(Sub() Main.ProjectSummaryToolStripMenuItem.PerformClick())
+        NotepadFile()
+        Assert.Equal({True, False}, Kept)
+        ' Unticked, the top comment ("! Middle Miocene") is left out; the age stays.
+        Assert.Contains("1030 - Middle Miocene; NN5", Lines(Prefix & ".sum").Select(Function(L) L.TrimEnd("; ".ToCharArray())))
         Assert.Empty(Messages)
     End Sub
 
@@ -78,6 +89,14 @@ Public Class ExportTests
         Assert.Contains("1000", Document)
         Assert.Contains("Biostrat Comment: Middle Miocene", Document)
         Assert.Contains("Coccolithus pelagicus".PadRight(43) & "[   12]", Document)
+
+        ' A second export in the session makes its own document, with the project once.
+        WhenShown("frmExportWord", Sub(F)
+                                       CType(F, frmExportWord).cmdExportNow.PerformClick()
+                                       CType(F, frmExportWord).cmdQuit.PerformClick()
+                                   End Sub)
+        Run(Sub() Main.ExportToMSWordToolStripMenuItem.PerformClick())
+        Assert.Equal(Document, Lines(Prefix & ".doc"))
         Assert.Empty(Messages)
     End Sub
 
@@ -156,6 +175,19 @@ Public Class ExportTests
         Assert.Equal({"985", "1013.5"}, FromLas)
         Assert.Equal({"970", "997"}, FromSurvey)
         Assert.Equal(Before.Where(Function(L) L.Trim() <> "").SelectMany(Function(L) If(L = "@1000", {L, "TVD: 970"}, If(L = "@1030", {L, "TVD: 997"}, {L}))), Lines(Project))
+
+        ' Opened again, the grid lists the project's two depths once (and two spare rows).
+        Dim Rows As Integer
+        WhenShown("FrmImportTVD", Sub(F)
+                                      Dim T = CType(F, FrmImportTVD)
+                                      T.RadBut_DirSurvey.Checked = True
+                                      T.txtTVDFile.Text = Path.Combine(Folder, "well.tvd")
+                                      T.CmdLoadTVD.PerformClick()
+                                      Rows = T.DgvMD_TVD.RowCount
+                                      T.Button1.PerformClick()
+                                  End Sub)
+        Run(Sub() Main.AddTVDDepthsToBWDToolStripMenuItem.PerformClick())
+        Assert.Equal(2 + 2, Rows)
         Assert.Empty(Messages)
     End Sub
 
@@ -182,7 +214,7 @@ Public Class ExportTests
         Dim Folder = NewDataFolder()
         Dim Before = Lines(Project)
         File.AppendAllLines(Path.Combine(Folder, Project), {
-            "@1060_coarse", "=Coccolithus pelagicus                     [    4]  0200000000", "=Discoaster brouweri                       [    1]  0200000000",
+            "@1060_coarse", "Zone: NN5", "=Coccolithus pelagicus                     [    4]  0200000000", "=Discoaster brouweri                       [    1]  0200000000",
             "Total Abundance:                           [    5]", "...",
             "@1060_fine", "Zone: NN5", "=Coccolithus pelagicus                     [    6]  0200000000", "=Sphenolithus heteromorphus                [    2]  2200000000",
             "Total Abundance:                           [    8]", "..."})
