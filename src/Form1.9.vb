@@ -171,7 +171,8 @@ Processline:
                             ScaleFactor = Trim(Mid(InputLine, SearchLoc + 1))
 
                         ElseIf UCase(InputLine.Substring(0, 11)) = "BATHYMETRY:" Then
-                            ' Split at the first "-" as frmBathymetry does: "Bathymetry: 3 - Shelf" gives 3 and Shelf.
+                            ' Split at the first "-" as frmBathymetry does: "Bathymetry: 3 - Shelf"
+                            ' gives 3 and Shelf.
                             SearchLoc = InStr(InputLine, "-")
                             CurrentBathNum = Trim(Mid(InputLine, 12, SearchLoc - 12))
                             CurrentBathDescription = Trim(Mid(InputLine, SearchLoc + 1))

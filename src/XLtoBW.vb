@@ -447,7 +447,7 @@ Errhand:
         xlWorkBooks = Nothing
         X = Nothing
 
-        ' Selected as the user's own choice in the combo is, so that its handler switches to it.
+        ' Selected in the project combo like a user's choice, so that its handler switches to it.
         If Not Form1.cboProjects.Items.Contains(Project) Then Form1.cboProjects.Items.Add(Project)
         Form1.cboProjects.SelectedItem = Project
         MsgBox("Your current project has been changed to: " & Project)
