@@ -40,7 +40,7 @@ Public Class ExportTests
 
         Restart()
         Main = Start()
-        Dim Kept As Boolean()
+        Dim Kept As Boolean() = Nothing
         WhenShown("frmSummary", Sub(F)
                                     Dim S = CType(F, frmSummary)
                                     Kept = {S.chkZone.Checked, S.chkBath.Checked}
