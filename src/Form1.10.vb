@@ -570,6 +570,8 @@ ErrorHandler:
     End Sub
 
     Private Sub mnuMasterShowPicture_Click(sender As Object, e As EventArgs) Handles mnuMasterShowPicture.Click
+        ' The master's selected row is the taxon, not the last mini dictionary cell passed over.
+        CurrentAbbrev = ""
         ShowImage()
     End Sub
 End Class

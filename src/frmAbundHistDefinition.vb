@@ -74,11 +74,11 @@ GetSpecsErr:
     End Sub
 
     Private Sub cmdSaveList_Click(sender As Object, e As EventArgs) Handles cmdSaveList.Click
-        ' The file and SpecList must be written before frmAbundHisto reloads its list and redraws.
+        ' The file and SpecList must be written before frmAbundHisto reloads its list. It redraws
+        ' once this dialog has closed.
         SaveList()
         frmAbundHisto.LoadBugsToPlotList()
         frmAbundHisto.DefineBoxes()
-        frmAbundHisto.RefreshAllCurves()
         Me.Close()
     End Sub
     Sub SaveList() ' Saves the bugs to plot List

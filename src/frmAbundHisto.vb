@@ -45,9 +45,13 @@ Public Class frmAbundHisto
         If AbundHistoFormLoadedAlready = False Then
             LoadBugsToPlotList()
             DefineBoxes()
-            RefreshAllCurves()
             AbundHistoFormLoadedAlready = True
         End If
+    End Sub
+
+    Private Sub frmAbundHisto_Shown(sender As Object, e As EventArgs) Handles MyBase.Shown
+        ' The columns are drawn on the window itself, so they can only be drawn once it is shown.
+        RefreshAllCurves()
     End Sub
 
     Private Sub txtTopUserDepth_TextChanged(sender As Object, e As EventArgs) Handles txtTopUserDepth.TextChanged
@@ -62,6 +66,10 @@ Public Class frmAbundHisto
     End Sub
     Public Sub RefreshAllCurves()
         Dim SpecIndex As Integer
+        ' Waiting paints are done and the window is painted first, so nothing drawn earlier, or
+        ' covered since, is left over and nothing painted later wipes the columns.
+        Application.DoEvents()
+        Me.Refresh()
         'Redraw total abundance box
         DrawScale()
         DrawTotAbund()
@@ -82,6 +90,7 @@ Public Class frmAbundHisto
 
     Private Sub cmdDefinitions_Click(sender As Object, e As EventArgs) Handles cmdDefinitions.Click
         frmAbundHistDefinition.ShowDialog()
+        RefreshAllCurves()
     End Sub
     Public Sub LoadBugsToPlotList()
         Dim SpecCode As String
@@ -133,6 +142,12 @@ L4:
 
     Public Sub DefineBoxes()
         Dim I As Integer
+        'Remove the boxes of the previous plot list
+        For I = 0 To 100
+            If txtScale(I) IsNot Nothing Then txtScale(I).Dispose()
+            If ButScaleDown(I) IsNot Nothing Then ButScaleDown(I).Dispose()
+            If ButScaleUp(I) IsNot Nothing Then ButScaleUp(I).Dispose()
+        Next I
         BoxLeft = 100
         ' The range is inclusive. Index 0 is the total-abundance column, and indexes 1 to NumSpec
         ' map to grid rows 0 to NumSpec - 1. The control arrays allow at most 100 taxa.

@@ -1,7 +1,17 @@
 Public Class HistogramTests
 
     Private Shared Function ScaleBox(ByVal Histo As frmAbundHisto, ByVal Name As String) As Control
-        Return Histo.Controls.Cast(Of Control).Last(Function(C) C.Name = Name)
+        Return Histo.Controls.Cast(Of Control).Single(Function(C) C.Name = Name)
+    End Function
+
+    ''' <summary>Whether the total-abundance column is drawn: the inside of its box is white on the screen.</summary>
+    Private Shared Function ColumnDrawn(ByVal Histo As frmAbundHisto) As Boolean
+        Using Shot As New Bitmap(1, 1)
+            Using G = Graphics.FromImage(Shot)
+                G.CopyFromScreen(Histo.PointToScreen(New Point(120, 150)), Point.Empty, New Size(1, 1))
+            End Using
+            Return Shot.GetPixel(0, 0).ToArgb() = Color.White.ToArgb()
+        End Using
     End Function
 
     <Fact>
@@ -16,6 +26,7 @@ Public Class HistogramTests
                 Assert.Equal({"1000", "100", "100", "100"}, {"box0", "box1", "box2", "box3"}.Select(Function(N) ScaleBox(Histo, N).Text))
                 CType(ScaleBox(Histo, "butup2"), Button).PerformClick()
             End Sub)
+        Run(Sub() Assert.True(ColumnDrawn(Histo)))
         Assert.Equal("Cyclicargolithus floridanus,1000,Black", Lines("CurrentHisto.hst")(3))
 
         WhenShown("frmAbundHistDefinition",
@@ -38,6 +49,11 @@ Public Class HistogramTests
                       Definition.cmdSaveList.PerformClick()
                   End Sub)
         Run(Sub() Histo.cmdDefinitions.PerformClick())
+        Run(Sub()
+                Assert.True(ColumnDrawn(Histo))
+                Assert.Equal({"box0", "butdn0", "butup0", "box1", "butdn1", "butup1", "box2", "butdn2", "butup2"}, Histo.Controls.Cast(Of Control).Select(Function(C) C.Name).Where(Function(N) N.StartsWith("b")))
+                Assert.Equal("100", ScaleBox(Histo, "box2").Text)
+            End Sub)
         Assert.Equal({"Discoaster hamatus", "Sphenolithus heteromorphus"}, Lines("CurrentHisto.hst").Skip(2).Select(Function(L) Trim(L.Split(","c)(0))))
         Assert.Equal({"Discoaster hamatus", "Sphenolithus heteromorphus"}, Module1.SpecList.Take(Module1.NumSpec).Select(Function(T) Trim(T)))
         Assert.Empty(Messages)

@@ -52,6 +52,7 @@ Public Class PictureTests
                 Main.butShowMaster.PerformClick()
                 Main.DataGridMastDict.CurrentCell = Main.DataGridMastDict.Rows(8).Cells(0)
                 Raise(Main.DataGridMastDict, "CellMouseClick", New DataGridViewCellMouseEventArgs(0, 8, 1, 1, New MouseEventArgs(MouseButtons.Right, 1, 1, 1, 0)))
+                Raise(Main.DataGridMiniDict, "CellMouseEnter", New DataGridViewCellEventArgs(0, 1))
                 Main.mnuMasterShowPicture.PerformClick()
                 Assert.Equal("Sphenolithus heteromorphus", BugWin_2020.My.MyProject.Forms.frmBugBio.Text)
                 Assert.Equal(90, BugWin_2020.My.MyProject.Forms.frmBugBio.QueenImage2.Image.Width)
