@@ -66,6 +66,17 @@ ErrorHandler:
         statlblProject.Text = "Project: " + Project
         cboProjects.Text = Project
 
+        ReadBELDEZOHeader()
+
+        LoadSampleCombo()
+        Exit Sub
+ErrorHandler:
+        MsgBox("Error selecting existing Project. " + CStr(Err.Number) + " - " + ErrorToString(Err.Number))
+
+    End Sub
+
+    ' Reads the open project's BELDEZO header; the project's combo calls it too.
+    Public Sub ReadBELDEZOHeader()
         If ClientType = "BELDEZO" Then
             ' The file is read by name from C:\BugWin, whatever folder it was picked from.
             Dim IODPinput As New StreamReader(BugWinDir & "\" + Project)
@@ -85,12 +96,6 @@ ErrorHandler:
             Loop
             IODPinput.Close()
         End If
-
-        LoadSampleCombo()
-        Exit Sub
-ErrorHandler:
-        MsgBox("Error selecting existing Project. " + CStr(Err.Number) + " - " + ErrorToString(Err.Number))
-
     End Sub
 
     Private Sub mnuCloseSample_Click(sender As Object, e As EventArgs) Handles mnuCloseSample.Click

@@ -294,6 +294,10 @@ Partial Public Class Form1
     Private Sub ImportExcelToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs) Handles ImportExcelToolStripMenuItem.Click
         'Import Excel utility is stand-alone
         On Error GoTo Snock
+        If SampleID <> "" Then
+            MsgBox("You have a sample open.  Close the sample before changing Projects.")
+            Exit Sub
+        End If
         XLtoBW.ShowDialog()
         Exit Sub
 Snock:

@@ -243,6 +243,7 @@ Partial Public Class Form1
     End Sub
 
     Private Sub AddTVDDepthsToBWDToolStripMenuItem_Click_1(sender As Object, e As EventArgs) Handles AddTVDDepthsToBWDToolStripMenuItem.Click
+        LoadSampleCombo() ' GetMatrix leaves SampleList in another form
         FrmImportTVD.ShowDialog()
         FrmImportTVD.Dispose() ' the next opening starts with an empty depth list
     End Sub

@@ -208,6 +208,7 @@ Partial Public Class Form1
             frmLithology.txtLithAccessories.Text = ""
 
             txtSampleLith.Text = "" 'Clear displayed lithology for editsamp existing
+            txtAccessLith.Text = ""
         End If
 
         LithString = ""

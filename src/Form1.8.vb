@@ -88,6 +88,7 @@ Partial Public Class Form1
             ' Project names are expected to contain a dot. The prefix is everything before the
             ' first one, so "ABC.prj" gives "ABC".
             ProjectPrefix = Project.Substring(0, ProjBreak - 1)
+            ReadBELDEZOHeader()
             LoadSampleCombo()
             Me.statlblProject.Text = "Project: " & Project
 

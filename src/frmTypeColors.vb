@@ -62,7 +62,6 @@ Public Class frmTypeColors
         Dim rowCounter As Integer
         Dim i As Integer
 
-        NumInMast = 0
         Do While fs.Peek() <> -1
             sLineIn = fs.ReadLine()
             If Len(sLineIn) < 32 Then

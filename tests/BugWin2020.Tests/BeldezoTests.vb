@@ -107,9 +107,16 @@ Public Class BeldezoTests
 
         Run(Sub() Main.Close())
         Restart()
+        File.WriteAllLines(Path.Combine(Module1.BugWinDir, "380 U1532 A NANNO.BWD"), {"BELDEZO Expedition:  380", "BELDEZO Site:        U1532", "BELDEZO Hole:        A", " @@@@@ Start Sample Data"})
         Main = Start()
         Assert.Equal({"379", "U1532", "A", "NANNO"}, {Module1.BELDEZO_Expedition, Module1.BELDEZO_Site, Module1.BELDEZO_Hole, Module1.BELDEZO_FossilType})
+        ' A project chosen in the toolbar combo brings its own expedition, site and hole, as opening it does.
         Run(Sub()
+                Main.cboProjects.SelectedItem = "380 U1532 A NANNO.BWD"
+                Main.ts1butNewSample.PerformClick()
+                Assert.Equal("380-U1532-A", BugWin_2020.My.MyProject.Forms.frmNewSample.lblExpedSiteHole.Text)
+                BugWin_2020.My.MyProject.Forms.frmNewSample.cmdCancel_BELDEZO.PerformClick()
+                Main.cboProjects.SelectedItem = Project
                 Main.cboSamples.SelectedItem = "1.7-1.71"
                 Assert.Equal("379-U1532A-1H-2-W 20/21-NANNO", Module1.BELDEZO_Sample_ID)
                 Assert.Equal("NN19", Trim(Module1.BELDEZO_Zone_Name_Short))

@@ -93,7 +93,9 @@ Public Class ExcelTests
     <Fact>
     Public Sub TypeIdColoursPercentagesAndSavedChoices()
         NewDataFolder()
+        Dim Saved = Lines("Crazy Cat MC 999 TX1 ST2.bwd")
         Dim Main = Start()
+        Run(Sub() Main.cboSamples.SelectedItem = "1000")
         WhenShown("frmQuikXL", Sub(F)
                                    QuikXL.cmdTypeColors.PerformClick()
                                    QuikXL.cmdQuit.PerformClick()
@@ -108,6 +110,10 @@ Public Class ExcelTests
                                    End Sub)
         Run(Sub() Main.QuickExcelDataLoadToolStripMenuItem.PerformClick())
         Assert.Equal({"0200000000,4", "1200000000,3", "2200000000,6", "0000000000,15"}, Lines("Type Colors.txt"))
+        ' Loading the Type IDs leaves the master as it is, so the open sample is saved with its taxa.
+        WhenShown("frmFinalSampleView", Sub(F) CType(F, frmFinalSampleView).cmdContinueSaveClose.PerformClick())
+        Run(Sub() Main.ts1butCloseSaveCurrentSample.PerformClick())
+        Assert.Equal(Saved, Lines("Crazy Cat MC 999 TX1 ST2.bwd"))
 
         Restart()
         Main = Start()
@@ -194,6 +200,12 @@ Public Class ExcelTests
         ' Quit switches to the new project as choosing it in the combo does.
         Run(Sub() Assert.Equal("Project: site1.BWD", Main.statlblProject.Text))
         Assert.Contains("site1.BWD", Lines("default.fil"))
+
+        ' With sample 130 open the import is refused, as changing the project is.
+        Run(Sub() Main.ImportExcelToolStripMenuItem.PerformClick())
+        Assert.Equal("You have a sample open.  Close the sample before changing Projects.", Messages.Last)
+        WhenShown("frmFinalSampleView", Sub(F) CType(F, frmFinalSampleView).cmdContinueSaveClose.PerformClick())
+        Run(Sub() Main.ts1butCloseSaveCurrentSample.PerformClick())
 
         ' A second import in the same session takes nothing from the first workbook (site2 has no Lithology).
         AnswerFileDialog(Path.Combine(Folder, "site2.xlsx"))

@@ -176,7 +176,9 @@ Public Class ExportTests
         Assert.Equal({"970", "997"}, FromSurvey)
         Assert.Equal(Before.Where(Function(L) L.Trim() <> "").SelectMany(Function(L) If(L = "@1000", {L, "TVD: 970"}, If(L = "@1030", {L, "TVD: 997"}, {L}))), Lines(Project))
 
-        ' Opened again, the grid lists the project's two depths once (and two spare rows).
+        ' Opened again, after the comma delimited file, the grid lists the project's two depths once (and two spare rows).
+        Run(Sub() Main.CreateCommaDelimitedFileToolStripMenuItem.PerformClick())
+        NotepadFile()
         Dim Rows As Integer
         WhenShown("FrmImportTVD", Sub(F)
                                       Dim T = CType(F, FrmImportTVD)
