@@ -32,6 +32,16 @@ Public Class SampleTests
         Return Lines(Project).SkipWhile(Function(L) L <> "@" & Id).Skip(1).TakeWhile(Function(L) Not L.StartsWith("@")).ToArray()
     End Function
 
+    ''' <summary>Re-opens each sample and saves it again; the project file stays as it was.</summary>
+    Private Shared Sub ResavedUnchanged(ByVal Main As Form1, ByVal ParamArray Ids As String())
+        Dim Saved = Lines(Project)
+        For Each Id In Ids
+            Run(Sub() Main.cboSamples.SelectedItem = Id)
+            SaveSample(Main)
+            Assert.Equal(Saved, Lines(Project))
+        Next
+    End Sub
+
     Private Shared Sub MiniMenu(ByVal Main As Form1, ByVal Text As String)
         Raise(Main.ContextMenuMiniDict, "ItemClicked", New ToolStripItemClickedEventArgs(Main.ContextMenuMiniDict.Items.Cast(Of ToolStripItem).First(Function(I) I.Text = Text)))
     End Sub
@@ -213,13 +223,7 @@ Public Class SampleTests
                       "Total Abundance:                           [    3]", "..."}, Record("1060"))
 
         ' Re-opened and saved again, the sample keeps its occurrences; another sample gets none.
-        Dim Saved = Lines(Project)
-        Run(Sub() Main.cboSamples.SelectedItem = "1060")
-        SaveSample(Main)
-        Assert.Equal(Saved, Lines(Project))
-        Run(Sub() Main.cboSamples.SelectedItem = "1000")
-        SaveSample(Main)
-        Assert.Equal(Saved, Lines(Project))
+        ResavedUnchanged(Main, "1060", "1000")
         Assert.Empty(Messages)
     End Sub
 
@@ -278,14 +282,8 @@ Public Class SampleTests
                       "Total Abundance:                           [    1]", "$ Lithology: 70% Sand,30% Shale,",
                       "Lithologic Accessories: pyrite", "*Caved material", "..."}, Record("1060"))
 
-        ' Re-opened and saved again, the record stays as it was; the next sample carries none of it.
-        Dim Saved = Lines(Project)
-        Run(Sub() Main.cboSamples.SelectedItem = "1060")
-        SaveSample(Main)
-        Assert.Equal(Saved, Lines(Project))
-        Run(Sub() Main.cboSamples.SelectedItem = "1000")
-        SaveSample(Main)
-        Assert.DoesNotContain("Lithologic Accessories: pyrite", Record("1000"))
+        ' Re-opened and saved again, the record stays as it was, and 1000 takes none of its accessories; the next sample carries none of it.
+        ResavedUnchanged(Main, "1060", "1000")
         Run(Sub()
                 Main.ts1butNewSample.PerformClick()
                 NewSample().butOK.PerformClick()
