@@ -121,6 +121,7 @@ ErrorHandler:
             statlblTimer.Text = ""
             statlblTotAbund.Text = "Total: "
             InitializeSampleInfo()
+            dgvFootnotes.Rows.Clear()
             SavePreExistingSample = False
         ElseIf nResponse = Windows.Forms.DialogResult.No Then
         ElseIf nResponse = Windows.Forms.DialogResult.Cancel Then

@@ -194,23 +194,6 @@ Partial Public Class Form1
         ' The writer must be closed before editsamp.tmp is extended and copied below.
         ErrF.Close()
 
-        If frmLithology.chkRemember.Checked = False Then 'Clear lith's only if they checked "Don't remember these lithologies"
-            frmLithology.txtLith1.Text = ""
-            frmLithology.txtLith2.Text = ""
-            frmLithology.txtLith3.Text = ""
-            frmLithology.txtLith4.Text = ""
-            frmLithology.txtLith5.Text = ""
-            frmLithology.txtLith6.Text = ""
-            frmLithology.txtLith7.Text = ""
-            frmLithology.txtLith8.Text = ""
-            frmLithology.txtLith9.Text = ""
-            frmLithology.txtLith10.Text = ""
-            frmLithology.txtLithAccessories.Text = ""
-
-            txtSampleLith.Text = "" 'Clear displayed lithology for editsamp existing
-            txtAccessLith.Text = ""
-        End If
-
         LithString = ""
         AccessLith = ""
 

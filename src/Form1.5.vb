@@ -281,6 +281,22 @@ Errorhandler:
         frmSampAttribs.txtScaleFactor.Text = ""
         System.Array.Clear(ImpFirstOcc, 0, ImpFirstOcc.Length)
         System.Array.Clear(SignifReocc, 0, SignifReocc.Length)
+        If frmLithology.chkRemember.Checked = False Then 'Clear lith's only if they checked "Don't remember these lithologies"
+            frmLithology.txtLith1.Text = ""
+            frmLithology.txtLith2.Text = ""
+            frmLithology.txtLith3.Text = ""
+            frmLithology.txtLith4.Text = ""
+            frmLithology.txtLith5.Text = ""
+            frmLithology.txtLith6.Text = ""
+            frmLithology.txtLith7.Text = ""
+            frmLithology.txtLith8.Text = ""
+            frmLithology.txtLith9.Text = ""
+            frmLithology.txtLith10.Text = ""
+            frmLithology.txtLithAccessories.Text = ""
+
+            txtSampleLith.Text = "" 'Clear displayed lithology for editsamp existing
+            txtAccessLith.Text = ""
+        End If
         If chkRememberBath.Checked = False Then
             txtBathymetry.Text = ""
             CurrentBathNum = ""

@@ -366,6 +366,20 @@ Public Class SampleTests
             End Sub)
         SaveSample(Main)
         Assert.Equal(Before.Concat({"@1090", "Sample Type: Ditch Cuttings", "Sample Size: 10 g", "Total Abundance:                           [    0]", "..."}), Lines(Project))
+
+        ' An aborted sample's lithology, accessories and footnotes go into no other sample.
+        WhenShown("frmLithology", Sub(F)
+                                      CType(F, frmLithology).txtLithAccessories.Text = "pyrite"
+                                      CType(F, frmLithology).cmdOK.PerformClick()
+                                  End Sub)
+        Run(Sub()
+                Main.cboSamples.SelectedItem = "1000"
+                Main.toolbutLithology.PerformClick()
+                Main.dgvFootnotes.Rows.Add("Caved material")
+            End Sub)
+        AnswerMessage("Yes")
+        Run(Sub() Raise(Main.mnuAbortCurrentSample, "MouseUp", New MouseEventArgs(MouseButtons.Left, 1, 1, 1, 0)))
+        ResavedUnchanged(Main, "1090")
     End Sub
 
     ''' <summary>Delete removes the chosen record from its "@" line through its "." line, and refuses the open sample.</summary>
