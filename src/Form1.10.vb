@@ -119,6 +119,8 @@ ErrorHandler:
             ' The timer is stopped before the sample info is reset.
             Timer1.Enabled = False
             statlblTimer.Text = ""
+            MinuteCount = 0
+            SecondCount = 0
             statlblTotAbund.Text = "Total: "
             InitializeSampleInfo()
             dgvFootnotes.Rows.Clear()

@@ -367,7 +367,7 @@ Public Class SampleTests
         SaveSample(Main)
         Assert.Equal(Before.Concat({"@1090", "Sample Type: Ditch Cuttings", "Sample Size: 10 g", "Total Abundance:                           [    0]", "..."}), Lines(Project))
 
-        ' An aborted sample's lithology, accessories and footnotes go into no other sample.
+        ' An aborted sample's lithology, accessories, footnotes and counting time go into no other sample.
         WhenShown("frmLithology", Sub(F)
                                       CType(F, frmLithology).txtLithAccessories.Text = "pyrite"
                                       CType(F, frmLithology).cmdOK.PerformClick()
@@ -376,10 +376,18 @@ Public Class SampleTests
                 Main.cboSamples.SelectedItem = "1000"
                 Main.toolbutLithology.PerformClick()
                 Main.dgvFootnotes.Rows.Add("Caved material")
+                Raise(Main.Timer1, "Tick", EventArgs.Empty)
             End Sub)
         AnswerMessage("Yes")
         Run(Sub() Raise(Main.mnuAbortCurrentSample, "MouseUp", New MouseEventArgs(MouseButtons.Left, 1, 1, 1, 0)))
-        ResavedUnchanged(Main, "1090")
+        Dim Saved = Lines(Project)
+        Run(Sub()
+                Main.cboSamples.SelectedItem = "1090"
+                Raise(Main.Timer1, "Tick", EventArgs.Empty)
+                Assert.Equal("Time: 0:01", Main.statlblTimer.Text)
+            End Sub)
+        SaveSample(Main)
+        Assert.Equal(Saved, Lines(Project))
     End Sub
 
     ''' <summary>Delete removes the chosen record from its "@" line through its "." line, and refuses the open sample.</summary>
