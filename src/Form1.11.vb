@@ -278,6 +278,7 @@ ErrorHandler:
         Exit Sub
 ErrHandle:
         FileClose()
+        If SW IsNot Nothing Then SW.Close()
         MsgBox("Auto-Backing up sample: " & Err.Number & " - " & Err.Description)
     End Sub
 
