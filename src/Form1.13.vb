@@ -28,11 +28,11 @@ Partial Public Class Form1
         If DataGridMastDict.Visible = True Then
             ' Searching starts after the current row, so each click moves on to the next match.
             StartRow = DataGridMastDict.CurrentRow.Index + 1
-            For ThisRow = StartRow To DataGridMastDict.RowCount - 1
-                Dummy = DataGridMastDict.Rows(ThisRow).Cells(0).Value
+            For ThisRow = StartRow To StartRow + DataGridMastDict.RowCount - 1
+                Dummy = DataGridMastDict.Rows(ThisRow Mod DataGridMastDict.RowCount).Cells(0).Value
                 Ctr = InStr(Dummy, StringToSearch)
                 If Ctr <> 0 Then
-                    DataGridMastDict.CurrentCell = DataGridMastDict(0, ThisRow)
+                    DataGridMastDict.CurrentCell = DataGridMastDict(0, ThisRow Mod DataGridMastDict.RowCount)
                     Exit Sub
                 End If
             Next
@@ -57,11 +57,11 @@ Partial Public Class Form1
                 With txtBugWinEditor
                     ' SelectionStart is 0-based while InStr is 1-based. Example: a 3-character
                     ' match at 5 selects 0-based characters 4 to 6, and the next search starts at
-                    ' 9.
+                    ' 8.
                     .SelectionStart = Ctr - 1
                     .SelectionLength = Len(StringToSearch)
                 End With
-                CurPosition = Ctr + Len(StringToSearch) + 1
+                CurPosition = Ctr + Len(StringToSearch)
             End If
         End If
 
@@ -414,6 +414,7 @@ Skip123:
         frmProjectTaxa.ShowDialog()
         Exit Sub
 Snock:
+        If s IsNot Nothing Then s.Close()
         MsgBox("Error getting list of bugs from data file. " & Err.Number & " - " & Err.Description)
     End Sub
     Private Sub butIncreaseFont_Click(sender As Object, e As EventArgs) Handles butIncreaseFont.Click
@@ -444,6 +445,7 @@ Snock:
         LoadMiniDict()
         Exit Sub
 Snock:
+        If s IsNot Nothing Then s.Close()
         MsgBox("Error sending bug to Mini-Dic. " & Err.Number & " - " & Err.Description)
         Exit Sub
     End Sub

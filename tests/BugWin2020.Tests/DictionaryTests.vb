@@ -74,6 +74,13 @@ Public Class DictionaryTests
                 Assert.Equal(8, Main.DataGridMastDict.CurrentCell.RowIndex)
                 Main.butSearchMaster.PerformClick()
                 Assert.Equal(9, Main.DataGridMastDict.CurrentCell.RowIndex)
+                ' Past the last match the search goes on from the top, row 0 included.
+                Main.butSearchMaster.PerformClick()
+                Assert.Equal(8, Main.DataGridMastDict.CurrentCell.RowIndex)
+                Main.txtSearchMaster.Text = "Calcidiscus"
+                Main.butSearchMaster.PerformClick()
+                Assert.Equal(0, Main.DataGridMastDict.CurrentCell.RowIndex)
+                Main.txtSearchMaster.Text = "Zygodiscus"
                 Main.butSearchMaster.PerformClick()
                 Assert.Equal(0, Main.DataGridMastDict.CurrentCell.RowIndex)
             End Sub)
