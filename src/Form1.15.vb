@@ -199,7 +199,7 @@ Partial Public Class Form1
                 BaseDepth = Trim(Mid(Temp, N + 1))
                 ' Each "@" block must end with a line starting with "."; every line read before
                 ' that is scanned for the keys below.
-                Do While Dummy.Substring(0, 1) <> "."
+                Do While Dummy.Substring(0, 1) <> "." AndAlso FR.Peek() <> -1
                     Dummy = FR.ReadLine
                     ' Forty-two spaces cover the longest prefix test here, the 17-character
                     ' "SECONDARY COMMENT".
@@ -243,9 +243,11 @@ Partial Public Class Form1
 
             End If
         Loop
+        FR.Close()
         ' Prevents falling through into the error handler.
         Exit Sub
 Wrong:
+        If FR IsNot Nothing Then FR.Close()
         MsgBox("Error in Excel Summary." & Err.Number & " - " & ErrorToString(Err.Number))    'Display error number and name
     End Sub
 
