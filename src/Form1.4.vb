@@ -220,6 +220,7 @@ Partial Public Class Form1
         Exit Sub
 
 CloseSaveTroubleshoot:
+        If ErrF IsNot Nothing Then ErrF.Close()
         MsgBox("Error closing/saving existing sample. " & Err.Number & " - " & ErrorToString(Err.Number))
 
     End Sub
