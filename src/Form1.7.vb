@@ -140,7 +140,8 @@ Partial Public Class Form1
                                     BELDEZO_FossilType = Trim(Mid(Line, 14))
                                 End If
 
-                            Loop Until Line.Substring(0, 6) = " @@@@@"
+                            Loop Until Line.Substring(0, 6) = " @@@@@" Or srProjectFil.Peek() = -1
+                            srProjectFil.Close()
                         End If
 
                     Case "[Current MiniDic]"
@@ -744,6 +745,7 @@ Partial Public Class Form1
 
 ErrHandler:
 
+        If sr IsNot Nothing Then sr.Close()
         MsgBox("Error loading defaults from default.fil . " & Err.Number & " - " & ErrorToString(Err.Number))
     End Sub
 
