@@ -52,6 +52,7 @@ Partial Public Class Form1
 '========================================================================================================================================
 Processline:
                         InputLine = InputFile.ReadLine()
+                        If InputLine Is Nothing Then InputLine = "."
                         ' Padding to 61 characters keeps Substring(0, 25) and the fixed-column
                         ' reads below in range when the line is short.
                         InputLine = InputLine & Space(61)
@@ -309,6 +310,7 @@ newsample:
         InputFile.Close()
         Exit Sub
 ErrorHandler:
+        If InputFile IsNot Nothing Then InputFile.Close()
         MsgBox("Error opening existing sample. " & Err.Number & " - " & ErrorToString(Err.Number))
     End Sub
     ''' <summary>
@@ -351,6 +353,7 @@ ErrorHandler:
         InputFile.Close()
         Exit Sub
 ErrorHandler:
+        If InputFile IsNot Nothing Then InputFile.Close()
         MsgBox("Error getting list of bugs from data file. " & Err.Number & " - " & ErrorToString(Err.Number))
     End Sub
 
@@ -393,6 +396,7 @@ ErrorHandler:
 
 GetBugData:
                     InputLine = InputFile.ReadLine()
+                    If InputLine Is Nothing Then GoTo GotAllSpecs
                     If Trim(InputLine) <> "" Then
                         ' "." ends the current sample's block and returns to the outer loop to
                         ' look for the next "@" line.
