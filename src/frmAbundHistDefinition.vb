@@ -65,6 +65,7 @@ GetSpecsErr:
         ' Clear leaves no rows, so the 50 blank rows are recreated before filling them by index.
         dgvBugsToPlot.RowCount = 50
         For Each itemChecked In Me.ListBox1.CheckedItems
+            If counter >= dgvBugsToPlot.RowCount Then MsgBox("Maximum number of taxa reached.") : Exit For
             dgvBugsToPlot.Rows(counter).Cells(0).Value = itemChecked
             dgvBugsToPlot.Rows(counter).Cells(1).Value = "100"
             dgvBugsToPlot.Rows(counter).Cells(2).Value = "Black"
@@ -112,14 +113,14 @@ HistoSaveErr:
         For Each itemChecked In Me.ListBox1.CheckedItems
             Dim nRows As Integer = dgvBugsToPlot.Rows.Count
             counter = 0
-            Do While counter <= nRows
+            Do While counter < nRows
                 ' An untouched cell holds Nothing, which VB treats as equal to "", so the first
                 ' blank row is filled.
                 If dgvBugsToPlot.Rows(counter).Cells(0).Value = "" Then
                     dgvBugsToPlot.Rows(counter).Cells(0).Value = itemChecked
                     dgvBugsToPlot.Rows(counter).Cells(1).Value = "100"
                     dgvBugsToPlot.Rows(counter).Cells(2).Value = "Black"
-                    If counter = 98 Then MsgBox("Maximum number of taxa reached.") : Exit Sub
+                    If counter = nRows - 1 Then MsgBox("Maximum number of taxa reached.") : Exit Sub
                     Exit Do
                 End If
                 counter += 1
