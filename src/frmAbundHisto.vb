@@ -137,6 +137,7 @@ Public Class frmAbundHisto
         myReader.Close()
         Exit Sub
 L4:
+        If myReader IsNot Nothing Then myReader.Close()
         MsgBox("Error loading list of bugs for histograms. " & Err.Number & " - " & ErrorToString(Err.Number))
     End Sub
 
@@ -278,7 +279,7 @@ L4:
                         'Capture abundance for this depth
                         If GraphMode <> "SCALE" Then
                             ' Each sample block is read until a line starting with "." is reached.
-                            While True
+                            While myReader.Peek <> -1
                                 NextLine = myReader.ReadLine
                                 If Trim(NextLine) <> "" Then
                                     If NextLine.Substring(0, 1) = "." Then Exit While
@@ -335,8 +336,10 @@ L4:
         If Val(txtBaseUserDepth.Text) = 0 Then
             txtBaseUserDepth.Text = SampleDepth(NumSamp)
         End If
+        myReader.Close()
         Exit Sub
 L1:
+        If myReader IsNot Nothing Then myReader.Close()
         MsgBox("Error capturing data for Abundance curve. " & Err.Number & " - " & ErrorToString(Err.Number))
     End Sub
     Public Sub DrawScale()
@@ -372,8 +375,12 @@ L1:
             myGraphics.DrawString(I, ScaleFont, Brushes.Black, New PointF(Axis_X, Axis_Y))
             I += 100
         Loop
+        myGraphics.Dispose()
+        ScaleFont.Dispose()
         Exit Sub
 L0:
+        If myGraphics IsNot Nothing Then myGraphics.Dispose()
+        If ScaleFont IsNot Nothing Then ScaleFont.Dispose()
         MsgBox("Error drawing scale. " & Err.Number & " - " & ErrorToString(Err.Number))
     End Sub
 
