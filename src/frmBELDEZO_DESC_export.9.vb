@@ -44,6 +44,8 @@ L0:
                 Loop
             Catch PGMerr As Exception
                 MsgBox("Loading Mini dictionary for DESC export. " & Chr(13) & Chr(10) & PGMerr.Message)
+            Finally
+                srMiniDicObjFile.Close()
             End Try
         End If
     End Sub
