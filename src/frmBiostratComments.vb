@@ -89,7 +89,7 @@ Public Class frmBiostratComments
             Dim Commas() As String
             Dim Index As Integer
             Lines = Split(s, vbCrLf)
-            For i = 1 To UBound(Lines) - 1
+            For i = 1 To UBound(Lines)
                 If Trim(Lines(i)) = "" Then
                     Exit For
                 Else
@@ -100,15 +100,16 @@ Public Class frmBiostratComments
                     GenusSpecLower(Index) = Commas(2)
                 End If
             Next
-            ' set the appropriate strings to their appropriate text boxes
-            cboZone_Short.Text = BELDEZO_Zone_Name_Short
-            ' These come after the combo text because a matching item fires SelectedIndexChanged
-            ' and overwrites the species boxes from the table.
-            txtGenusSpeciesLower.Text = BELDEZO_Genus_Species_Lower
-            txtGenusSpeciesUpper.Text = BELDEZO_Genus_Species_Upper
-            txtDatumName.Text = BELDEZO_Datum_Name
-            txtZoneName.Text = BELDEZO_Zone_Name
         End If
+        ' set the appropriate strings to their appropriate text boxes
+        cboZone_Short.Text = BELDEZO_Zone_Name_Short
+        ' These come after the combo text because a matching item fires SelectedIndexChanged
+        ' and overwrites the species boxes from the table.
+        txtGenusSpeciesLower.Text = BELDEZO_Genus_Species_Lower
+        txtGenusSpeciesUpper.Text = BELDEZO_Genus_Species_Upper
+        txtDatumName.Text = BELDEZO_Datum_Name
+        txtZoneName.Text = BELDEZO_Zone_Name
+        txtBELDEZO_BiostratComments.Text = BELDEZO_BiostratComments
 
     End Sub
 

@@ -129,11 +129,18 @@ Public Class BeldezoTests
         Dim Main = StartBeldezo(Fixture())
         Assert.Equal({"379", "U1532", "A", "NANNO"}, {Module1.BELDEZO_Expedition, Module1.BELDEZO_Site, Module1.BELDEZO_Hole, Module1.BELDEZO_FossilType})
         Run(Sub() Main.cboSamples.SelectedItem = "1.7-1.71")
-        Assert.Equal({"379-U1532A-1H-2-W 20/21-NANNO", "20", "21", "1.7", "1.71", "Pseudoemiliania lacunosa Zone", "NN19", "Top Pseudoemiliania lacunosa",
-                      "Gephyrocapsa omega", "Pseudoemiliania lacunosa", "Well preserved assemblage"},
-                     {Module1.BELDEZO_Sample_ID, Module1.BELDEZO_Top_cm, Module1.BELDEZO_Bottom_cm, Module1.BELDEZO_Top_Depth_m, Module1.BELDEZO_Bottom_Depth_m,
-                      Module1.BELDEZO_Zone_Name, Module1.BELDEZO_Zone_Name_Short, Module1.BELDEZO_Datum_Name,
-                      Module1.BELDEZO_Genus_Species_Upper, Module1.BELDEZO_Genus_Species_Lower, Module1.BELDEZO_BiostratComments}.Select(Function(V) Trim(V)))
+        Dim Expected = {"379-U1532A-1H-2-W 20/21-NANNO", "20", "21", "1.7", "1.71", "Pseudoemiliania lacunosa Zone", "NN19", "Top Pseudoemiliania lacunosa",
+                        "Gephyrocapsa omega", "Pseudoemiliania lacunosa", "Well preserved assemblage"}
+        Dim Fields = Function() {Module1.BELDEZO_Sample_ID, Module1.BELDEZO_Top_cm, Module1.BELDEZO_Bottom_cm, Module1.BELDEZO_Top_Depth_m, Module1.BELDEZO_Bottom_Depth_m,
+                                 Module1.BELDEZO_Zone_Name, Module1.BELDEZO_Zone_Name_Short, Module1.BELDEZO_Datum_Name,
+                                 Module1.BELDEZO_Genus_Species_Upper, Module1.BELDEZO_Genus_Species_Lower, Module1.BELDEZO_BiostratComments}.Select(Function(V) Trim(V))
+        Assert.Equal(Expected, Fields())
+        ' With no zone table in the folder, OK in the biostrat comments keeps the sample's values, each time.
+        For Each Time In {1, 2}
+            WhenShown("frmBiostratComments", Sub(F) CType(F, frmBiostratComments).cmdOK.PerformClick())
+            Run(Sub() Main.toolbutBiostratComment.PerformClick())
+        Next
+        Assert.Equal(Expected, Fields())
         Assert.Empty(Messages)
     End Sub
 
