@@ -46,6 +46,7 @@ Partial Class frmQuikXL
                 ' found. Only that first match is written.
                 While VB.Left(aLine, 1) <> "."
                     aLine = objSR.ReadLine
+                    If aLine Is Nothing Then Exit While
 
                     If UCase(VB.Left(aLine, 5)) = "ZONE:" Then
                         ' UCase makes the prefix match case-insensitive. Mid from position 6 skips
@@ -68,6 +69,7 @@ Partial Class frmQuikXL
 ' Any failure, such as a missing project file, reports the error number and text. The rest of this
 ' column is not written.
 ErrorHandler:
+        If objSR IsNot Nothing Then objSR.Close()
         MsgBox(Err.Number & " - " & ErrorToString(Err.Number))
     End Sub
 
@@ -108,6 +110,7 @@ ErrorHandler:
 
                 While VB.Left(aLine, 1) <> "."
                     aLine = objSR.ReadLine
+                    If aLine Is Nothing Then Exit While
 
                     If UCase(VB.Left(aLine, 6)) = "EVENT:" Then
                         aTitle = Trim(Mid(aLine, 7))
@@ -123,6 +126,7 @@ ErrorHandler:
         Exit Sub
 
 ErrorHandler:
+        If objSR IsNot Nothing Then objSR.Close()
         MsgBox(Err.Number & " - " & ErrorToString(Err.Number))
     End Sub
 
@@ -163,6 +167,7 @@ ErrorHandler:
 
                 While VB.Left(aLine, 1) <> "."
                     aLine = objSR.ReadLine
+                    If aLine Is Nothing Then Exit While
                     ' Pads the line so Substring(0, 9) cannot throw on lines shorter than nine
                     ' characters. VB.Left in the other routines already tolerates short lines.
                     aLine = aLine & "                                             "
@@ -180,6 +185,7 @@ ErrorHandler:
         Exit Sub
 
 ErrorHandler:
+        If objSR IsNot Nothing Then objSR.Close()
         MsgBox(Err.Number & " - " & ErrorToString(Err.Number))
     End Sub
 End Class
