@@ -43,7 +43,7 @@ Partial Friend Class frmQuikXL
                 ThisData = ""
                 ' A record's lines run from its "@" line to a line that starts with "."; only the
                 ' first matching line inside it is used.
-                Do While Microsoft.VisualBasic.Left(FileStmnt, 1) <> "."
+                Do While FileStmnt IsNot Nothing AndAlso Microsoft.VisualBasic.Left(FileStmnt, 1) <> "."
                     FileStmnt = MyFile.ReadLine()
                     If Microsoft.VisualBasic.Left(FileStmnt, 1) = "$" Or InStr(UCase(FileStmnt), "LITHOLOGY:") Then
                         ' If there is no colon, InStr gives 0 and Mid then keeps the whole line.
@@ -62,6 +62,7 @@ Partial Friend Class frmQuikXL
         MyFile.Close()                          'Close the file
         Exit Sub
 ErrorMsg:
+        If MyFile IsNot Nothing Then MyFile.Close()
         MsgBox(CStr(Err.Number) & " - " & ErrorToString(Err.Number))
         Exit Sub
     End Sub
@@ -97,7 +98,7 @@ ErrorMsg:
             If Microsoft.VisualBasic.Left(FileStmnt, 1) = "@" Then        'Need to write to XL
                 'Scan rest of datafile for record
                 ThisData = 0
-                Do While Microsoft.VisualBasic.Left(FileStmnt, 1) <> "."
+                Do While FileStmnt IsNot Nothing AndAlso Microsoft.VisualBasic.Left(FileStmnt, 1) <> "."
                     FileStmnt = MyFile.ReadLine()
                     ' A line counts if it starts with a lowercase "t" or contains "THERM" in any
                     ' case.
@@ -117,6 +118,7 @@ ErrorMsg:
         MyFile.Close()                      'Close the file
         Exit Sub
 ErrorMsg:
+        If MyFile IsNot Nothing Then MyFile.Close()
         MsgBox(CStr(Err.Number) & " - " & ErrorToString(Err.Number))
         Exit Sub
     End Sub
@@ -151,7 +153,7 @@ ErrorMsg:
             If Microsoft.VisualBasic.Left(FileStmnt, 1) = "@" Then        'Need to write to XL
                 'Scan rest of datafile for record
                 ThisData = ""
-                Do While Microsoft.VisualBasic.Left(FileStmnt, 1) <> "."
+                Do While FileStmnt IsNot Nothing AndAlso Microsoft.VisualBasic.Left(FileStmnt, 1) <> "."
                     FileStmnt = MyFile.ReadLine()
                     ' Only a line containing "SAMPLE STATUS", in any case, is used.
                     If InStr(UCase(FileStmnt), "SAMPLE STATUS") Then
@@ -167,6 +169,7 @@ ErrorMsg:
         MyFile.Close()                          'Close the file
         Exit Sub
 ErrorMsg:
+        If MyFile IsNot Nothing Then MyFile.Close()
         MsgBox(CStr(Err.Number) & " - " & ErrorToString(Err.Number))
         Exit Sub
     End Sub
