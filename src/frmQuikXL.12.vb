@@ -32,7 +32,7 @@ Partial Class frmQuikXL
                 Temp = ""
                 ' A record runs from its "@" line to the next line starting with "."; only the
                 ' first matching line in it is written.
-                Do While Microsoft.VisualBasic.Left(Txt, 1) <> "."
+                Do While Microsoft.VisualBasic.Left(Txt, 1) <> "." AndAlso objSR.Peek <> -1
                     Txt = objSR.ReadLine
                     If InStr(UCase(Txt), "SAMPLE PRESERVATION:") <> 0 Then
                         ' The value is the trimmed text after the first colon, e.g. "Sample
@@ -54,6 +54,7 @@ Partial Class frmQuikXL
 
 ErrorHandler:
         MsgBox(Err.Number & " - " & ErrorToString(Err.Number))
+        If objSR IsNot Nothing Then objSR.Close()
     End Sub
     Private Sub CustomField1()
         On Error GoTo ErrorHandler
@@ -81,7 +82,7 @@ ErrorHandler:
             Txt = objSR.ReadLine
             If Microsoft.VisualBasic.Left(Txt, 1) = "@" Then
                 Title = UCase(Trim(txtCustomField1.Text))
-                Do While Microsoft.VisualBasic.Left(Txt, 1) <> "."
+                Do While Microsoft.VisualBasic.Left(Txt, 1) <> "." AndAlso objSR.Peek <> -1
                     Txt = objSR.ReadLine
                     ' Upper-casing makes the title match case-insensitive, so the value written to
                     ' the cell is upper case too.
@@ -102,6 +103,7 @@ ErrorHandler:
         Exit Sub
 
 ErrorHandler:
+        If objSR IsNot Nothing Then objSR.Close()
         MsgBox(Err.Number & " - " & ErrorToString(Err.Number))
     End Sub
     Private Sub CustomField2()
@@ -129,7 +131,7 @@ ErrorHandler:
             Txt = objSR.ReadLine
             If Microsoft.VisualBasic.Left(Txt, 1) = "@" Then
                 Title = UCase(Trim(txtCustomField2.Text))
-                Do While Microsoft.VisualBasic.Left(Txt, 1) <> "."
+                Do While Microsoft.VisualBasic.Left(Txt, 1) <> "." AndAlso objSR.Peek <> -1
                     Txt = objSR.ReadLine
                     Txt = UCase(Txt & "                           ")
                     Dim Pos As Integer = InStr(Txt, Title)
@@ -148,6 +150,7 @@ ErrorHandler:
         Exit Sub
 
 ErrorHandler:
+        If objSR IsNot Nothing Then objSR.Close()
         MsgBox(Err.Number & " - " & ErrorToString(Err.Number))
 
     End Sub
