@@ -52,7 +52,7 @@ Partial Friend Class frmQuikXL
                 ' Reset for every record because varPosition is overwritten with the found value
                 ' below.
                 varPosition = UCase(VB.Trim(txtCustomField3.Text))
-                Do While Not VB.Left(strString, 1) = "."
+                Do While Not VB.Left(strString, 1) = "." AndAlso objReader.Peek <> -1
                     strString = objReader.ReadLine
                     ' Uppercasing both line and field name makes the match ignore case, and the
                     ' written value is uppercase.
@@ -82,6 +82,7 @@ Partial Friend Class frmQuikXL
         Exit Sub
 
 ErrorExit:
+        If objReader IsNot Nothing Then objReader.Close()
         MsgBox(Err.Number & " - " & ErrorToString(Err.Number))
         Exit Sub
 
@@ -126,7 +127,7 @@ ErrorExit:
 
             If VB.Left(strString, 1) = "@" Then ' Comment
                 varPosition = UCase(VB.Trim(txtCustomField4.Text))
-                Do While Not VB.Left(strString, 1) = "."
+                Do While Not VB.Left(strString, 1) = "." AndAlso objReader.Peek <> -1
                     strString = objReader.ReadLine
                     strString = UCase(strString & "                           ")
                     varVBLine = InStr(strString, varPosition)
@@ -145,6 +146,7 @@ ErrorExit:
 
         Exit Sub
 ErrorExit:
+        If objReader IsNot Nothing Then objReader.Close()
         MsgBox(Err.Number & " - " & ErrorToString(Err.Number))
         Exit Sub
 
@@ -188,7 +190,7 @@ ErrorExit:
 
             If VB.Left(strString, 1) = "@" Then ' Comment
                 varPosition = UCase(VB.Trim(txtCustomField5.Text))
-                Do While Not VB.Left(strString, 1) = "."
+                Do While Not VB.Left(strString, 1) = "." AndAlso objReader.Peek <> -1
                     strString = objReader.ReadLine
                     strString = UCase(strString & "                           ")
                     varVBLine = InStr(strString, varPosition)
@@ -207,6 +209,7 @@ ErrorExit:
 
         Exit Sub
 ErrorExit:
+        If objReader IsNot Nothing Then objReader.Close()
         MsgBox(Err.Number & " - " & ErrorToString(Err.Number))
         Exit Sub
     End Sub
