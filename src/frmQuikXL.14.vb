@@ -48,6 +48,7 @@ Partial Friend Class frmQuikXL
 				' after a line starting with "." has been checked.
 				Do While VB.Left(InLine, 1) <> "."
 					InLine = ProjFile.ReadLine()
+					If InLine Is Nothing Then Exit Do
 					' The match is case-insensitive and can be anywhere in the line. The first
 					' match wins, and the rest of the record is skipped until the next "@" line.
 					If InStr(UCase(InLine), "SCALE FACTOR") Then
@@ -71,6 +72,7 @@ Partial Friend Class frmQuikXL
 		
 ' Any error ends this column and shows the error number and its text.
 ErrorHandler:
+		If Not ProjFile Is Nothing Then ProjFile.Close()
 		MsgBox(Err.Number & " - " & ErrorToString(Err.Number))
 		
 	End Sub
@@ -110,7 +112,7 @@ ErrorHandler:
 			InLine = ProjFile.ReadLine()
 			If VB.Left(InLine, 1) = "@" Then
 				TempStr2 = ""
-				Do While VB.Left(InLine, 1) <> "."
+				Do While VB.Left(InLine, 1) <> "." AndAlso ProjFile.Peek() <> -1
 					InLine = ProjFile.ReadLine()
 					If InStr(UCase(InLine), "QUALITY") Then
 						N = InStr(InLine, ":")
@@ -128,6 +130,7 @@ ErrorHandler:
 		Exit Sub
 		
 ErrorHandler:
+		If Not ProjFile Is Nothing Then ProjFile.Close()
 		MsgBox(Err.Number & " - " & ErrorToString(Err.Number))
 		
 	End Sub
@@ -167,7 +170,7 @@ ErrorHandler:
 			InLine = ProjFile.ReadLine()
 			If VB.Left(InLine, 1) = "@" Then
 				TempStr2 = ""
-				Do While VB.Left(InLine, 1) <> "."
+				Do While VB.Left(InLine, 1) <> "." AndAlso ProjFile.Peek() <> -1
 					InLine = ProjFile.ReadLine()
 					If InStr(UCase(InLine), "TIME") Then
 						N = InStr(InLine, ":")
@@ -185,6 +188,7 @@ ErrorHandler:
 		Exit Sub
 		
 ErrorHandler:
+		If Not ProjFile Is Nothing Then ProjFile.Close()
 		MsgBox(Err.Number & " - " & ErrorToString(Err.Number))
 		
 	End Sub
