@@ -43,6 +43,7 @@ Partial Friend Class frmQuikXL
         objSSRange.HorizontalAlignment = 2
         Exit Sub
 Err_Renamed:
+        If Not sr Is Nothing Then sr.Close()
         MsgBox(Err.Number & "-" & ErrorToString(Err.Number))
     End Sub
 
@@ -112,6 +113,7 @@ Err_Renamed:
 
         Exit Sub
 Err_Renamed:
+        If Not sr Is Nothing Then sr.Close()
         MsgBox(Err.Number & "-" & ErrorToString(Err.Number))
     End Sub
 
