@@ -182,6 +182,7 @@ Partial Class frmQuikXL
 
         Dim Tabs() As String
         ReDim Tabs(50000)
+        Dim Headers As New List(Of String)
 
         On Error GoTo L0
 
@@ -207,6 +208,7 @@ Partial Class frmQuikXL
                         SampleList(W) = Mid(A, 2)
 
                     End If
+                    Headers.Add(A)
                     W = W + 1
                 End If
             End If
@@ -216,6 +218,7 @@ Partial Class frmQuikXL
         ' first.
         ReDim Preserve SampleList(W - 1)
         Array.Reverse(SampleList)
+        Headers.Reverse()
 
         FileReader2.Close()
 
@@ -254,13 +257,13 @@ Partial Class frmQuikXL
                 If Trim(A) <> "" Then
 
 
-                    ' Val reads only the leading number, so "@105-A" matches ID "105". Only the
-                    ' first matching header is copied.
-                    If A.Substring(0, 1) = "@" And Val(Mid(A, 2)) = Val(SampleList(Z)) Then
+                    ' The whole header line is compared, so "@105-A" and "@105-B" stay apart. Only
+                    ' the first matching header is copied.
+                    If A.Substring(0, 1) = "@" And A = Headers(Z) Then
                         OutFile2.WriteLine(A)
 
                         ' A block runs from its "@" header through the first line starting with
-                        ' ".", and that line is written too.
+                        ' ".", and that line is written too, or to the end of the file.
                         Do
                             Y += 1
 
@@ -271,7 +274,7 @@ Partial Class frmQuikXL
                             If Trim(A) <> "" Then
                                 OutFile2.WriteLine(A)
                             End If
-                        Loop While A.Substring(0, 1) <> "."
+                        Loop While A.Substring(0, 1) <> "." AndAlso Y < X - 1
 
                         Exit For
                     End If
@@ -288,6 +291,9 @@ Partial Class frmQuikXL
 ' Any error in the sort lands here and shows the last line read.
 L0:
         MsgBox("Error Sorting Samples for 1st Uphole  " + A & "  " & Err.Number & " - " & ErrorToString(Err.Number) & " Sorting procedure terminated.")
+        If OutFile2 IsNot Nothing Then OutFile2.Close()
+        If FileReader2 IsNot Nothing Then FileReader2.Close()
+        If FileReader IsNot Nothing Then FileReader.Close()
 
     End Sub
 End Class

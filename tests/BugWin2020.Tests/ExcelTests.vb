@@ -69,7 +69,9 @@ Public Class ExcelTests
     <Fact>
     Public Sub TaxaAreOrderedAsChosen()
         Dim Folder = NewDataFolder()
-        File.AppendAllLines(Path.Combine(Folder, "Crazy Cat MC 999 TX1 ST2.bwd"), {"@1060", "=Calcidiscus leptoporus                    [    3]  0200000000", "Total Abundance:                           [    3]", "..."})
+        ' 1060 is split in two samples, as split samples are written; the last has lost its closing "..." line.
+        File.AppendAllLines(Path.Combine(Folder, "Crazy Cat MC 999 TX1 ST2.bwd"), {"@1060_a", "=Calcidiscus leptoporus                    [    3]  0200000000", "Total Abundance:                           [    3]", "...",
+                                                                                   "@1060_b", "=Coccolithus pelagicus                     [    1]  0200000000", "Total Abundance:                           [    1]"})
         Dim Main = Start()
         Dim Orders As New Dictionary(Of String, String())
         For Each Order In {"rad1stDownHole", "rad1stUphole", "radABC", "radGroupByTypeID"}
@@ -79,7 +81,7 @@ Public Class ExcelTests
         Dim Coc = "Coccolithus pelagicus", Cyc = "Cyclicargolithus floridanus", Bro = "Discoaster brouweri", Sph = "Sphenolithus heteromorphus",
             Rew = "Reworked Cretaceous", Ham = "Discoaster hamatus", Cal = "Calcidiscus leptoporus"
         Assert.Equal({Coc, Cyc, Bro, Sph, Rew, Ham, Cal}, Orders("rad1stDownHole"))
-        Assert.Equal({Cal, Coc, Cyc, Ham, Sph, Bro, Rew}, Orders("rad1stUphole"))
+        Assert.Equal({Coc, Cal, Cyc, Ham, Sph, Bro, Rew}, Orders("rad1stUphole"))
         Assert.Equal({Cal, Coc, Cyc, Bro, Ham, Rew, Sph}, Orders("radABC"))
         Assert.Equal({Coc, Cyc, Bro, Cal, Sph, Rew, Ham}, Orders("radGroupByTypeID"))
         Assert.Empty(Messages)
