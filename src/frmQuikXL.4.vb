@@ -46,9 +46,10 @@ Partial Friend Class frmQuikXL
                 'Don't process this line if it is not a line with data
                 Do While Microsoft.VisualBasic.Left(OutF, 1) <> "."
                     OutF = fStatNum.ReadLine
+                    If OutF Is Nothing Then Exit Do
                     ' Only lines beginning with "=" or "-" are entries. The name is in columns
                     ' 2-33, the count in 45-49 and the flag in 52-61.
-                    If OutF.Substring(0, 1) = "=" Or OutF.Substring(0, 1) = "-" Then
+                    If Microsoft.VisualBasic.Left(OutF, 1) = "=" Or Microsoft.VisualBasic.Left(OutF, 1) = "-" Then
                         NumStr = Mid(OutF, 45, 5)
                         ' A count that is zero, negative or unreadable is taken as 1.
                         If Val(NumStr) <= 0 Then NumStr = "1"
@@ -113,6 +114,7 @@ Partial Friend Class frmQuikXL
 
         Exit Sub
 Err_ShowGSText:
+        If fStatNum IsNot Nothing Then fStatNum.Close()
         MsgBox(Err.Number & "-" & ErrorToString(Err.Number))
 
 
