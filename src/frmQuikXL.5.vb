@@ -110,7 +110,7 @@ ErrHandler:
                 CodeSpace = 0
                 ' The lines after an "@" header, up to the line starting with ".", belong to that
                 ' sample.
-                Do Until Strings.Left(InString, 1) = "." 'Read taxa list and count taxa
+                Do Until Strings.Left(InString, 1) = "." OrElse infile.Peek() = -1 'Read taxa list and count taxa
                     InString = infile.ReadLine
                     TypeID = Mid$(InString, 53, 2)
                     ' A taxon counts only if its line contains "[" and its type ID (characters
@@ -136,6 +136,7 @@ ErrHandler:
         objSSRange.HorizontalAlignment = 3
         Exit Sub
 ErrHandler:
+        If infile IsNot Nothing Then infile.Close()
         MsgBox(CStr(Err.Number) & " - " & ErrorToString(Err.Number))
     End Sub
 
@@ -211,7 +212,7 @@ ErrHandler:
             InString = infile.ReadLine
             If Strings.Left(InString, 1) = "@" Then
                 Total = 0
-                Do Until Strings.Left(InString, 1) = "."
+                Do Until Strings.Left(InString, 1) = "." OrElse infile.Peek() = -1
                     InString = infile.ReadLine
                     If Strings.Left(InString, 1) = "=" Then
                         If Codes.Length = 0 Then
@@ -239,6 +240,7 @@ ErrHandler:
         objSSRange.HorizontalAlignment = 3
         Exit Sub
 ErrHandler:
+        If infile IsNot Nothing Then infile.Close()
         MsgBox(CStr(Err.Number) & " - " & ErrorToString(Err.Number))
     End Sub
 
