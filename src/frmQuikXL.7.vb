@@ -43,9 +43,9 @@ Partial Class frmQuikXL
 
             If Strings.Left(filereader, 1) = "@" Then
                 SearchCode = ""
-                ' A record's scan ends at its "." line or at its first "!" line, so only the first
-                ' code per record is written.
-                Do While Strings.Left(filereader, 1) <> "."
+                ' A record's scan ends at its "." line, at its first "!" line or at the end of the
+                ' file, so only the first code per record is written.
+                Do While Strings.Left(filereader, 1) <> "." AndAlso objReader.Peek() <> -1
                     filereader = objReader.ReadLine
                     If Strings.Left(filereader, 1) = "!" Then
                         SearchCode = Trim(Mid(filereader, 2))
@@ -66,6 +66,7 @@ Partial Class frmQuikXL
         Exit Sub
 
 errhandler:
+        If objReader IsNot Nothing Then objReader.Close()
         MsgBox(CStr(Err.Number) & " - " & ErrorToString(Err.Number))
 
     End Sub
@@ -107,7 +108,7 @@ errhandler:
 
             If Strings.Left(filereader, 1) = "@" Then
                 SearchCode = ""
-                Do While Strings.Left(filereader, 1) <> "."
+                Do While Strings.Left(filereader, 1) <> "." AndAlso objReader.Peek() <> -1
                     filereader = objReader.ReadLine
                     filereader = filereader & "            "
                     If UCase(Strings.Left(filereader, 7)) = "PALEONT" Then
@@ -135,6 +136,7 @@ errhandler:
         Exit Sub
 
 errhandler:
+        If objReader IsNot Nothing Then objReader.Close()
         MsgBox(CStr(Err.Number) & " - " & ErrorToString(Err.Number))
 
     End Sub
