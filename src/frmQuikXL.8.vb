@@ -26,7 +26,7 @@ Partial Friend Class frmQuikXL
                 BugDep = ""
                 ' A record runs from its "@" line to the next line starting with "."; only the
                 ' first TVD line inside it is used.
-                Do While Microsoft.VisualBasic.Left(word, 1) <> "."
+                Do While Microsoft.VisualBasic.Left(word, 1) <> "." AndAlso LocFile.Peek <> -1
                     word = LocFile.ReadLine
                     word = word & "            "
                     If UCase(Microsoft.VisualBasic.Left(word, 3)) = "TVD" Then
@@ -43,10 +43,12 @@ Partial Friend Class frmQuikXL
                 ExRow = ExRow + 1
             End If
         Loop
+        LocFile.Close()
         objSSRange = objSS.Range(objSS.Cells(3, CurrentCol), objSS.Cells(500, CurrentCol))
         objSSRange.HorizontalAlignment = 2
         Exit Sub
 eh:     MsgBox(Err.Number & " - " & ErrorToString(Err.Number))
+        If Not LocFile Is Nothing Then LocFile.Close()
 
     End Sub
 
@@ -71,7 +73,7 @@ eh:     MsgBox(Err.Number & " - " & ErrorToString(Err.Number))
             word = LocFile.ReadLine
             If Microsoft.VisualBasic.Left(word, 1) = "@" Then
                 BugDep = ""
-                Do While Microsoft.VisualBasic.Left(word, 1) <> "."
+                Do While Microsoft.VisualBasic.Left(word, 1) <> "." AndAlso LocFile.Peek <> -1
                     word = LocFile.ReadLine
                     ' Padding keeps the 12-character Substring below from failing on short lines.
                     word = word & "            "
@@ -94,6 +96,7 @@ eh:     MsgBox(Err.Number & " - " & ErrorToString(Err.Number))
         objSSRange.HorizontalAlignment = 3
         Exit Sub
 eh:     MsgBox(Err.Number & " - " & ErrorToString(Err.Number))
+        If LocFile IsNot Nothing Then LocFile.Close()
     End Sub
 
 End Class
