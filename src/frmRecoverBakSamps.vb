@@ -101,7 +101,7 @@ HandleErr:
                     ' is not written either.
                     Do
                         CurrentLine = InFile.ReadLine
-                    Loop While CurrentLine.Substring(0, 1) <> "."
+                    Loop While CurrentLine IsNot Nothing AndAlso Not CurrentLine.StartsWith(".", StringComparison.Ordinal)
                     GoTo SkipRecoveredSamp
                 End If
             Next
@@ -113,6 +113,10 @@ SkipRecoveredSamp:
         Exit Sub
 HandleErr:
         MsgBox("Error saving existing sample. " & Err.Number & " - " & ErrorToString(Err.Number))
+        Dim failure As Exception = Err.GetException()
+        InFile.Close()
+        OutFile.Close()
+        Throw New IOException("Error saving existing sample.", failure)
     End Sub
     Private Sub frmRecoverBakSamps_FormClosed(sender As Object, e As FormClosedEventArgs) Handles Me.FormClosed
         CheckedListBox1.Items.Clear()

@@ -432,10 +432,18 @@ Public Class SampleTests
             Run(Sub() Raise(Main.mnuAbortCurrentSample, "MouseUp", New MouseEventArgs(MouseButtons.Left, 1, 1, 1, 0)))
         Next
         Assert.DoesNotContain("@1060", Lines(Project))
+        ' 1000 is recovered over its record in the file, which holds a blank line.
+        Dim Old = Lines(Project)
+        Dim Sam = {"@1000"}.Concat(Record("1000")).Select(Function(L) L.Replace("[   12]", "[   13]")).ToArray()
+        File.WriteAllLines(Path.Combine(Module1.BugWinDir, Path.GetFileNameWithoutExtension(Project), "1000.sam"), Sam)
+        File.WriteAllLines(Path.Combine(Module1.BugWinDir, Project), Old.Take(13).Concat({""}).Concat(Old.Skip(13)))
 
         WhenShown("frmRecoverBakSamps", Sub(F)
                                             Dim R = CType(F, frmRecoverBakSamps)
-                                            Assert.Equal({"1060.sam", "1090.sam"}, R.CheckedListBox1.Items.Cast(Of String).OrderBy(Function(I) I).ToArray())
+                                            Assert.Equal({"1000.sam", "1060.sam", "1090.sam"}, R.CheckedListBox1.Items.Cast(Of String).OrderBy(Function(I) I).ToArray())
+                                            R.CheckedListBox1.SetItemChecked(R.CheckedListBox1.Items.IndexOf("1000.sam"), True)
+                                            R.cmdRecoverNow.PerformClick()
+                                            R.CheckedListBox1.SetItemChecked(R.CheckedListBox1.Items.IndexOf("1000.sam"), False)
                                             R.CheckedListBox1.SetItemChecked(R.CheckedListBox1.Items.IndexOf("1060.sam"), True)
                                             R.cmdRecoverNow.PerformClick()
                                             R.CheckedListBox1.SetItemChecked(R.CheckedListBox1.Items.IndexOf("1060.sam"), False)
@@ -444,8 +452,9 @@ Public Class SampleTests
                                             R.cmdExit.PerformClick()
                                         End Sub)
         Run(Sub() Main.RecoverBackupSamplesToolStripMenuItem.PerformClick())
-        Assert.Equal({"@1060", "Sample Type: Ditch Cuttings", "Sample Size: 10 g", "=Coccolithus pelagicus                     [1    ]  0200000000", "...",
-                      "@1090", "Sample Type: Ditch Cuttings", "Sample Size: 10 g", "=Coccolithus pelagicus                     [1    ]  0200000000", "..."}, Lines(Project).Skip(Lines(Project).Length - 10))
+        Assert.Equal(Old.Take(12).Concat(Old.Skip(12 + Sam.Length)).Concat(Sam).Concat(
+                     {"@1060", "Sample Type: Ditch Cuttings", "Sample Size: 10 g", "=Coccolithus pelagicus                     [1    ]  0200000000", "...",
+                      "@1090", "Sample Type: Ditch Cuttings", "Sample Size: 10 g", "=Coccolithus pelagicus                     [1    ]  0200000000", "..."}), Lines(Project))
         Assert.Empty(Messages.Where(Function(M) Not M.StartsWith("Are you SURE")))
     End Sub
 
