@@ -253,9 +253,9 @@ ErrHandler:
         End If
 
         'Open up the dialog box so user can pick out the path and file name....
-        Call OpenFileDialog1.ShowDialog()
-
-        txtBugCAD_Path.Text = OpenFileDialog1.FileName
+        If OpenFileDialog1.ShowDialog() = System.Windows.Forms.DialogResult.OK Then
+            txtBugCAD_Path.Text = OpenFileDialog1.FileName
+        End If
 
         Exit Sub
 
