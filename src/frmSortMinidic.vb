@@ -30,6 +30,9 @@ Public Class frmSortMinidic
                 CurrentName = CurrentName & Space(33 - Len(CurrentName))
             End If
             NumInMini = NumInMini + 1
+            If NumInMini >= dgvMiniDicSortGrid.RowCount Then
+                dgvMiniDicSortGrid.RowCount = NumInMini + 1
+            End If
             dgvMiniDicSortGrid.Rows(NumInMini - 1).Cells(0).Value = CurrentName
             For i = 0 To NumInMast - 1
                 ' If several master entries match, the last one's abbreviation and code stay.
@@ -46,6 +49,9 @@ end1:
         myFile.Close()
         Exit Sub
 LoadGridError:
+        If myFile IsNot Nothing Then
+            myFile.Close()
+        End If
         MsgBox("Error loading sorting grid for Mini-Dic. " _
                 & Err.Number & " - " & ErrorToString(Err.Number))
     End Sub
