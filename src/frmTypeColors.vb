@@ -21,7 +21,7 @@ Public Class frmTypeColors
             ' The last split piece is skipped because it is the text after the final line break,
             ' and loading stops at the first blank line. Each line needs a comma.
             For rowCounter = 0 To UBound(arrLine) - 1
-                If Trim(arrLine(rowCounter)) = "" Then
+                If rowCounter >= dgvTypeColors.RowCount OrElse Trim(arrLine(rowCounter)) = "" Then
                     Exit For
                 End If
 
@@ -80,16 +80,18 @@ Public Class frmTypeColors
                 If sTempID = TypeID(i) Then
                     Exit For
                 ElseIf i = FirstType - 1 Then
+                    If FirstType > UBound(TypeID) Then ReDim Preserve TypeID(FirstType)
                     TypeID(FirstType) = sTempID
                     FirstType = FirstType + 1
                 End If
             Next i
             ' Listed rows get their colour cleared, so any colours must be entered again.
-            For rowCounter = 0 To FirstType - 1
+            For rowCounter = 0 To Math.Min(FirstType, dgvTypeColors.RowCount) - 1
                 dgvTypeColors.Rows(rowCounter).Cells(0).Value = TypeID(rowCounter)
                 dgvTypeColors.Rows(rowCounter).Cells(1).Value = ""
             Next rowCounter
         Loop
+        fs.Close()
 
     End Sub
 
@@ -144,7 +146,7 @@ Err_Handler:
     End Sub
 
     Private Sub cmdMoveRowDown_Click(sender As Object, e As EventArgs) Handles cmdMoveRowDown.Click
-        If dgvTypeColors.CurrentCell.RowIndex < dgvTypeColors.Rows.Count - 1 Then
+        If dgvTypeColors.CurrentCell.RowIndex < dgvTypeColors.Rows.Count - 1 AndAlso dgvTypeColors.CurrentCell.RowIndex + 1 <> dgvTypeColors.NewRowIndex Then
             MoveRow(1)
         End If
     End Sub
