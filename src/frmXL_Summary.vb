@@ -102,6 +102,7 @@ Public Class frmXL_Summary
 LOOP_Well_Info:
         Do Until Well_Info = 1
             str_import = WELL.ReadLine
+            If str_import Is Nothing Then Exit Do
             ' Blank lines are skipped by restarting the loop without reading a grid row.
             If Trim(str_import) = "" Then GoTo LOOP_Well_Info
             ' A line starting with a space then "@@@" ends the well information section; the same
@@ -109,6 +110,7 @@ LOOP_Well_Info:
             If str_import.Substring(0, 4) = " @@@" Then Exit Do
             str_import = str_import & "                                "
             Dash_loc = InStr(str_import, ":")
+            If Dash_loc = 0 Then GoTo LOOP_Well_Info
             ItemAnalyzed = UCase(Trim(str_import.Substring(0, Dash_loc - 1)))
 
             For k = 0 To Length_items - 1
@@ -247,7 +249,7 @@ LOOP_Well_Info:
             strXL = WELL.ReadLine
             ' A sample starts with "@"; "@ 1000-1030" gives "1000" and "1030" for the two depth
             ' columns, while "@ 1000-" puts "1000-" whole in the first column.
-            If strXL.Substring(0, 1) = "@" Then
+            If strXL.StartsWith("@") Then
                 Temp = Trim(Mid(strXL, 2))
                 strCheck = ""
                 At_Sign_Chars = InStr(Temp, "-")
@@ -268,6 +270,7 @@ LOOP_at_sign:
                 Do
 
                     strXL = WELL.ReadLine
+                    If strXL Is Nothing Then Exit Do
                     ' Padding keeps Substring(0, 1) from throwing on an empty line inside a sample
                     ' block.
                     strXL = strXL & "       "
@@ -316,7 +319,7 @@ LOOP_at_sign:
         ' A row is written only if one of SampleData columns 2 to 8 (the first seven selected data
         ' columns) has text; depth-only and gap rows are dropped, and written rows follow each
         ' other from k1.
-        For k2 = 0 To At_Sign_Location + 20
+        For k2 = 0 To UBound(SampleData, 1)
             checkItems3 = 2
             Do While checkItems3 <= 8
                 If SampleData(k2, checkItems3) <> "" Then checkitem2 = True
@@ -341,8 +344,10 @@ LOOP_at_sign:
         Next k2
 
 
+        WELL.Close()
         Exit Sub
 L17:
+        If WELL IsNot Nothing Then WELL.Close()
         MsgBox("Error in Excel Summary." & Err.Number & " - " & ErrorToString(Err.Number))
     End Sub
 

@@ -246,7 +246,8 @@ Public Class ExcelTests
     <Fact>
     Public Sub ExcelSummaryListsTheChosenItemsAndKeepsItsSettings()
         Dim Folder = NewDataFolder()
-        File.AppendAllLines(Path.Combine(Folder, "Crazy Cat MC 999 TX1 ST2.bwd"), {"@1060-1090", "! Top A", "...", "@1120", "! Top B", "..."})
+        ' Blank lines between samples leave no gap in the sheet.
+        File.AppendAllLines(Path.Combine(Folder, "Crazy Cat MC 999 TX1 ST2.bwd"), {"@1060-1090", "! Top A", "..."}.Concat(Enumerable.Repeat("", 20)).Concat({"@1120", "! Top B", "..."}))
         Dim Main = Start()
         WhenShown("frmXL_Summary", Sub(F)
                                        Dim S = CType(F, frmXL_Summary)
