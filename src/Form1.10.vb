@@ -90,10 +90,10 @@ ErrorHandler:
                 If Dummy.Substring(0, 13) = "BELDEZO Site:" Then BELDEZO_Site = Trim(Mid(Dummy, 15))
                 If Dummy.Substring(0, 13) = "BELDEZO Hole:" Then BELDEZO_Hole = Trim(Mid(Dummy, 15))
                 If Dummy.Substring(0, 12) = "Fossil Type:" Then BELDEZO_FossilType = Trim(Mid(Dummy, 14))
-                ' The loop has no other exit; the header fields must come before a line starting
-                ' with a space and five @ signs.
+                ' The loop ends there or at the end of the file; the header fields must come before
+                ' a line starting with a space and five @ signs.
                 If Dummy.Substring(0, 6) = " @@@@@" Then Exit Do
-            Loop
+            Loop Until IODPinput.Peek() = -1
             IODPinput.Close()
         End If
     End Sub

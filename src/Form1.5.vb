@@ -198,7 +198,7 @@ Errhand:
             ' The two spaces keep Substring(0, 1) from failing on an empty line.
             Dummy = ReadMe.ReadLine & "  "
             Dummy = Dummy.Substring(0, 1)
-        Loop Until Dummy = "."
+        Loop Until Dummy = "." OrElse ReadMe.Peek = -1
         While ReadMe.Peek <> -1
             Dummy = ReadMe.ReadLine
             WriteMe.WriteLine(Dummy)

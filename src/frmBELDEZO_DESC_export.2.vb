@@ -82,7 +82,7 @@ DiaErr1:
             ' A record runs from a line starting with "@" to a line starting with "."; only its
             ' first BELDEZO SAMPLE ID line is written.
             If Strings.Left(stringReader, 1) = "@" Then
-                Do While Strings.Left(stringReader, 1) <> "."
+                Do While Strings.Left(stringReader, 1) <> "." AndAlso fileReader.Peek <> -1
                     stringReader = fileReader.ReadLine
                     ' The padding keeps Substring(0, 17) from throwing on lines shorter than 17
                     ' characters.
@@ -109,6 +109,7 @@ DiaErr1:
         Exit Sub
 
 SAMPLEERR:
+        If fileReader IsNot Nothing Then fileReader.Close()
         MsgBox(Err.Number & " - " & ErrorToString(Err.Number) & "")
     End Sub
     Private Sub DoTaxa()

@@ -22,7 +22,7 @@ Partial Public Class frmBELDEZO_DESC_export
         Do While myFile.Peek <> -1
             obj = myFile.ReadLine()
             If Strings.Left(obj, 1) = "@" Then
-                Do While Strings.Left(obj, 1) <> "."
+                Do While Strings.Left(obj, 1) <> "." AndAlso myFile.Peek <> -1
                     obj = myFile.ReadLine()
                     ' Pads the line so Substring(0, 16) cannot fail on lines shorter than the
                     ' 16-character label.
@@ -51,6 +51,7 @@ Partial Public Class frmBELDEZO_DESC_export
         Exit Sub
 
 Err_Handler:
+        If myFile IsNot Nothing Then myFile.Close()
         MsgBox(Err.Number & " - " & ErrorToString(Err.Number))
         Exit Sub
 
@@ -74,7 +75,7 @@ Err_Handler:
         Do While myFile.Peek <> -1
             obj = myFile.ReadLine()
             If Strings.Left(obj, 1) = "@" Then
-                Do While Strings.Left(obj, 1) <> "."
+                Do While Strings.Left(obj, 1) <> "." AndAlso myFile.Peek <> -1
                     obj = myFile.ReadLine()
                     obj = obj & "                                           "
                     If UCase(obj.Substring(0, 19)) = "BELDEZO BOTTOM [CM]" Then
@@ -97,6 +98,7 @@ Err_Handler:
         Exit Sub
 
 Err_Handler:
+        If myFile IsNot Nothing Then myFile.Close()
         MsgBox(Err.Number & " - " & ErrorToString(Err.Number))
         Exit Sub
     End Sub

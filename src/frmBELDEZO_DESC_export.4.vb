@@ -21,7 +21,7 @@ On Error GoTo Error_Renamed
         While reader.Peek <> -1
             nextline = reader.ReadLine
             If Microsoft.VisualBasic.Left(nextline, 1) = "@" Then
-                While Microsoft.VisualBasic.Left(nextline, 1) <> "."
+                While Microsoft.VisualBasic.Left(nextline, 1) <> "." AndAlso reader.Peek <> -1
                     nextline = reader.ReadLine
                     ' Padding keeps the 21-character Substring from throwing on short or empty
                     ' lines.
@@ -46,6 +46,7 @@ On Error GoTo Error_Renamed
         CurrentCol = CurrentCol + 1
         Exit Sub
 Error_Renamed:
+        If reader IsNot Nothing Then reader.Close()
         MsgBox(Err.Number & " - " & ErrorToString(Err.Number))
     End Sub
 
@@ -61,7 +62,7 @@ On Error GoTo Error_Renamed
         While reader.Peek <> -1
             nextline = reader.ReadLine
             If Microsoft.VisualBasic.Left(nextline, 1) = "@" Then
-                While Microsoft.VisualBasic.Left(nextline, 1) <> "."
+                While Microsoft.VisualBasic.Left(nextline, 1) <> "." AndAlso reader.Peek <> -1
                     nextline = reader.ReadLine
                     nextline = nextline & "                                 "
                     If UCase(nextline.Substring(0, 24)) = "BELDEZO BOTTOM DEPTH [M]" Then
@@ -82,6 +83,7 @@ On Error GoTo Error_Renamed
         CurrentCol = CurrentCol + 1
         Exit Sub
 Error_Renamed:
+        If reader IsNot Nothing Then reader.Close()
         MsgBox(Err.Number & " - " & ErrorToString(Err.Number))
     End Sub
 

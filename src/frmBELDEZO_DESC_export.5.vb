@@ -17,7 +17,7 @@ Partial Public Class frmBELDEZO_DESC_export
         Do While SpecFile.Peek <> -1         ' Search Table of contents
             MyLine = SpecFile.ReadLine()
             If Microsoft.VisualBasic.Left(MyLine, 1) = "@" Then    ' if @, then table of contents record is found below
-                Do While Microsoft.VisualBasic.Left(MyLine, 1) <> "."
+                Do While Microsoft.VisualBasic.Left(MyLine, 1) <> "." AndAlso SpecFile.Peek <> -1
                     MyLine = SpecFile.ReadLine()
                     ' Padding guarantees at least 28 characters, so Substring(0, 28) cannot throw
                     ' on a short or empty line.
@@ -43,6 +43,7 @@ Partial Public Class frmBELDEZO_DESC_export
         Exit Sub
 
 ErrorHandler:
+        If SpecFile IsNot Nothing Then SpecFile.Close()
         MsgBox(Err.Number & " - " & ErrorToString(Err.Number), MsgBoxStyle.OkOnly)
 
     End Sub
@@ -62,7 +63,7 @@ ErrorHandler:
         Do While SpecFile.Peek <> -1         ' Search Table of contents
             MyLine = SpecFile.ReadLine()
             If Microsoft.VisualBasic.Left(MyLine, 1) = "@" Then    ' if @, then table of contents record is found below
-                Do While Microsoft.VisualBasic.Left(MyLine, 1) <> "."
+                Do While Microsoft.VisualBasic.Left(MyLine, 1) <> "." AndAlso SpecFile.Peek <> -1
                     MyLine = SpecFile.ReadLine()
                     Dim templine As String = MyLine + "                                     "
                     ' Same scan as GenSpecUpper, matching the lower label instead.
@@ -82,6 +83,7 @@ ErrorHandler:
         Exit Sub
 
 ErrorHandler:
+        If SpecFile IsNot Nothing Then SpecFile.Close()
         MsgBox(Err.Number & " - " & ErrorToString(Err.Number), MsgBoxStyle.OkOnly)
 
     End Sub

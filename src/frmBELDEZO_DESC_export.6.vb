@@ -37,7 +37,7 @@ Partial Public Class frmBELDEZO_DESC_export
 		Do While MyReader.Peek <> -1
 			A = MyReader.ReadLine
 			If VB.Left(A, 1) = "@" Then
-				Do While VB.Left(A, 1) <> "."
+				Do While VB.Left(A, 1) <> "." AndAlso MyReader.Peek <> -1
 					A = MyReader.ReadLine
 					A = A & "                                     "
 					If UCase(Mid(A, 1, 25)) = "BELDEZO ZONE NAME (SHORT)" Then
@@ -67,6 +67,7 @@ Partial Public Class frmBELDEZO_DESC_export
         Exit Sub
 		
 MyErrorHandler: 
+		If MyReader IsNot Nothing Then MyReader.Close()
 		MsgBox(Err.Number & " - " & ErrorToString(Err.Number))
 
     End Sub
@@ -92,7 +93,7 @@ MyErrorHandler:
 		Do While MyReader.Peek <> -1
 			A = MyReader.ReadLine
 			If VB.Left(A, 1) = "@" Then
-				Do While VB.Left(A, 1) <> "."
+				Do While VB.Left(A, 1) <> "." AndAlso MyReader.Peek <> -1
 					A = MyReader.ReadLine
 					A = A & "                                       "
 					If UCase(Mid(A, 1, 18)) = "BELDEZO ZONE NAME:" Then
@@ -115,6 +116,7 @@ MyErrorHandler:
         Exit Sub
 		
 MyErrorHandler: 
+		If MyReader IsNot Nothing Then MyReader.Close()
 		MsgBox(Err.Number & " - " & ErrorToString(Err.Number))
 
     End Sub

@@ -18,7 +18,7 @@ Partial Public Class frmBELDEZO_DESC_export
         Do While FileReader.Peek <> -1
             OneLine = FileReader.ReadLine
             If Microsoft.VisualBasic.Left(OneLine, 1) = "@" Then
-                Do While Microsoft.VisualBasic.Left(OneLine, 1) <> "."
+                Do While Microsoft.VisualBasic.Left(OneLine, 1) <> "." AndAlso FileReader.Peek <> -1
                     OneLine = FileReader.ReadLine
                     ' Padding keeps Substring(0, 18) from throwing on lines shorter than the key.
                     OneLine = OneLine + "                               "
@@ -43,6 +43,7 @@ Partial Public Class frmBELDEZO_DESC_export
         Exit Sub
 
 Err_:
+        If FileReader IsNot Nothing Then FileReader.Close()
         MsgBox(Err.Number & " - " & ErrorToString(Err.Number))
     End Sub
 
@@ -69,7 +70,7 @@ Err_:
         Do While FileReader.Peek <> -1
             OneLine = FileReader.ReadLine
             If Microsoft.VisualBasic.Left(OneLine, 1) = "@" Then
-                Do While Microsoft.VisualBasic.Left(OneLine, 1) <> "."
+                Do While Microsoft.VisualBasic.Left(OneLine, 1) <> "." AndAlso FileReader.Peek <> -1
                     OneLine = FileReader.ReadLine
                     ' The 36 spaces cover the longest key test, Substring(0, 19).
                     OneLine = OneLine + "                                    "
@@ -95,6 +96,7 @@ Err_:
         Exit Sub
 
 Err_:
+        If FileReader IsNot Nothing Then FileReader.Close()
         MsgBox(Err.Number & " - " & ErrorToString(Err.Number))
     End Sub
 

@@ -30,7 +30,7 @@ Partial Public Class frmBELDEZO_DESC_export
         Do While ReadFile.Peek <> -1
             tmp = ReadFile.ReadLine
             If VB.Left(tmp, 1) = "@" Then
-                Do While VB.Left(tmp, 1) <> "."
+                Do While VB.Left(tmp, 1) <> "." AndAlso ReadFile.Peek <> -1
                     tmp = ReadFile.ReadLine()
 
                     ' Padding keeps Substring(0, 15) from failing on lines shorter than the tag.
@@ -64,6 +64,7 @@ Partial Public Class frmBELDEZO_DESC_export
 
         Exit Sub
 ErrorHandler: 'General error handler.
+        If ReadFile IsNot Nothing Then ReadFile.Close()
         MsgBox(Err.Number & " - " & ErrorToString(Err.Number))
     End Sub
 
@@ -121,6 +122,7 @@ ErrorHandler: 'General error handler.
         objSSRange.HorizontalAlignment = 3
         Exit Sub
 ErrorHandler: 'General error handler.
+        If InData IsNot Nothing Then InData.Close()
         MsgBox(Err.Number & "-" & ErrorToString(Err.Number))
     End Sub
 
@@ -142,7 +144,7 @@ ErrorHandler: 'General error handler.
         Do While ReadFile.Peek <> -1
             Tmp = ReadFile.ReadLine
             If VB.Left(Tmp, 1) = "@" Then
-                Do While VB.Left(Tmp, 1) <> "."
+                Do While VB.Left(Tmp, 1) <> "." AndAlso ReadFile.Peek <> -1
                     Tmp = ReadFile.ReadLine()
                     Tmp = Tmp & "                           "
                     If UCase(Tmp.Substring(0, 24)) = "BELDEZO BIOSTRAT COMMENT" Then
@@ -164,6 +166,7 @@ ErrorHandler: 'General error handler.
 
         Exit Sub
 ErrorHandler: 'General error handler.
+        If ReadFile IsNot Nothing Then ReadFile.Close()
         MsgBox(Err.Number & " - " & ErrorToString(Err.Number))
     End Sub
 

@@ -30,7 +30,7 @@ Partial Class frmQuikXL
             ' appear.
             If Strings.Left(L, 1) = "@" Then
                 TempLine = ""
-                Do Until Strings.Left(L, 1) = "."
+                Do Until Strings.Left(L, 1) = "." OrElse tr.Peek = -1
                     L = tr.ReadLine()
                     ' Keywords match in any case at the start of the line (so "Sample Type: Core"
                     ' is no Core line), and the value is what follows the colon. The
@@ -61,6 +61,7 @@ Partial Class frmQuikXL
         Exit Sub
 
 XLCheckBoxBug:
+        If tr IsNot Nothing Then tr.Close()
         MsgBox(Err.Number & " - " & ErrorToString(Err.Number))
     End Sub
 
@@ -194,6 +195,7 @@ XLCheckBoxBug:
 
 
 XLGetSpecBug:
+        If tr IsNot Nothing Then tr.Close()
         MsgBox("Error getting list of bugs from data file. " & Err.Number & " - " & ErrorToString(Err.Number))
     End Sub
 
@@ -277,6 +279,7 @@ XLGetSpecBug:
         tw.Close()
         Exit Sub
 XLWriteCheckboxBug:
+        If tw IsNot Nothing Then tw.Close()
         MsgBox(Err.Number & " - " & ErrorToString(Err.Number))
     End Sub
 

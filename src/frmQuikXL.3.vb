@@ -44,7 +44,7 @@ Partial Friend Class frmQuikXL
             If Microsoft.VisualBasic.Left(ExConc, 1) = "@" Then
                 'Line containing an ID
                 NumSamp = NumSamp + 1
-                Do While (Microsoft.VisualBasic.Left(ExConc, 1) <> ".") ' do this until a decimal reached which means we are at the end of a sample record and go on to the next one
+                Do While (Microsoft.VisualBasic.Left(ExConc, 1) <> ".") AndAlso R2.Peek <> -1 ' do this until a decimal reached which means we are at the end of a sample record and go on to the next one
                     ExConc = R2.ReadLine 'grab a row
                     ' Padding keeps Substring and Mid from failing on short or empty lines, so a
                     ' record line without a count yields a blank count.
@@ -185,6 +185,7 @@ Partial Friend Class frmQuikXL
         Exit Sub
 ErrHandler: 
 		' Any runtime error in this routine ends it here with the error number and text.
+		If R2 IsNot Nothing Then R2.Close()
 		MsgBox(Err.Number & "-" & ErrorToString(Err.Number))
 		
 	End Sub

@@ -43,7 +43,7 @@ Partial Class frmQuikXL
                 ' Each "@" record must close with a line starting with ".". The first ")" or
                 ' "BATHYM" line ends the search early, and the outer loop passes over the rest of
                 ' the record because those lines don't start with "@".
-                Do While Not Microsoft.VisualBasic.Left(strData, 1) = "."
+                Do While Not Microsoft.VisualBasic.Left(strData, 1) = "." AndAlso TheFile.Peek <> -1
                     strData = TheFile.ReadLine
                     If Microsoft.VisualBasic.Left(strData, 1) = ")" Then
                         strBathym = Trim(Mid(strData, 2))
@@ -66,6 +66,7 @@ Partial Class frmQuikXL
         Exit Sub
 ' Cells written before the error stay in the sheet.
 Err_Handler:
+        If TheFile IsNot Nothing Then TheFile.Close()
         MsgBox(Err.Number & " - " & ErrorToString(Err.Number))
     End Sub
 
@@ -97,7 +98,7 @@ Err_Handler:
             strData = TheFile.ReadLine
             If Microsoft.VisualBasic.Left(strData, 1) = "@" Then
                 strFoot = ""
-                Do While Not Microsoft.VisualBasic.Left(strData, 1) = "."
+                Do While Not Microsoft.VisualBasic.Left(strData, 1) = "." AndAlso TheFile.Peek <> -1
                     strData = TheFile.ReadLine
                     If UCase(Microsoft.VisualBasic.Left(strData, 1)) = "*" Then
                         ' All "*" lines of a record are joined, each prefixed with " *": lines
@@ -112,6 +113,7 @@ Err_Handler:
         TheFile.Close()
         Exit Sub
 Err_Handler:
+        If TheFile IsNot Nothing Then TheFile.Close()
         MsgBox(Err.Number & " - " & ErrorToString(Err.Number))
     End Sub
 
@@ -143,7 +145,7 @@ Err_Handler:
             strData = TheFile.ReadLine
             If Microsoft.VisualBasic.Left(strData, 1) = "@" Then
                 strComment = ""
-                Do While Not Microsoft.VisualBasic.Left(strData, 1) = "."
+                Do While Not Microsoft.VisualBasic.Left(strData, 1) = "." AndAlso TheFile.Peek <> -1
                     strData = TheFile.ReadLine
                     If UCase(Microsoft.VisualBasic.Left(strData, 17)) = "SECONDARY COMMENT" Then
                         ' This skips the 17-character label plus two more characters, so
@@ -159,6 +161,7 @@ Err_Handler:
         TheFile.Close()
         Exit Sub
 Err_Handler:
+        If TheFile IsNot Nothing Then TheFile.Close()
         MsgBox(Err.Number & " - " & ErrorToString(Err.Number))
     End Sub
 

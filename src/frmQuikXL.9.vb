@@ -37,7 +37,7 @@ Partial Friend Class frmQuikXL
             If Microsoft.VisualBasic.Left(s, 1) = "@" Then
                 ' A record's tags are searched only up to its "." line. A record without the tag
                 ' leaves its cell empty.
-                Do Until Microsoft.VisualBasic.Left(s, 1) = "."
+                Do Until Microsoft.VisualBasic.Left(s, 1) = "." OrElse InFile.Peek() = -1
                     s = InFile.ReadLine
                     ' Padding to at least 12 characters keeps Substring(0, 12) from throwing on
                     ' short lines. The other columns use Left, which accepts short strings.
@@ -65,6 +65,7 @@ Exit_chkSampleSize_Click:
 
 Err_chkSampleSize_Click:
         ' On any error this column stops and shows the error number and text.
+        If InFile IsNot Nothing Then InFile.Close()
         MsgBox(Err.Number & " - " & ErrorToString(Err.Number))
         Resume Exit_chkSampleSize_Click
 
@@ -97,7 +98,7 @@ Err_chkSampleSize_Click:
             s = InFile.ReadLine()
             If Microsoft.VisualBasic.Left(s, 1) = "@" Then
                 A = ""
-                Do Until Microsoft.VisualBasic.Left(s, 1) = "."
+                Do Until Microsoft.VisualBasic.Left(s, 1) = "." OrElse InFile.Peek() = -1
                     s = InFile.ReadLine
                     If UCase(Microsoft.VisualBasic.Left(s, 4)) = "AGE:" Then
                         ' The match is case-insensitive. For "age: 3 yr" this gives "3 yr".
@@ -115,6 +116,7 @@ Exit_Age:
         Exit Sub
 
 Err_Age:
+        If InFile IsNot Nothing Then InFile.Close()
         MsgBox(Err.Number & " - " & ErrorToString(Err.Number))
         Resume Exit_Age
 
@@ -147,7 +149,7 @@ Err_Age:
             s = InFile.ReadLine()
             If Microsoft.VisualBasic.Left(s, 1) = "@" Then
                 A = ""
-                Do Until Microsoft.VisualBasic.Left(s, 1) = "."
+                Do Until Microsoft.VisualBasic.Left(s, 1) = "." OrElse InFile.Peek() = -1
                     s = InFile.ReadLine
                     If UCase(Microsoft.VisualBasic.Left(s, 3)) = "MA:" Then
                         A = Trim(Mid(s, 4))
@@ -164,6 +166,7 @@ Exit_Ma:
         Exit Sub
 
 Err_Ma:
+        If InFile IsNot Nothing Then InFile.Close()
         MsgBox(Err.Number & " - " & ErrorToString(Err.Number))
         Resume Exit_Ma
 

@@ -18,8 +18,9 @@ Public Class ExcelTests
     <Fact>
     Public Sub QuickExcelLoadWritesEveryColumn()
         Dim Folder = NewDataFolder()
+        ' The last record has lost its closing "..." line.
         File.AppendAllLines(Path.Combine(Folder, "Crazy Cat MC 999 TX1 ST2.bwd"), {"@1060", "Core: 3", "Section: 2", "Interval 1: 10", "Interval 2: 12", "Sample Type: Core",
-                                                                                   "=Coccolithus pelagicus                     [    1]  0200000000", "Total Abundance:                           [    1]", "..."})
+                                                                                   "=Coccolithus pelagicus                     [    1]  0200000000", "Total Abundance:                           [    1]"})
         Dim Main = Start()
         WhenShown("frmSetup", Sub(F)
                                   CType(F, frmSetup).dgvGroups.Rows(0).SetValues("Index taxa", "12")

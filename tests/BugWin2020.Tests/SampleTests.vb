@@ -328,11 +328,13 @@ Public Class SampleTests
             End Sub)
     End Sub
 
-    ''' <summary>A re-opened sample, changed and saved again, replaces its record in place; nothing else in the file changes.</summary>
+    ''' <summary>A re-opened sample, changed and saved again, replaces its record in place; nothing else in the file changes.
+    ''' The last sample's record has lost its closing line: it opens and is saved with it.</summary>
     <Fact>
     Public Sub ReopenedSampleIsReplacedInPlace()
         NewDataFolder()
         Dim Before = Lines(Project)
+        File.WriteAllLines(Path.Combine(Module1.BugWinDir, Project), Before.Take(Before.Length - 1))
         Dim Main = Start()
         Run(Sub()
                 Main.cboSamples.SelectedItem = "1000"
@@ -341,6 +343,9 @@ Public Class SampleTests
             End Sub)
         SaveSample(Main)
         Dim Expected = Before.Select(Function(L) L.Replace("[   12]", "[   13]").Replace("[   28]", "[   29]")).ToArray()
+        Assert.Equal(Expected.Take(Before.Length - 1), Lines(Project))
+        Run(Sub() Main.cboSamples.SelectedItem = "1030")
+        SaveSample(Main)
         Assert.Equal(Expected, Lines(Project))
         Assert.Empty(Messages)
     End Sub
