@@ -73,14 +73,16 @@ Public Class frmSortSamples
                 For Flag1 = 0 To n2 - 1
                     InputLine = Data2(Flag1)
                     If Trim(InputLine) <> "" Then
-                        ' For each sorted value, only the first record with that value is written,
-                        ' then the search stops.
+                        ' For each sorted value, the first record with that value not yet written
+                        ' is written, then the search stops; its header is blanked, so records that
+                        ' share a value, such as "@12.5-13" and "@12.5-14", are each written once.
                         If InputLine.Substring(0, 1) = "@" And Val(Mid(InputLine, 2)) = Val(Sample2(i)) Then
                             SamSort.WriteLine(InputLine)
+                            Data2(Flag1) = ""
 
                             ' Copies the sample's lines up to and including the first one starting
-                            ' with ".". The added spaces keep Substring valid on empty lines; they
-                            ' are not written.
+                            ' with ".", or to the end of the file. The added spaces keep Substring
+                            ' valid on empty lines; they are not written.
                             Do
                                 Flag1 = Flag1 + 1
 
@@ -89,7 +91,7 @@ Public Class frmSortSamples
                                 If Trim(InputLine) <> "" Then
                                     SamSort.WriteLine(Data2(Flag1))
                                 End If
-                            Loop Until InputLine.Substring(0, 1) = "."
+                            Loop Until InputLine.Substring(0, 1) = "." OrElse Flag1 = n2 - 1
                             Exit For
                         End If
                     End If

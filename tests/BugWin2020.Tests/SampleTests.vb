@@ -466,8 +466,11 @@ Public Class SampleTests
     <Fact>
     Public Sub SortPutsTheSamplesInOrder()
         Dim Folder = NewDataFolder()
+        ' Two samples share a top depth; the last has lost its closing "..." line.
+        File.AppendAllLines(Path.Combine(Folder, Project), {"@1060-1090", "Sample Type: Core", "...", "@1060-1070", "Sample Type: Core"})
         Dim Before = Lines(Project)
-        File.WriteAllLines(Path.Combine(Folder, Project), Before.Take(12).Concat(Before.SkipWhile(Function(L) L <> "@1030")).Concat(Before.Skip(12).TakeWhile(Function(L) L <> "@1030")))
+        File.WriteAllLines(Path.Combine(Folder, Project), Before.Take(12).Concat(Before.SkipWhile(Function(L) L <> "@1030").TakeWhile(Function(L) L <> "@1060-1090")).
+                           Concat(Before.Skip(12).TakeWhile(Function(L) L <> "@1030")).Concat(Before.SkipWhile(Function(L) L <> "@1060-1090")))
         Dim Main = Start()
         Assert.Equal({"1030 is out of order.  You must sort the samples in the Project before composing charts and exports."}, Messages)
         WhenShown("frmSortSamples", Sub(F)
