@@ -113,10 +113,9 @@ SkipRecoveredSamp:
         Exit Sub
 HandleErr:
         MsgBox("Error saving existing sample. " & Err.Number & " - " & ErrorToString(Err.Number))
-        Dim failure As Exception = Err.GetException()
         InFile.Close()
         OutFile.Close()
-        Throw New IOException("Error saving existing sample.", failure)
+        Throw New IOException("Error saving existing sample.", Err.GetException())
     End Sub
     Private Sub frmRecoverBakSamps_FormClosed(sender As Object, e As FormClosedEventArgs) Handles Me.FormClosed
         CheckedListBox1.Items.Clear()
