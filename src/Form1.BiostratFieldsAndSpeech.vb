@@ -355,9 +355,9 @@ ErrorHandler:
         End If
 
         ' After a full loop with no match, CurrentMastNum equals NumInMast. When CurrentAbbrev is
-        ' empty the loop never runs and it stays 0.
+        ' empty the loop never runs and it stays 0. Either way there is no entry to edit.
         CurrentMasterDictRow = CurrentMastNum
-        If CurrentlySelectedBug = Nothing Then
+        If CurrentAbbrev = "" Or CurrentMastNum = NumInMast Then
             Exit Sub
         End If
         frmMiniDicEditBug.lblMasterDictNum.Text = CurrentMastNum + 1

@@ -19,6 +19,7 @@ Partial Public Class Form1
         Dim col As Integer
         Dim irow As Integer
         ' irow is still 0 here, so the column comes from the first selected cell.
+        If DataGridMastDict.SelectedCells.Count = 0 Then Exit Sub
         col = DataGridMastDict.SelectedCells(irow).ColumnIndex
         ' Each selected cell takes the value of the row above, working top-down. Selecting rows
         ' 4-6 therefore fills all three with row 3's value.

@@ -171,13 +171,12 @@ PROC_ERR:
                             GoTo EndAddName
                         End If
                         frmAddToMaster.txtAddToMaster.Text = DicLine
-                        RefIndex = InStr(DicLine, " ")
                         ' The suggested abbreviation is the first three characters plus up to four
                         ' after the first space. "Abcdef ghijkl" gives "Abc ghij"; with no space
                         ' InStr is 0, so "Abcdef" gives "Abc Abcd". Names under three characters
                         ' throw here and end the load through the Catch.
                         Genus = DicLine.Substring(0, 3)
-                        Species = Mid(DicLine, RefIndex + 1, 4)
+                        Species = Mid(DicLine, InStr(DicLine, " ") + 1, 4)
                         frmAddToMaster.txtAddAbbrev.Text = Genus & " " & Species
                         SkipAddTaxon = False
                         RemoveTaxon = False

@@ -105,7 +105,7 @@ Err1:
         DgvMD_TVD.ColumnHeadersVisible = False
         DgvMD_TVD.RowHeadersVisible = False
 
-        For IntCount = 0 To NumSamples
+        For IntCount = 0 To NumSamples - 1
             ' The first blank entry ends the list, and later entries are ignored.
             If Trim(SampleList(IntCount)) = "" Then GoTo EndFor
             pos1 = InStr(SampleList(IntCount), "-")

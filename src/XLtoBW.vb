@@ -219,7 +219,7 @@ ErrOpenXL:
         'Let user set file name:
         OpenFileDialog1.Filter = "BugWare file (*.bwd)|*.BWD*;*.bwd*"
         SaveFileDialog1.Filter = "BugWare file (*.bwd)|*.BWD;*.bwd"
-        SaveFileDialog1.ShowDialog()
+        If SaveFileDialog1.ShowDialog() = DialogResult.Cancel Then Exit Sub
         OpenFileDialog1.FileName = SaveFileDialog1.FileName
         Project = OpenFileDialog1.FileName
         Cursor.Current = Cursors.WaitCursor
@@ -344,6 +344,8 @@ ErrOpenXL:
 HandleErrorTag:
 
         Cursor.Current = Cursors.Default
+        MsgBox("Error creating BugWare Data File " & Project & ". " & Err.Number & " - " & ErrorToString(Err.Number))
+        If objStreamWriter IsNot Nothing Then objStreamWriter.Close()
 
     End Sub
     

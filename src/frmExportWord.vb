@@ -103,8 +103,9 @@ DocHandle:
         MsgBox("Error creating Word Doc." & Err.Number & " - " & Err.Description)
     End Sub
 
-    Private Sub cmdQuit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdQuit.Click
-        ' Errors while closing Word are ignored, and the form then stays open.
+    Private Sub cmdQuit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdQuit.Click, MyBase.FormClosed
+        ' Errors while closing Word are ignored, and the form then stays open. The close box quits
+        ' Word here too; after Quit the second pass ends at the first line.
         On Error GoTo CleanQuitError
 
         objDoc.Close()

@@ -92,7 +92,7 @@ Public Class frmNewSample
         Exit Sub
 
 ErrDesc:
-        LastSamplefile.Close()
+        If LastSamplefile IsNot Nothing Then LastSamplefile.Close()
 
         MsgBox("Error saving . " & Err.Number & " - " & ErrorToString(Err.Number))
 
@@ -205,7 +205,7 @@ ErrDesc:
         Exit Sub
 
 ErrDesc:
-        LastSamplefile.Close()
+        If LastSamplefile IsNot Nothing Then LastSamplefile.Close()
 
         MsgBox("Error saving . " & Err.Number & " - " & ErrorToString(Err.Number))
 

@@ -143,10 +143,11 @@ XLCheckBoxBug:
             SpecCounter = 0
             Dim TypeIDCounter As Integer
             TypeIDCounter = 0
-            ' Collects each distinct type ID once, in the order it is first seen.
+            ' Collects each distinct type ID once, in the order it is first seen; a blank ID is
+            ' a group of its own.
             For I = 0 To NumSpec - 1
                 For J As Integer = 0 To SpecCounter
-                    If TypeIDlist(I) = TypeIDArray(J) Then Exit For
+                    If J < SpecCounter AndAlso TypeIDlist(I) = TypeIDArray(J) Then Exit For
                     If J = SpecCounter Then 'if we made it to the last spec then we know that this is a new one
                         TypeIDArray(SpecCounter) = TypeIDlist(I)
                         SpecCounter = SpecCounter + 1
@@ -157,7 +158,7 @@ XLCheckBoxBug:
             ' Writes species out group by group in that order, keeping file order within a group.
             ' For example, IDs A, B, A give species 1, 3, then 2.
             For I = 0 To SpecCounter - 1
-                For J As Integer = 0 To NumSpec
+                For J As Integer = 0 To NumSpec - 1
                     If Trim(TypeIDlist(J)) = Trim(TypeIDArray(I)) Then
                         TempTypeIDlist(TypeIDCounter) = TypeIDArray(I)
 

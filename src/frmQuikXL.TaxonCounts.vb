@@ -146,7 +146,8 @@ Partial Friend Class frmQuikXL
                     Next
 
                     'find top prioritiy group
-                    Dim Top, FromBottom As Integer
+                    ' Set on each pass, so a column with no data colours only its header cell.
+                    Dim Top As Integer = ExcStartRow - 1, FromBottom As Integer = ExcStartRow - 1
                     'find from top
                     For GC = ExcStartRow To ExcEndRow
                         If Trim(X.Cells(GC, I + FirstSpecCol).Value) <> "" Then

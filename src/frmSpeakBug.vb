@@ -359,6 +359,9 @@ ErrH:
             ' Saying an abbreviation first adds 1. The 11-to-10 step makes "abbreviation, then
             ' Plus 10" give 10, not 11. The same applies to 101 for Plus 100.
             Case "Plus 10"
+                If CurrentBugNumber = 0 Then
+                    Exit Sub
+                End If
                 Fossil(CurrentBugNumber - 1).BugCount = Fossil(CurrentBugNumber - 1).BugCount + 10
                 If Fossil(CurrentBugNumber - 1).BugCount = 11 Then
                     Fossil(CurrentBugNumber - 1).BugCount = 10
@@ -366,6 +369,9 @@ ErrH:
                 Call GetBugName(BugNumber)
 
             Case "Plus 100"
+                If CurrentBugNumber = 0 Then
+                    Exit Sub
+                End If
                 Fossil(CurrentBugNumber - 1).BugCount = Fossil(CurrentBugNumber - 1).BugCount + 100
                 If Fossil(CurrentBugNumber - 1).BugCount = 101 Then
                     Fossil(CurrentBugNumber - 1).BugCount = 100
@@ -670,7 +676,8 @@ ErrH:
     Private Sub cmdGo_Click(sender As Object, e As EventArgs) Handles cmdGo.Click
 
         ' Val reads leading digits and skips spaces. For example, "1 2" gives 12 and "12x" gives
-        ' 12.
+        ' 12. An empty box or text gives 0, which names no taxon.
+        If Val(txtBugNumber.Text) < 1 Then Exit Sub
         BugNumber = Val(txtBugNumber.Text)
         CurrentBugNumber = BugNumber
         Call GetBugName(BugNumber)

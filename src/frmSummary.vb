@@ -213,7 +213,7 @@ Public Class frmSummary
                     If Found = True Then
                         Found = False
                         WriterFile.WriteLine("")
-                        Junk = Trim(TopLine) & " - " & Ma & Age & Zone & Event1 & TopComm & Comm
+                        Junk = Trim(TopLine) & " - " & Ma & Age & Zone & Event1 & Formation & TopComm & Comm
                         Pos = Len(Junk)
                         ' For example, "S12 - 5.3; Early Miocene; " becomes "S12 - 5.3; Early
                         ' Miocene".
@@ -235,30 +235,30 @@ Public Class frmSummary
                             WriterFile.WriteLine("Significant Reoccurrence: " & SignifReocc)
                         End If
                     End If
-                    ' The per-sample fields are reset here so one sample's values are not joined
-                    ' into the next sample's line. In separate mode they are never reset, but only
-                    ' the lists are written.
-                    For i = 1 To 20
-                        Formations(i) = ""
-                        Zones(i) = ""
-                        Ages(i) = ""
-                        VariableFormation(i) = ""
-                    Next
-                    TopLine = ""
-                    TopComm = ""
-                    Zone = ""
-                    Event1 = ""
-                    Age = ""
-                    Ma = ""
-                    Comm = ""
-                    Bath = ""
-                    ImpFirstOcc = ""
-                    SignifReocc = ""
-                    FirmSpecCount = 0
-                    ZoneSpecCount = 0
-                    AgeSpecCount = 0
-                    BathMarkers = ""
                 End If
+                ' The per-sample fields are reset here so one sample's values are not joined
+                ' into the next sample's line, and the spec counts start again for each sample.
+                For i = 1 To 20
+                    Formations(i) = ""
+                    Zones(i) = ""
+                    Ages(i) = ""
+                    VariableFormation(i) = ""
+                Next
+                TopLine = ""
+                TopComm = ""
+                Zone = ""
+                Event1 = ""
+                Age = ""
+                Formation = ""
+                Ma = ""
+                Comm = ""
+                Bath = ""
+                ImpFirstOcc = ""
+                SignifReocc = ""
+                FirmSpecCount = 0
+                ZoneSpecCount = 0
+                AgeSpecCount = 0
+                BathMarkers = ""
             End If
         Loop
         WriterFile.WriteLine("")

@@ -115,9 +115,8 @@ LOOP_Well_Info:
 
             For k = 0 To Length_items - 1
 
-                ' The first unchecked row ends the search for this line, so only checked rows
-                ' above the first unchecked one can match a header item.
-                If dgvWell_Info.Rows(k).Cells(0).Value = False Then Continue Do
+                ' Unchecked rows are passed over, so only checked rows can match a header item.
+                If dgvWell_Info.Rows(k).Cells(0).Value = False Then Continue For
 
                 strXL = UCase(dgvWell_Info.Rows(k).Cells(1).Value)
                 strCheck = Trim(strXL)

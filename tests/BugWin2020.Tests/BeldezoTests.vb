@@ -115,6 +115,12 @@ Public Class BeldezoTests
                 Main.cboProjects.SelectedItem = "380 U1532 A NANNO.BWD"
                 Main.ts1butNewSample.PerformClick()
                 Assert.Equal("380-U1532-A", BugWin_2020.My.MyProject.Forms.frmNewSample.lblExpedSiteHole.Text)
+                ' A LastSample.txt that can't be written is reported.
+                File.Delete(Path.Combine(Module1.BugWinDir, "LastSample.txt"))
+                Directory.CreateDirectory(Path.Combine(Module1.BugWinDir, "LastSample.txt"))
+                BugWin_2020.My.MyProject.Forms.frmNewSample.cmd_BELDEZO_OK.PerformClick()
+                Assert.StartsWith("Error saving . ", Messages.Single())
+                Messages.Clear()
                 BugWin_2020.My.MyProject.Forms.frmNewSample.cmdCancel_BELDEZO.PerformClick()
                 Main.cboProjects.SelectedItem = Project
                 Main.cboSamples.SelectedItem = "1.7-1.71"

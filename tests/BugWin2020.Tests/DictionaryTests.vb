@@ -94,6 +94,8 @@ Public Class DictionaryTests
         Run(Sub()
                 Main.butShowMaster.PerformClick()
                 Main.DataGridMastDict.ClearSelection()
+                ' With no cell selected there is nothing to copy.
+                Main.CopyDownCellsToolStripMenuItem.PerformClick()
                 For Row = 3 To 5
                     Main.DataGridMastDict.Rows(Row).Cells(2).Selected = True
                 Next
@@ -201,6 +203,11 @@ Public Class DictionaryTests
         Assert.Equal(MasterLine("Coccolithus braarudii", "Coc braaru", "0200000000", "White", "Black"), Lines(Master)(1))
         Assert.Equal("Coccolithus braarudii", Lines("Miocene.dic")(1).Trim())
         Assert.Equal(12, Lines("Miocene.dic").Length)
+        ' An empty cell names no taxon to edit.
+        Run(Sub()
+                Raise(Main.DataGridMiniDict, "CellMouseEnter", New DataGridViewCellEventArgs(0, 13))
+                Main.EditThisBugNameToolStripMenuItem.PerformClick()
+            End Sub)
         Assert.False(File.Exists(Path.Combine(Directory.GetCurrentDirectory(), Master)))
         Assert.Empty(Messages)
     End Sub
@@ -248,24 +255,26 @@ Public Class DictionaryTests
     <Fact>
     Public Sub UnknownMiniDictionaryNamesAreAddedSkippedOrRemoved()
         Dim Folder = NewDataFolder()
-        File.AppendAllLines(Path.Combine(Folder, "Miocene.dic"), {"Amaurolithus primus", "Catinaster coalitus", "Discoaster bellus"})
+        File.AppendAllLines(Path.Combine(Folder, "Miocene.dic"), {"Amaurolithus primus", "Catinaster coalitus", "Discoaster bellus", "Cal leptoporus"})
         For Each Answer As Action(Of frmAddToMaster) In {Sub(A As frmAddToMaster)
                                                              A.cmdAddNow.PerformClick()
                                                              A.txt10DigitCode.Text = "0200000000"
                                                              A.cmdAddNow.PerformClick()
                                                          End Sub,
                                                          Sub(A As frmAddToMaster) A.cmdSkipAdd.PerformClick(),
-                                                         Sub(A As frmAddToMaster) A.cmdRemove.PerformClick()}
+                                                         Sub(A As frmAddToMaster) A.cmdRemove.PerformClick(),
+                                                         Sub(A As frmAddToMaster) A.Close()}
             WhenShown("frmAddToMaster", Sub(F) Answer(CType(F, frmAddToMaster)))
         Next
         Dim Main = Start()
         ' Refused for its empty Type ID code, the taxon is added once with it.
         Assert.Equal(13, Lines(Master).Length)
         Assert.Equal(MasterLine("Amaurolithus primus", "Ama prim", "0200000000", "White", "Black"), Lines(Master).Last())
-        Assert.Equal({"Amaurolithus primus", "Catinaster coalitus"}, Lines("Miocene.dic").Skip(12))
+        Assert.Equal({"Amaurolithus primus", "Catinaster coalitus", "Cal leptoporus"}, Lines("Miocene.dic").Skip(12))
         Run(Sub()
                 Assert.Equal("Ama prim", Main.DataGridMiniDict.Rows(12).Cells(0).Value)
-                Assert.Equal("", Main.DataGridMiniDict.Rows(13).Cells(0).Value)
+                ' Closed, the dialog is not offered again, and the name takes the next cell.
+                Assert.Equal("Cal lept", Main.DataGridMiniDict.Rows(13).Cells(0).Value)
                 Main.mnuMastDictApplyChanges.PerformClick()
             End Sub)
         Assert.Equal(13, Lines(Master).Length)

@@ -71,7 +71,8 @@ Public Class ExcelTests
     Public Sub TaxaAreOrderedAsChosen()
         Dim Folder = NewDataFolder()
         ' 1060 is split in two samples, as split samples are written; the last has lost its closing "..." line.
-        File.AppendAllLines(Path.Combine(Folder, "Crazy Cat MC 999 TX1 ST2.bwd"), {"@1060_a", "=Calcidiscus leptoporus                    [    3]  0200000000", "Total Abundance:                           [    3]", "...",
+        ' Helicosphaera carteri has no Type ID.
+        File.AppendAllLines(Path.Combine(Folder, "Crazy Cat MC 999 TX1 ST2.bwd"), {"@1060_a", "=Calcidiscus leptoporus                    [    3]  0200000000", "=Helicosphaera carteri                     [    2]", "Total Abundance:                           [    5]", "...",
                                                                                    "@1060_b", "=Coccolithus pelagicus                     [    1]  0200000000", "Total Abundance:                           [    1]"})
         Dim Main = Start()
         Dim Orders As New Dictionary(Of String, String())
@@ -80,11 +81,11 @@ Public Class ExcelTests
             Orders(Order) = ExcelRow(Sheet, 2).Skip(2).ToArray()
         Next
         Dim Coc = "Coccolithus pelagicus", Cyc = "Cyclicargolithus floridanus", Bro = "Discoaster brouweri", Sph = "Sphenolithus heteromorphus",
-            Rew = "Reworked Cretaceous", Ham = "Discoaster hamatus", Cal = "Calcidiscus leptoporus"
-        Assert.Equal({Coc, Cyc, Bro, Sph, Rew, Ham, Cal}, Orders("rad1stDownHole"))
-        Assert.Equal({Coc, Cal, Cyc, Ham, Sph, Bro, Rew}, Orders("rad1stUphole"))
-        Assert.Equal({Cal, Coc, Cyc, Bro, Ham, Rew, Sph}, Orders("radABC"))
-        Assert.Equal({Coc, Cyc, Bro, Cal, Sph, Rew, Ham}, Orders("radGroupByTypeID"))
+            Rew = "Reworked Cretaceous", Ham = "Discoaster hamatus", Cal = "Calcidiscus leptoporus", Hel = "Helicosphaera carteri"
+        Assert.Equal({Coc, Cyc, Bro, Sph, Rew, Ham, Cal, Hel}, Orders("rad1stDownHole"))
+        Assert.Equal({Coc, Cal, Hel, Cyc, Ham, Sph, Bro, Rew}, Orders("rad1stUphole"))
+        Assert.Equal({Cal, Coc, Cyc, Bro, Ham, Hel, Rew, Sph}, Orders("radABC"))
+        Assert.Equal({Coc, Cyc, Bro, Cal, Sph, Rew, Ham, Hel}, Orders("radGroupByTypeID"))
         Assert.Empty(Messages)
     End Sub
 
@@ -95,7 +96,9 @@ Public Class ExcelTests
     ''' </summary>
     <Fact>
     Public Sub TypeIdColoursPercentagesAndSavedChoices()
-        NewDataFolder()
+        Dim Folder = NewDataFolder()
+        ' Helicosphaera carteri has no count in any sample.
+        File.AppendAllLines(Path.Combine(Folder, "Crazy Cat MC 999 TX1 ST2.bwd"), {"@1060", "=Helicosphaera carteri                     [     ]  0200000000", "..."})
         Dim Saved = Lines("Crazy Cat MC 999 TX1 ST2.bwd")
         Dim Main = Start()
         Run(Sub() Main.cboSamples.SelectedItem = "1000")
@@ -136,18 +139,20 @@ Public Class ExcelTests
         Run(Sub() Main.QuickExcelDataLoadToolStripMenuItem.PerformClick())
         Assert.Equal({"2200000000", "6"}, Loaded)
         Dim Sheet = ExcelWindow()
-        Assert.Equal({"0200000000", "0200000000", "0200000000", "2200000000", "0000000000", "1200000000"}, ExcelRow(Sheet, 2).Skip(2))
+        Assert.Equal({"0200000000", "0200000000", "0200000000", "2200000000", "0000000000", "1200000000", "0200000000"}, ExcelRow(Sheet, 2).Skip(2))
         Dim Palette As DataGridView = Nothing
         Run(Sub()
                 Assert.Equal(Color.FromArgb(0, 255, 0), Sheet.Rows(3).Cells(2).Style.BackColor)
                 Assert.Equal(Color.FromArgb(255, 255, 0), Sheet.Rows(3).Cells(5).Style.BackColor)
                 Assert.Equal(Color.FromArgb(255, 0, 0), Sheet.Rows(4).Cells(7).Style.BackColor)
+                Assert.Equal(Color.FromArgb(0, 255, 0), Sheet.Rows(2).Cells(8).Style.BackColor)
+                Assert.Equal(Color.Empty, Sheet.Rows(4).Cells(8).Style.BackColor)
                 Palette = Application.OpenForms.Cast(Of Form).First(Function(F) F.GetType.Name = "SheetWindow").Controls.OfType(Of DataGridView).First()
                 Assert.Equal(Color.FromArgb(255, 0, 0), Palette.Rows(0).Cells(2).Style.BackColor)
             End Sub)
         Assert.Equal({"1", "2", "3", "4", "5"}, ExcelRow(Palette, 1))
         Sheet = QuickLoad(Main, Sub() QuikXL.chkTaxonPercentages.Checked = True)
-        Assert.Equal({"1000", "", "42.9", "28.6", "17.9", "10.7", "2", ""}, ExcelRow(Sheet, 4))
+        Assert.Equal({"1000", "", "42.9", "28.6", "17.9", "10.7", "2", "", ""}, ExcelRow(Sheet, 4))
 
         Restart()
         Main = Start()
@@ -212,7 +217,10 @@ Public Class ExcelTests
 
         ' A second import in the same session takes nothing from the first workbook (site2 has no Lithology).
         AnswerFileDialog(Path.Combine(Folder, "site2.xlsx"))
+        AnswerFileDialog(Nothing)
+        AnswerFileDialog(Path.Combine(Folder, "missing", "site2.BWD"))
         AnswerFileDialog(Path.Combine(Folder, "site2.BWD"))
+        Dim Cancelled As Boolean, Failed As String = ""
         WhenShown("XLtoBW", Sub(F)
                                 Dim X = CType(F, XLtoBW)
                                 X.cmdOpenXL.PerformClick()
@@ -225,6 +233,11 @@ Public Class ExcelTests
                                 X.cboOtherField1.Text = "Lithology"
                                 X.optSymbols.Checked = True
                                 X.cmdDefineSymbols.PerformClick()
+                                ' Cancelled in the save dialog, nothing is written; a folder that is not there is reported.
+                                X.cmdDoIt.PerformClick()
+                                Cancelled = Not File.Exists(Path.Combine(Folder, "site2.BWD"))
+                                X.cmdDoIt.PerformClick()
+                                Failed = Messages.Last
                                 X.cmdDoIt.PerformClick()
                                 X.cmdQuit.PerformClick()
                             End Sub)
@@ -242,6 +255,8 @@ Public Class ExcelTests
         Assert.Equal({"R,Rare,1", "C,Common,20"}, Lines("XLtoBW definitions.txt").Take(2))
         Assert.Equal({"@200", "=Coccolithus pelagicus           Rare      [1    ]  0200000000", "=Discoaster brouweri             Common    [20   ]  0200000000", "...",
                       "@230", "=Coccolithus pelagicus           Common    [20   ]  0200000000", "..."}, Lines("site2.BWD").Skip(4).Take(7))
+        Assert.True(Cancelled)
+        Assert.StartsWith("Error creating BugWare Data File " & Path.Combine(Folder, "missing", "site2.BWD") & ". ", Failed)
     End Sub
     ''' <summary>The Excel summary lists the chosen header items and sample columns; its choices are saved and read back.</summary>
     <Fact>
@@ -275,9 +290,14 @@ Public Class ExcelTests
                                        Assert.Equal("Well summary", S.TxtSubHeader.Text)
                                        Assert.True(S.RadBlue.Checked)
                                        Assert.Equal("Event", S.dgvColumns.Rows(6).Cells(1).Value)
+                                       S.dgvWell_Info.Rows(1).Cells(0).Value = False
+                                       S.Button1.PerformClick()
                                        S.Button2.PerformClick()
                                    End Sub)
         Run(Sub() Main.ProjectSummaryExcelToolStripMenuItem.PerformClick())
+        ' An unticked item is left out, and the ticked ones below it stay.
+        Sheet = ExcelWindow()
+        Assert.Equal({"PROSPECT: CRAZY CAT", "BLOCK: 999", "OPERATOR: EXAMPLE OPERATOR", "PALEONTOLOGIST: J. SMITH"}, Enumerable.Range(4, 4).Select(Function(R) ExcelRow(Sheet, R)(0)))
         Assert.Empty(Messages)
     End Sub
 End Class

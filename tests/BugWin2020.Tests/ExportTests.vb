@@ -20,6 +20,10 @@ Public Class ExportTests
     <Fact>
     Public Sub TextSummaryIsWrittenAndKeepsItsChoices()
         Dim Folder = NewDataFolder()
+        ' 22 zone spec lines in all, more than one sample may hold.
+        For Each Depth In {"1060", "1090"}
+            File.AppendAllLines(Path.Combine(Folder, Project), {"@" & Depth, "Formation: Oakville"}.Concat(Enumerable.Repeat("\ NN6", 11)).Concat({"..."}))
+        Next
         Dim Main = Start()
         Dim SelectedAll As Boolean
         WhenShown("frmSummary", Sub(F)
@@ -36,6 +40,7 @@ Public Class ExportTests
         Assert.Equal("Prospect:         Crazy Cat", Summary(0))
         Assert.Contains(Summary, Function(L) L.Contains("NN5"))
         Assert.Contains(Summary, Function(L) L.Contains("Middle Miocene"))
+        Assert.Contains("1060 - Oakville", Summary)
         Assert.True(SelectedAll)
 
         Restart()
@@ -53,6 +58,15 @@ Public Class ExportTests
         Assert.Equal({True, False}, Kept)
         ' Unticked, the top comment ("! Middle Miocene") is left out; the age stays.
         Assert.Contains("1030 - Middle Miocene; NN5", Lines(Prefix & ".sum").Select(Function(L) L.TrimEnd("; ".ToCharArray())))
+
+        WhenShown("frmSummary", Sub(F)
+                                    CType(F, frmSummary).radSeparate.Checked = True
+                                    CType(F, frmSummary).cmdCreateSummary.PerformClick()
+                                    F.Close()
+                                End Sub)
+        Run(Sub() Main.ProjectSummaryToolStripMenuItem.PerformClick())
+        NotepadFile()
+        Assert.Equal({"Formation", "1060 - Oakville", "1090 - Oakville"}, Lines(Prefix & ".sum").SkipWhile(Function(L) L <> "Formation").Take(3))
         Assert.Empty(Messages)
     End Sub
 
@@ -97,6 +111,15 @@ Public Class ExportTests
                                    End Sub)
         Run(Sub() Main.ExportToMSWordToolStripMenuItem.PerformClick())
         Assert.Equal(Document, Lines(Prefix & ".doc"))
+
+        ' Closed by its close box, the form quits Word as Quit does.
+        Dim Closed As frmExportWord = Nothing
+        WhenShown("frmExportWord", Sub(F)
+                                       Closed = CType(F, frmExportWord)
+                                       F.Close()
+                                   End Sub)
+        Run(Sub() Main.ExportToMSWordToolStripMenuItem.PerformClick())
+        Assert.Null(GetType(frmExportWord).GetField("objWord", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(Closed))
         Assert.Empty(Messages)
     End Sub
 
@@ -190,6 +213,15 @@ Public Class ExportTests
                                   End Sub)
         Run(Sub() Main.AddTVDDepthsToBWDToolStripMenuItem.PerformClick())
         Assert.Equal(2 + 2, Rows)
+
+        ' With 1501 samples, as many as the list holds, each is listed.
+        File.AppendAllLines(Path.Combine(Folder, Project), Enumerable.Range(2000, 1499).SelectMany(Function(I) {"@" & I, "..."}))
+        WhenShown("FrmImportTVD", Sub(F)
+                                      Rows = CType(F, FrmImportTVD).DgvMD_TVD.RowCount
+                                      CType(F, FrmImportTVD).Button1.PerformClick()
+                                  End Sub)
+        Run(Sub() Main.AddTVDDepthsToBWDToolStripMenuItem.PerformClick())
+        Assert.Equal(1501 + 2, Rows)
         Assert.Empty(Messages)
     End Sub
 

@@ -98,6 +98,17 @@ Public Class SampleTests
         Assert.Equal("", Module1.SampleID)
         Run(Sub() Assert.Equal({"1000", "1030", "1060_coarse", "1060_fine"}, Main.cboSamples.Items.Cast(Of String).ToArray()))
         Assert.Empty(Messages)
+
+        ' A LastSample.txt that can't be written is reported.
+        File.Delete(Path.Combine(Module1.BugWinDir, "LastSample.txt"))
+        Directory.CreateDirectory(Path.Combine(Module1.BugWinDir, "LastSample.txt"))
+        Run(Sub()
+                Main.ts1butNewSample.PerformClick()
+                NewSample().chkSplit.Checked = False
+                NewSample().txtNewSample.Text = "1090"
+                NewSample().butOK.PerformClick()
+            End Sub)
+        Assert.StartsWith("Error saving . ", Messages.Single())
     End Sub
 
     <Fact>

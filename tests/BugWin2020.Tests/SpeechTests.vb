@@ -55,6 +55,8 @@ Public Class SpeechTests
         Assert.Equal("", Trim(Module1.Fossil(1).BugRelAbund))
 
         Run(Sub() Speak.radUseNums.Checked = True)
+        ' Go with no number names no taxon.
+        Say(Heard, "Go")
         Say(Heard, "3")
         Say(Heard, "Go")
         Say(Heard, "Common")

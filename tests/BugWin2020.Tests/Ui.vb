@@ -103,7 +103,7 @@ Friend Module Ui
         WhenShown("MessageBoxForm", Sub(F) Buttons(F).First(Function(B) B.Text.Replace("&", "") = ButtonText).PerformClick())
     End Sub
 
-    ''' <summary>The next file dialog gets the file name typed in and its Open or Save button pressed.</summary>
+    ''' <summary>The next file dialog gets the file name typed in and its Open or Save button pressed (Cancel for Nothing).</summary>
     Public Sub AnswerFileDialog(ByVal FileName As String)
         WhenShown("DialogForm", Sub(F)
                                     ' Mono's dialog makes picture thumbnails on a thread that waits on this one, and
@@ -114,7 +114,7 @@ Friend Module Ui
                                         Thread.Sleep(20)
                                     Loop
                                     F.Controls.OfType(Of ComboBox).First(Function(C) C.GetType Is GetType(ComboBox) And C.DropDownStyle = ComboBoxStyle.DropDown).Text = FileName
-                                    Buttons(F).First(Function(B) B.Text = "Open" Or B.Text = "Save").PerformClick()
+                                    Buttons(F).First(Function(B) If(FileName Is Nothing, B.Text = "Cancel", B.Text = "Open" Or B.Text = "Save")).PerformClick()
                                 End Sub)
     End Sub
 
