@@ -350,24 +350,12 @@ HandleErrorTag:
     End Sub
     
     ''' <summary>
-    ''' Each GetOtherField_n uses TaxaRow, SampIDRow and NumSamp as they stand at this point, before
-    ''' the lists below are fetched. The other fields are filled only if the taxa and sample lists
-    ''' were generated earlier.
+    ''' Each GetOtherField_n uses TaxaRow, SampIDRow and NumSamp as the taxa and sample lists leave
+    ''' them, so the other fields are read after the lists are fetched.
     ''' </summary>
     Private Sub cmdDoIt_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdDoIt.Click
 
         On Error GoTo Errhand
-
-        ' Trim turns the Boolean into "True" or "False". With Option Strict Off that converts
-        ' back, so this only tests for a chosen field name.
-        If Trim((cboOtherField1.Text <> "")) Then Call GetOtherField_1()
-        If Trim((cboOtherField2.Text <> "")) Then Call GetOtherField_2()
-        If Trim((cboOtherField3.Text <> "")) Then Call GetOtherField_3()
-        If Trim((cboOtherField4.Text <> "")) Then Call GetOtherField_4()
-        If Trim((cboOtherField5.Text <> "")) Then Call GetOtherField_5()
-        If Trim((cboOtherField6.Text <> "")) Then Call GetOtherField_6()
-        If Trim((cboOtherField7.Text <> "")) Then Call GetOtherField_7()
-        If Trim((cboOtherField8.Text <> "")) Then Call GetOtherField_8()
 
         ' Reloaded on every conversion, so edits made in the definitions dialog take effect.
         Call LoadSymbolsToArray()
@@ -384,6 +372,17 @@ HandleErrorTag:
         If Not XLOpen Then OpenXl()
         If Not GotTaxaList Then GetTaxaList()
         If Not GotSampIDList Then GetSampIDList()
+
+        ' Trim turns the Boolean into "True" or "False". With Option Strict Off that converts
+        ' back, so this only tests for a chosen field name.
+        If Trim((cboOtherField1.Text <> "")) Then Call GetOtherField_1()
+        If Trim((cboOtherField2.Text <> "")) Then Call GetOtherField_2()
+        If Trim((cboOtherField3.Text <> "")) Then Call GetOtherField_3()
+        If Trim((cboOtherField4.Text <> "")) Then Call GetOtherField_4()
+        If Trim((cboOtherField5.Text <> "")) Then Call GetOtherField_5()
+        If Trim((cboOtherField6.Text <> "")) Then Call GetOtherField_6()
+        If Trim((cboOtherField7.Text <> "")) Then Call GetOtherField_7()
+        If Trim((cboOtherField8.Text <> "")) Then Call GetOtherField_8()
 
         Call WriteBWFile()
 

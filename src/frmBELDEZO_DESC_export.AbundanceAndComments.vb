@@ -90,9 +90,9 @@ ErrorHandler: 'General error handler.
                 ' Here the row advances before the block is read. Starting from 1, the first
                 ' sample lands on row 2, like the other columns.
                 ExRow = ExRow + 1
-                Do While VB.Left(Tmp, 1) <> "."
+                Do While VB.Left(Tmp, 1) <> "." AndAlso InData.Peek <> -1
                     Tmp = InData.ReadLine()
-                    If Tmp.Substring(0, 1) = "=" Or Tmp.Substring(0, 1) = "-" Then
+                    If VB.Left(Tmp, 1) = "=" Or VB.Left(Tmp, 1) = "-" Then
                         ' Species lines start with "=" or "-". The name is in characters 2–33 and
                         ' the abundance in 45–49.
                         FindSpec = VB.Mid(Tmp, 2, 32)

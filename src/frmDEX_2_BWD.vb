@@ -77,7 +77,7 @@ L0:
 
         On Error GoTo L3
 
-        dgvLongNames.RowCount = 5
+        If dgvLongNames.RowCount < 5 Then dgvLongNames.RowCount = 5
         DisciplineSymbol = ""
         If radNanno.Checked = True Then DisciplineSymbol = "N"
         If radForam.Checked = True Then DisciplineSymbol = "M"
@@ -284,6 +284,8 @@ L1:
         Loop
         OutDexReader.Close()
         OutDexWriter.Close()
+        ' The header lines were cleared above, so they are read again for the conversion.
+        ScanForDisciplines()
 
         Exit Sub
 

@@ -234,6 +234,11 @@ Public Class frmSummary
                             SignifReocc = SignifReocc.Substring(0, Pos - 2)
                             WriterFile.WriteLine("Significant Reoccurrence: " & SignifReocc)
                         End If
+                        If chkBathMarkers.Checked And Trim(BathMarkers) <> "" Then
+                            Pos = Len(BathMarkers)
+                            BathMarkers = BathMarkers.Substring(0, Pos - 2)
+                            WriterFile.WriteLine("Bathymetry Markers: " & BathMarkers)
+                        End If
                     End If
                 End If
                 ' The per-sample fields are reset here so one sample's values are not joined

@@ -152,7 +152,10 @@ Public Class BeldezoTests
 
     <Fact>
     Public Sub DescExportFillsEveryTickedColumnForEachSample()
-        Dim Main = StartBeldezo(Fixture())
+        ' A blank line inside the last sample block, which is not closed before the end of the file.
+        Dim Data = Fixture().Take(Fixture().Length - 1).ToList()
+        Data.Insert(Data.IndexOf("@9.55-9.6") + 1, "")
+        Dim Main = StartBeldezo(Data.ToArray())
         WhenShown("frmBELDEZO_DESC_export", Sub(F)
                                                  CType(F, frmBELDEZO_DESC_export).txtPresCode.Text = "P"
                                                  CType(F, frmBELDEZO_DESC_export).txtGrpAbundCode.Text = "GA"

@@ -184,7 +184,7 @@ Public Class ExcelTests
                                 X.txtSampIDColumn.Text = "A"
                                 X.txtSampIDRow.Text = "3"
                                 X.cmdShowTaxa.PerformClick()
-                                X.cmdShowSampIDs.PerformClick()
+                                ' The sample list is not generated first: the conversion reads it before the other fields.
                                 X.cboOtherField1.Text = "Lithology"
                                 X.cmdDoIt.PerformClick()
                                 X.cmdQuit.PerformClick()

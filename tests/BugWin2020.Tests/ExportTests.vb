@@ -22,8 +22,10 @@ Public Class ExportTests
         Dim Folder = NewDataFolder()
         ' 22 zone spec lines in all, more than one sample may hold.
         For Each Depth In {"1060", "1090"}
-            File.AppendAllLines(Path.Combine(Folder, Project), {"@" & Depth, "Formation: Oakville"}.Concat(Enumerable.Repeat("\ NN6", 11)).Concat({"..."}))
+            File.AppendAllLines(Path.Combine(Folder, Project), {"@" & Depth, "Formation: Oakville", "e Uvigerina peregrina"}.Concat(Enumerable.Repeat("\ NN6", 11)).Concat({"..."}))
         Next
+        ' The bathymetry markers box is hidden; only saved settings tick it.
+        File.WriteAllLines(Path.Combine(Folder, "SummarySettings.txt"), Enumerable.Repeat("True", 10).Concat({"False", "True"}))
         Dim Main = Start()
         Dim SelectedAll As Boolean
         WhenShown("frmSummary", Sub(F)
@@ -41,6 +43,7 @@ Public Class ExportTests
         Assert.Contains(Summary, Function(L) L.Contains("NN5"))
         Assert.Contains(Summary, Function(L) L.Contains("Middle Miocene"))
         Assert.Contains("1060 - Oakville", Summary)
+        Assert.Contains("Bathymetry Markers: Uvigerina peregrina", Summary)
         Assert.True(SelectedAll)
 
         Restart()
@@ -148,9 +151,9 @@ Public Class ExportTests
                                       Assert.Equal(LongName, D.dgvLongNames.Rows(0).Cells(1).Value)
                                       D.dgvLongNames.Rows(0).Cells(3).Value = "Helicosphaera ampliaperta magna"
                                       D.cmdSaveGrid.PerformClick()
-                                      D.cmdConvertNow.PerformClick()
                                       D.txtDisciplineToEliminate.Text = "M"
                                       D.cmdEliminateDiscipline.PerformClick()
+                                      D.cmdConvertNow.PerformClick()
                                       D.Close()
                                   End Sub)
         Run(Sub() Main.ImportFromDEXSbugsToolStripMenuItem.PerformClick())
